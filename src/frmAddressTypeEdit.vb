@@ -1,0 +1,38 @@
+Public Class frmAddressTypeEdit
+
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' True only when the lookup returns at least one row for this type; any exception also yields
+    ''' False.
+    ''' </summary>
+    Private Function ValidateData(ByVal strData As String) As Boolean
+        Try
+            Dim ds As DataSet
+            ds = clsDatabaseFunctions.AddressTypeGetDataset(strData)
+            If ds.Tables(0).Rows.Count >= 1 Then
+                Return True
+            Else
+                Return False
+            End If
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+    Private Sub btnSaveExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveExit.Click
+        ' Whitespace-only text passes this check.
+        If String.IsNullOrEmpty(Me.txtAddressType.Text) Then
+            MsgBox("Address type is empty.", MsgBoxStyle.OkOnly, "Data Error")
+            Exit Sub
+        End If
+
+        ' An existing type skips the insert, but a failed lookup still inserts.
+        If Not (ValidateData(Me.txtAddressType.Text)) Then
+            clsDatabaseFunctions.AddressTypeInsert(Me.txtAddressType.Text, True)
+        End If
+        Me.Close()
+    End Sub
+End Class

@@ -1,0 +1,49 @@
+Public Class frmPostcodeEdit
+
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+        Me.Close()
+    End Sub
+
+    Private Function ValidateData(ByVal strData) As Boolean
+        Dim ds As DataSet
+        Dim bAnswer As Boolean
+        ds = clsDatabaseFunctions.PostcodeGetDataset(strData)
+        ' True when the postcode already exists in one or more rows.
+        If ds.Tables(0).Rows.Count >= 1 Then
+            bAnswer = True
+        Else
+            bAnswer = False
+        End If
+        Return bAnswer
+    End Function
+
+    Private Sub btnSaveExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveExit.Click
+        Dim ds As DataSet
+        ' Null or empty text is rejected and the dialog stays open for correction; whitespace
+        ' still passes.
+        If String.IsNullOrEmpty(Me.txtPostcode.Text) Then
+            MsgBox("Postcode is empty.", MsgBoxStyle.OkOnly, "Data Error")
+            Exit Sub
+        End If
+
+        If Not (Me.ValidateData(Me.txtPostcode.Text)) Then
+            clsDatabaseFunctions.PostcodeInsert(Me.txtPostcode.Text)
+            ' Reread after inserting so gPostCodeID holds the new row's ID, taken from the first
+            ' column.
+            ds = clsDatabaseFunctions.PostcodeGetDataset(Me.txtPostcode.Text)
+            gPostCodeID = ds.Tables(0).Rows(0).Item(0)
+        Else
+            clsDatabaseFunctions.PostcodeUpdate(gPostCodeID, Me.txtPostcode.Text)
+        End If
+        Me.Close()
+    End Sub
+
+    Private Sub frmPostcodeEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        Dim ds As DataSet
+        If gPostCodeID > 0 Then
+            ds = clsDatabaseFunctions.PostcodeGetDatasetByPostCodeID(gPostCodeID)
+            ' The second column holds the postcode text.
+            Me.txtPostcode.Text = ds.Tables(0).Rows(0).Item(1)
+        End If
+    End Sub
+End Class
