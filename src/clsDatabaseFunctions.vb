@@ -11,6 +11,21 @@ Module clsDatabaseFunctions
 
 #Region "Database Connectivity"
 
+    'One shared connection for every data function
+    Public sqlConn As New SqlClient.SqlConnection(gStringConnection)
+    Public giTIMEOUT As Integer = 30
+
+    Public Function ConnectToDatabase() As Boolean
+        Try
+            If Not sqlConn.State = Data.ConnectionState.Closed Then sqlConn.Close()
+            sqlConn.ConnectionString = gStringConnection
+            sqlConn.Open()
+            Return True
+        Catch myException As Exception
+            Return False
+        End Try
+    End Function
+
     Public Function ConnectDB() As Boolean
         Dim bResult As Boolean
 

@@ -12,7 +12,7 @@ Module mdlStartUp
             'Kill any applications currently running 
             KillProces()
 
-            If ConnectToDatabase(gStringConnection) = True Then
+            If mdlConfig.ConnectToDatabase(gStringConnection) = True Then
 
                 gStrFirstTimeRun = "0"
 
