@@ -342,8 +342,10 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Public Sub DataBind()
             Dim t = TableOf(mSource)
+            ' Mono's DataGridView fails to paint when every column goes while it is scrolled past a
+            ' hidden first column, so Nothing shows an empty copy of the last table.
+            MyBase.DataSource = If(t, DisplayLayout.Table?.Clone)
             DisplayLayout.Table = t
-            MyBase.DataSource = t
             mActive = If(t IsNot Nothing AndAlso t.DefaultView.Count > 0, 0, -1)
             If t Is Nothing Then Return
             Dim o = DisplayLayout.Override
