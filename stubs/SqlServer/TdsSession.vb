@@ -15,6 +15,7 @@ Public Class TdsSession
     Private pg As NpgsqlConnection
     Private tx As NpgsqlTransaction
     Private txNumber As Long
+    Private loginDatabase, currentDatabase As String
     Private msg As Byte()
     Private pos As Integer
 
@@ -30,7 +31,7 @@ Public Class TdsSession
                 msg = ReadMessage(type, status)
                 If msg Is Nothing Then Exit Do
                 pos = 0
-                If (status And &H8) <> 0 AndAlso tx IsNot Nothing Then tx.Rollback() : tx = Nothing ' connection reset by the pool
+                If (status And &H8) <> 0 Then ResetSession() ' a pooled connection taken again
                 Dim w As New TokenWriter
                 Select Case type
                     Case &H12 : PreLogin(w)
@@ -46,9 +47,9 @@ Public Class TdsSession
                 End Select
                 Send(w)
             Loop
-        Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is ObjectDisposedException
+        Catch ex As Exception
+            If Not TypeOf ex Is IOException Then Console.Error.WriteLine("connection closed: " & ex.Message)
         Finally
-            tx?.Dispose()
             pg?.Dispose()
             client.Dispose()
         End Try
@@ -63,6 +64,7 @@ Public Class TdsSession
         Dim database = Encoding.Unicode.GetString(msg, BitConverter.ToUInt16(msg, 68), BitConverter.ToUInt16(msg, 70) * 2)
         Try
             OpenDatabase(database)
+            loginDatabase = database
         Catch ex As Exception
             w.ErrorToken(4060, 11, "Cannot open database """ & database & """ requested by the login. The login failed. " & ex.Message)
             w.Done(&HFD, 2, 0, -1)
@@ -84,6 +86,13 @@ Public Class TdsSession
         conn.Open()
         pg?.Dispose()
         pg = conn
+        currentDatabase = name
+    End Sub
+
+    Private Sub ResetSession()
+        tx?.Rollback()
+        tx = Nothing
+        If currentDatabase <> loginDatabase Then OpenDatabase(loginDatabase)
     End Sub
 
     Private Sub Execute(type As Byte, w As TokenWriter)

@@ -86,6 +86,7 @@ Public Class TokenWriter
     Public Sub Results(names As String(), types As Type(), rows As List(Of Object()))
         Dim kind(names.Length - 1) As Byte, size(names.Length - 1) As Integer, scale(names.Length - 1) As Byte
         For i = 0 To names.Length - 1
+            If types(i) Is GetType(DateOnly) Then kind(i) = &H6F : size(i) = 8 : Continue For
             Select Case Type.GetTypeCode(types(i))
                 Case TypeCode.Int16, TypeCode.Int32, TypeCode.Int64 : kind(i) = &H26 : size(i) = Runtime.InteropServices.Marshal.SizeOf(types(i))
                 Case TypeCode.Boolean : kind(i) = &H68 : size(i) = 1
@@ -154,7 +155,7 @@ Public Class TokenWriter
             Case &H6D
                 If size = 8 Then out.Write(Convert.ToDouble(v)) Else out.Write(Convert.ToSingle(v))
             Case &H6F
-                Dim dt = CDate(v)
+                Dim dt = If(TypeOf v Is DateOnly, CType(v, DateOnly).ToDateTime(TimeOnly.MinValue), CDate(v))
                 If dt.Kind = DateTimeKind.Utc Then dt = dt.ToLocalTime()
                 Dim days = (dt.Date - New DateTime(1900, 1, 1)).Days
                 Dim ticks = CLng(Math.Round(dt.TimeOfDay.Ticks * 3 / 100000.0)) ' 1/300 s
