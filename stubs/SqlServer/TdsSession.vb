@@ -82,7 +82,9 @@ Public Class TdsSession
     Private Sub OpenDatabase(name As String)
         Dim db = name.ToLowerInvariant()
         If db = "" OrElse db = "master" Then db = "postgres"
-        Dim conn As New NpgsqlConnection(New NpgsqlConnectionStringBuilder With {.Host = "/var/run/postgresql", .Username = Environment.UserName, .Database = db, .IncludeErrorDetail = True}.ConnectionString)
+        Dim settings As New NpgsqlConnectionStringBuilder With {.Host = "/var/run/postgresql", .Username = Environment.UserName,
+            .Database = db, .IncludeErrorDetail = True, .Pooling = False}
+        Dim conn As New NpgsqlConnection(settings.ConnectionString)
         conn.Open()
         pg?.Dispose()
         pg = conn
