@@ -91,7 +91,7 @@ Public Class frmCompanyCustomerSelect
         
     End Sub
 
-    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
         'Search the db with the given criteria and repopulate the datagrid
         PopulateDG(txtCode.Text, txtName.Text)
     End Sub

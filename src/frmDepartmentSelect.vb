@@ -30,7 +30,7 @@ Public Class frmDepartmentSelect
 
     End Sub
 
-    Private Sub btnSearch_Click(sender As Object, e As EventArgs)
+    Private Sub btnSearch_Click(sender As Object, e As EventArgs) Handles btnSearch.Click
         ' The text box filters by code only; the name filter stays empty.
         PopulateDG(txtName.Text, "")
     End Sub
