@@ -658,4 +658,390 @@ Module clsDatabaseFunctions
 
 #End Region
 
+#Region "Quotes procedures"
+
+    'Fills ds from "sprocSELECT" + strTable; objParameters holds @-name and value pairs
+    Public Sub QuotesFill(ByVal ds As DataSet, ByVal strTable As String, ByVal ParamArray objParameters() As Object)
+        Dim sdaQuotes As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaQuotes = New SqlClient.SqlDataAdapter("sprocSELECT" + strTable, clsDatabaseFunctions.sqlConn)
+            sdaQuotes.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaQuotes.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            QuotesAddParameters(sdaQuotes.SelectCommand, objParameters)
+
+            sdaQuotes.Fill(ds)
+
+        Catch myException As Exception
+            LogError("sprocSELECT" + strTable + ":" + myException.Message)
+        End Try
+
+    End Sub
+
+    Function QuotesGetDataset(ByVal strTable As String, ByVal ParamArray objParameters() As Object) As DataSet
+        Dim dsQuotesList As New DataSet
+
+        QuotesFill(dsQuotesList, strTable, objParameters)
+
+        QuotesGetDataset = dsQuotesList
+
+    End Function
+
+    'Runs "sproc" + strOperation + strTable; True when it ran without error
+    Public Function QuotesInsertUpdateDelete(ByVal strOperation As String, ByVal strTable As String, ByVal ParamArray objParameters() As Object) As Boolean
+        Dim cmdQuotes As New SqlClient.SqlCommand
+
+        Try
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdQuotes.Connection = sqlConn
+            cmdQuotes.CommandTimeout = giTIMEOUT
+            cmdQuotes.CommandType = Data.CommandType.StoredProcedure
+
+            cmdQuotes.CommandText = "sproc" + strOperation + strTable
+
+            QuotesAddParameters(cmdQuotes, objParameters)
+
+            cmdQuotes.ExecuteNonQuery()
+            QuotesInsertUpdateDelete = True
+
+        Catch myException As Exception
+            LogError("sproc" + strOperation + strTable + ":" + myException.Message)
+            QuotesInsertUpdateDelete = False
+        Finally
+            cmdQuotes.Dispose()
+        End Try
+    End Function
+
+    Private Sub QuotesAddParameters(ByVal cmdQuotes As SqlClient.SqlCommand, ByVal objParameters() As Object)
+        For i As Integer = 0 To objParameters.Length - 2 Step 2
+            Dim objValue As Object = objParameters(i + 1)
+            Select Case True
+                Case TypeOf objValue Is String
+                    cmdQuotes.Parameters.Add(objParameters(i), SqlDbType.VarChar).Value = objValue
+                Case TypeOf objValue Is Boolean
+                    cmdQuotes.Parameters.Add(objParameters(i), SqlDbType.Bit).Value = objValue
+                Case TypeOf objValue Is Date
+                    cmdQuotes.Parameters.Add(objParameters(i), SqlDbType.DateTime).Value = objValue
+                Case TypeOf objValue Is Decimal, TypeOf objValue Is Double
+                    cmdQuotes.Parameters.Add(objParameters(i), SqlDbType.Decimal).Value = CDec(objValue)
+                Case Else
+                    cmdQuotes.Parameters.Add(objParameters(i), SqlDbType.Int).Value = CInt(objValue)
+            End Select
+        Next
+    End Sub
+
+    Private Function QuotesGetID(ByVal strTable As String, ByVal ParamArray objParameters() As Object) As Long
+        Dim dsQuotesID As DataSet = QuotesGetDataset(strTable, objParameters)
+
+        If dsQuotesID.Tables.Count > 0 AndAlso dsQuotesID.Tables(0).Rows.Count > 0 Then
+            QuotesGetID = CLng(dsQuotesID.Tables(0).Rows(0).Item(0))
+        End If
+
+    End Function
+
+#End Region
+
+#Region "Stage"
+    Function StageGetDataset(ByVal strStageDescription As String) As DataSet
+        StageGetDataset = QuotesGetDataset("Stage", "@StageDescription", strStageDescription)
+    End Function
+
+    Function StageGetDatasetByStageID(ByVal lngStageID As Long) As DataSet
+        StageGetDatasetByStageID = QuotesGetDataset("StageByStageID", "@StageID", lngStageID)
+    End Function
+
+    Public Sub StageInsert(ByVal strStageDescription As String, ByVal blnStageIsActive As Boolean)
+        QuotesInsertUpdateDelete("INSERT", "Stage", "@StageDescription", strStageDescription, "@StageIsActive", blnStageIsActive)
+    End Sub
+
+    Public Sub StageUpdate(ByVal lngStageID As Long, ByVal strStageDescription As String, ByVal blnStageIsActive As Boolean)
+        QuotesInsertUpdateDelete("UPDATE", "Stage", "@StageID", lngStageID, "@StageDescription", strStageDescription, "@StageIsActive", blnStageIsActive)
+    End Sub
+#End Region
+
+#Region "Payment"
+    Function PaymentGetDataset(ByVal strPaymentDescription As String) As DataSet
+        PaymentGetDataset = QuotesGetDataset("Payment", "@PaymentDescription", strPaymentDescription)
+    End Function
+
+    Function PaymentGetDatasetByPaymentID(ByVal lngPaymentID As Long) As DataSet
+        PaymentGetDatasetByPaymentID = QuotesGetDataset("PaymentByPaymentID", "@PaymentID", lngPaymentID)
+    End Function
+
+    Public Sub PaymentInsert(ByVal strPaymentDescription As String, ByVal blnPaymentIsActive As Boolean)
+        QuotesInsertUpdateDelete("INSERT", "Payment", "@PaymentDescription", strPaymentDescription, "@PaymentIsActive", blnPaymentIsActive)
+    End Sub
+
+    Public Sub PaymentUpdate(ByVal lngPaymentID As Long, ByVal strPaymentDescription As String, ByVal blnPaymentIsActive As Boolean)
+        QuotesInsertUpdateDelete("UPDATE", "Payment", "@PaymentID", lngPaymentID, "@PaymentDescription", strPaymentDescription, "@PaymentIsActive", blnPaymentIsActive)
+    End Sub
+#End Region
+
+#Region "Referral"
+    Function ReferralGetDataset(ByVal strReferralDescription As String) As DataSet
+        ReferralGetDataset = QuotesGetDataset("Referral", "@ReferralDescription", strReferralDescription)
+    End Function
+
+    Function ReferralGetDatasetByReferralID(ByVal lngReferralID As Long) As DataSet
+        ReferralGetDatasetByReferralID = QuotesGetDataset("ReferralByReferralID", "@ReferralID", lngReferralID)
+    End Function
+
+    Public Sub ReferralInsert(ByVal strReferralDescription As String, ByVal blnReferralIsActive As Boolean)
+        QuotesInsertUpdateDelete("INSERT", "Referral", "@ReferralDescription", strReferralDescription, "@ReferralIsActive", blnReferralIsActive)
+    End Sub
+
+    Public Sub ReferralUpdate(ByVal lngReferralID As Long, ByVal strReferralDescription As String, ByVal blnReferralIsActive As Boolean)
+        QuotesInsertUpdateDelete("UPDATE", "Referral", "@ReferralID", lngReferralID, "@ReferralDescription", strReferralDescription, "@ReferralIsActive", blnReferralIsActive)
+    End Sub
+#End Region
+
+#Region "LeadTime"
+    Function LeadTimeGetDataset() As DataSet
+        LeadTimeGetDataset = QuotesGetDataset("LeadTime")
+    End Function
+
+    Function LeadTimeGetDatasetByLeadTimeID(ByVal lngLeadTimeID As Long) As DataSet
+        LeadTimeGetDatasetByLeadTimeID = QuotesGetDataset("LeadTimeByLeadTimeID", "@LeadTimeID", lngLeadTimeID)
+    End Function
+
+    Public Sub LeadTimeInsert(ByVal strLeadTimeDescription As String, ByVal blnLeadTimeIsActive As Boolean)
+        QuotesInsertUpdateDelete("INSERT", "LeadTime", "@LeadTimeDescription", strLeadTimeDescription, "@LeadTimeIsActive", blnLeadTimeIsActive)
+    End Sub
+
+    Public Sub LeadTimeUpdate(ByVal lngLeadTimeID As Long, ByVal strLeadTimeDescription As String, ByVal blnLeadTimeIsActive As Boolean)
+        QuotesInsertUpdateDelete("UPDATE", "LeadTime", "@LeadTimeID", lngLeadTimeID, "@LeadTimeDescription", strLeadTimeDescription, "@LeadTimeIsActive", blnLeadTimeIsActive)
+    End Sub
+
+    'The item's lead time, 0 when it has none
+    Function GetLeadTimeValue(ByVal lngItemID As Long) As Long
+        GetLeadTimeValue = QuotesGetID("LeadTimeValue", "@ItemID", lngItemID)
+    End Function
+
+    Function GetLeadTimeValueByQuoteItemID(ByVal lngQuoteItemID As Long) As Long
+        GetLeadTimeValueByQuoteItemID = QuotesGetID("LeadTimeValueByQuoteItemID", "@QuoteItemID", lngQuoteItemID)
+    End Function
+#End Region
+
+#Region "Warranty"
+    Function WarrantyGetDataset(ByVal strWarrantyDescription As String) As DataSet
+        WarrantyGetDataset = QuotesGetDataset("Warranty", "@WarrantyDescription", strWarrantyDescription)
+    End Function
+
+    Public Sub WarrantyInsert(ByVal strWarrantyDescription As String, ByVal blnWarrantyIsActive As Boolean)
+        QuotesInsertUpdateDelete("INSERT", "Warranty", "@WarrantyDescription", strWarrantyDescription, "@WarrantyIsActive", blnWarrantyIsActive)
+    End Sub
+#End Region
+
+#Region "Status"
+    Public Sub StatusInsert(ByVal strStatusName As String)
+        QuotesInsertUpdateDelete("INSERT", "Status", "@StatusName", strStatusName)
+    End Sub
+#End Region
+
+#Region "UserContact"
+    Function QuoteUserContactGetDatasetByUserID(ByVal lngUserID As Long) As DataSet
+        QuoteUserContactGetDatasetByUserID = QuotesGetDataset("QuoteUserContactByUserID", "@UserID", lngUserID)
+    End Function
+
+    Function GetEmployeeContact() As DataSet
+        GetEmployeeContact = QuotesGetDataset("EmployeeContact")
+    End Function
+#End Region
+
+#Region "Item"
+    Function ItemGetDataset(ByVal strItemCode As String, ByVal strItemDescription As String, ByVal strCompanyName As String) As DataSet
+        ItemGetDataset = QuotesGetDataset("Item", "@ItemCode", strItemCode, "@ItemDescription", strItemDescription, "@CompanyName", strCompanyName)
+    End Function
+
+    Function ItemGetDatasetByItemID(ByVal lngItemID As Long) As DataSet
+        ItemGetDatasetByItemID = QuotesGetDataset("ItemByItemID", "@ItemID", lngItemID)
+    End Function
+
+    Function ItemGetDatasetByItemCode(ByVal strItemCode As String) As DataSet
+        ItemGetDatasetByItemCode = QuotesGetDataset("ItemByItemCode", "@ItemCode", strItemCode)
+    End Function
+
+    Public Sub ItemInsert(ByVal strItemCode As String, ByVal decItemPrice As Decimal, ByVal strItemDescription As String, ByVal intLeadTimeID As Integer, ByVal strItemNote As String,
+                          ByVal intWarrantyID As Integer, ByVal intCompanyID As Integer, ByVal blnItemIsTaxable As Boolean, ByVal blnItemIsActive As Boolean)
+        QuotesInsertUpdateDelete("INSERT", "Item", "@ItemCode", strItemCode, "@ItemPrice", decItemPrice, "@ItemDescription", strItemDescription, "@LeadTimeID", intLeadTimeID,
+                                 "@ItemNote", strItemNote, "@WarrantyID", intWarrantyID, "@CompanyID", intCompanyID, "@ItemIsTaxable", blnItemIsTaxable, "@ItemIsActive", blnItemIsActive)
+    End Sub
+
+    Public Sub ItemUpdate(ByVal lngItemID As Long, ByVal strItemCode As String, ByVal decItemPrice As Decimal, ByVal strItemDescription As String, ByVal intLeadTimeID As Integer, ByVal strItemNote As String,
+                          ByVal intWarrantyID As Integer, ByVal intCompanyID As Integer, ByVal blnItemIsTaxable As Boolean, ByVal blnItemIsActive As Boolean)
+        QuotesInsertUpdateDelete("UPDATE", "Item", "@ItemID", lngItemID, "@ItemCode", strItemCode, "@ItemPrice", decItemPrice, "@ItemDescription", strItemDescription, "@LeadTimeID", intLeadTimeID,
+                                 "@ItemNote", strItemNote, "@WarrantyID", intWarrantyID, "@CompanyID", intCompanyID, "@ItemIsTaxable", blnItemIsTaxable, "@ItemIsActive", blnItemIsActive)
+    End Sub
+#End Region
+
+#Region "Quote"
+    'GST and freight come as the text boxes' values; empty text is 0
+    Public Sub QuoteInsert(ByVal strQuoteNo As String, ByVal strQuoteDescription As String, ByVal dtQuoteDateTime As Date, ByVal strQuoteMessage As String,
+                           ByVal blnQuoteColourLetterHead As Boolean, ByVal blnQuotePrintTermsConditions As Boolean, ByVal blnQuoteIsVerbal As Boolean,
+                           ByVal objQuoteGST As Object, ByVal objQuoteFreight As Object, ByVal intStageID As Integer, ByVal strQuoteProfIndemnity As String,
+                           ByVal strQuoteCurrencyVariation As String, ByVal intTradingNameID As Integer, ByVal intPaymentID As Integer, ByVal intReferralID As Integer,
+                           ByVal strQuoteLostTo As String, ByVal intCustomerCompanyID As Integer, ByVal intCustomerContactID As Integer,
+                           ByVal intEmployeeContactID As Integer, ByVal blnQuoteIsActive As Boolean)
+        QuotesInsertUpdateDelete("INSERT", "Quote", "@QuoteNo", strQuoteNo, "@QuoteDescription", strQuoteDescription, "@QuoteDateTime", dtQuoteDateTime,
+                                 "@QuoteMessage", strQuoteMessage, "@QuoteColourLetterHead", blnQuoteColourLetterHead, "@QuotePrintTermsConditions", blnQuotePrintTermsConditions,
+                                 "@QuoteIsVerbal", blnQuoteIsVerbal, "@QuoteGST", Val(objQuoteGST), "@QuoteFreight", Val(objQuoteFreight), "@StageID", intStageID,
+                                 "@QuoteProfIndemnity", strQuoteProfIndemnity, "@QuoteCurrencyVariation", strQuoteCurrencyVariation, "@TradingNameID", intTradingNameID,
+                                 "@PaymentID", intPaymentID, "@ReferralID", intReferralID, "@QuoteLostTo", strQuoteLostTo, "@CustomerCompanyID", intCustomerCompanyID,
+                                 "@CustomerContactID", intCustomerContactID, "@EmployeeContactID", intEmployeeContactID, "@QuoteIsActive", blnQuoteIsActive)
+    End Sub
+
+    Public Function QuoteUpdate(ByVal lngQuoteID As Long, ByVal strQuoteNo As String, ByVal dtQuoteDateTime As Date, ByVal intCustomerCompanyID As Integer,
+                                ByVal intCustomerContactID As Integer, ByVal intTradingNameID As Integer, ByVal intEmployeeContactID As Integer, ByVal strQuoteMessage As String,
+                                ByVal decQuoteFreight As Decimal, ByVal strQuoteProfIndemnity As String, ByVal strQuoteDescription As String,
+                                ByVal strQuoteCurrencyVariation As String, ByVal intPaymentID As Integer, ByVal intStageID As Integer, ByVal decQuoteGST As Decimal,
+                                ByVal intReferralID As Integer, ByVal strQuoteLostTo As String, ByVal blnQuoteIsVerbal As Boolean) As Boolean
+        QuoteUpdate = QuotesInsertUpdateDelete("UPDATE", "Quote", "@QuoteID", lngQuoteID, "@QuoteNo", strQuoteNo, "@QuoteDateTime", dtQuoteDateTime,
+                                               "@CustomerCompanyID", intCustomerCompanyID, "@CustomerContactID", intCustomerContactID, "@TradingNameID", intTradingNameID,
+                                               "@EmployeeContactID", intEmployeeContactID, "@QuoteMessage", strQuoteMessage, "@QuoteFreight", decQuoteFreight,
+                                               "@QuoteProfIndemnity", strQuoteProfIndemnity, "@QuoteDescription", strQuoteDescription,
+                                               "@QuoteCurrencyVariation", strQuoteCurrencyVariation, "@PaymentID", intPaymentID, "@StageID", intStageID,
+                                               "@QuoteGST", decQuoteGST, "@ReferralID", intReferralID, "@QuoteLostTo", strQuoteLostTo, "@QuoteIsVerbal", blnQuoteIsVerbal)
+    End Function
+
+    'A quote is kept and marked inactive
+    Public Sub QuoteDelete(ByVal lngQuoteID As Long, ByVal blnQuoteIsActive As Boolean)
+        QuotesInsertUpdateDelete("DELETE", "Quote", "@QuoteID", lngQuoteID, "@QuoteIsActive", blnQuoteIsActive)
+    End Sub
+
+    Function QuoteGetDatasetByQuoteID(ByVal lngQuoteID As Long) As DataSet
+        QuoteGetDatasetByQuoteID = QuotesGetDataset("QuoteByQuoteID", "@QuoteID", lngQuoteID)
+    End Function
+
+    Function QuoteActiveGetDataset(ByVal strQuoteNo As String, ByVal strCompanyName As String, ByVal strContactFirstName As String, ByVal strContactLastName As String,
+                                   ByVal strStageDescription As String, ByVal dtDateFrom As Date, ByVal dtDateTo As Date) As DataSet
+        QuoteActiveGetDataset = QuotesGetDataset("QuoteActive", "@QuoteNo", strQuoteNo, "@CompanyName", strCompanyName, "@ContactFirstName", strContactFirstName,
+                                                 "@ContactLastName", strContactLastName, "@StageDescription", strStageDescription, "@DateFrom", dtDateFrom, "@DateTo", dtDateTo)
+    End Function
+
+    Function QuoteGetDataset(ByVal strQuoteNo As String, ByVal strCompanyName As String, ByVal strContactFirstName As String, ByVal strContactLastName As String,
+                             ByVal strStageDescription As String, ByVal dtDateFrom As Date, ByVal dtDateTo As Date, ByVal strItemCode As String, ByVal strItemDescription As String) As DataSet
+        QuoteGetDataset = QuotesGetDataset("Quote", "@QuoteNo", strQuoteNo, "@CompanyName", strCompanyName, "@ContactFirstName", strContactFirstName,
+                                           "@ContactLastName", strContactLastName, "@StageDescription", strStageDescription, "@DateFrom", dtDateFrom, "@DateTo", dtDateTo,
+                                           "@ItemCode", strItemCode, "@ItemDescription", strItemDescription)
+    End Function
+
+    Function QuoteGetAllQuoteID(ByVal dtDateFrom As Date, ByVal dtDateTo As Date) As DataSet
+        QuoteGetAllQuoteID = QuotesGetDataset("QuoteAllQuoteID", "@DateFrom", dtDateFrom, "@DateTo", dtDateTo)
+    End Function
+
+    'Quotes whose items have no section yet, with their SubTotal
+    Function QuoteGetDatasetFromQuoteItem() As DataSet
+        QuoteGetDatasetFromQuoteItem = QuotesGetDataset("QuoteFromQuoteItem")
+    End Function
+#End Region
+
+#Region "QuoteSection"
+    Public Sub QuoteSectionInsert(ByVal strQuoteSectionCode As String, ByVal strQuoteSectionDesc As String, ByVal dblQuoteSectionSubTotal As Double)
+        QuotesInsertUpdateDelete("INSERT", "QuoteSection", "@QuoteSectionCode", strQuoteSectionCode, "@QuoteSectionDesc", strQuoteSectionDesc, "@QuoteSectionSubTotal", dblQuoteSectionSubTotal)
+    End Sub
+
+    Public Function QuoteSectionUpdate(ByVal lngQuoteSectionID As Long, ByVal strQuoteSectionDesc As String, ByVal decQuoteSectionSubTotal As Decimal) As Boolean
+        QuoteSectionUpdate = QuotesInsertUpdateDelete("UPDATE", "QuoteSection", "@QuoteSectionID", lngQuoteSectionID, "@QuoteSectionDesc", strQuoteSectionDesc, "@QuoteSectionSubTotal", decQuoteSectionSubTotal)
+    End Function
+
+    Public Function QuoteSectionDelete(ByVal lngQuoteSectionID As Long) As Boolean
+        QuoteSectionDelete = QuotesInsertUpdateDelete("DELETE", "QuoteSection", "@QuoteSectionID", lngQuoteSectionID)
+    End Function
+
+    'Sections of a quote's items: SectionID, SectionCode, SectionDesc, SectionSubTotal
+    Function QuoteSectionGetDatasetByQuoteID(ByVal lngQuoteID As Long) As DataSet
+        QuoteSectionGetDatasetByQuoteID = QuotesGetDataset("QuoteSectionByQuoteID", "@QuoteID", lngQuoteID)
+    End Function
+
+    Function QuoteSectionGetDatasetBySectionID(ByVal lngQuoteSectionID As Long) As DataSet
+        QuoteSectionGetDatasetBySectionID = QuotesGetDataset("QuoteSectionBySectionID", "@QuoteSectionID", lngQuoteSectionID)
+    End Function
+
+    Function QuoteSectionGetID(ByVal strQuoteSectionCode As String) As Long
+        QuoteSectionGetID = QuotesGetID("QuoteSectionID", "@QuoteSectionCode", strQuoteSectionCode)
+    End Function
+
+    'Sections without items
+    Function GetEmptyQuoteSection() As DataSet
+        GetEmptyQuoteSection = QuotesGetDataset("EmptyQuoteSection")
+    End Function
+#End Region
+
+#Region "QuoteItem"
+    Public Sub QuoteItemInsert(ByVal strQuoteItemDescription As String, ByVal decQuoteItemPrice As Decimal, ByVal intQuoteItemQty As Integer, ByVal lngItemID As Long,
+                               ByVal lngQuoteID As Long, ByVal lngQuoteSectionID As Long, ByVal lngLeadTimeID As Long)
+        QuotesInsertUpdateDelete("INSERT", "QuoteItem", "@QuoteItemDescription", strQuoteItemDescription, "@QuoteItemPrice", decQuoteItemPrice, "@QuoteItemQty", intQuoteItemQty,
+                                 "@ItemID", lngItemID, "@QuoteID", lngQuoteID, "@QuoteSectionID", lngQuoteSectionID, "@LeadTimeID", lngLeadTimeID)
+    End Sub
+
+    Public Sub QuoteItemUpdate(ByVal lngQuoteItemID As Long, ByVal strQuoteItemDescription As String, ByVal decQuoteItemPrice As Decimal, ByVal intQuoteItemQty As Integer, ByVal lngLeadTimeID As Long)
+        QuotesInsertUpdateDelete("UPDATE", "QuoteItem", "@QuoteItemID", lngQuoteItemID, "@QuoteItemDescription", strQuoteItemDescription, "@QuoteItemPrice", decQuoteItemPrice,
+                                 "@QuoteItemQty", intQuoteItemQty, "@LeadTimeID", lngLeadTimeID)
+    End Sub
+
+    Public Sub QuoteItemDelete(ByVal lngQuoteItemID As Long)
+        QuotesInsertUpdateDelete("DELETE", "QuoteItem", "@QuoteItemID", lngQuoteItemID)
+    End Sub
+
+    Function QuoteItemGetByQuoteIDDataset(ByVal lngQuoteID As Long) As DataSet
+        QuoteItemGetByQuoteIDDataset = QuotesGetDataset("QuoteItemByQuoteID", "@QuoteID", lngQuoteID)
+    End Function
+
+    Function QuoteItemGetByQuoteItemIDDataset(ByVal lngQuoteItemID As Long) As DataSet
+        QuoteItemGetByQuoteItemIDDataset = QuotesGetDataset("QuoteItemByQuoteItemID", "@QuoteItemID", lngQuoteItemID)
+    End Function
+
+    Function QuoteItemGetDatasetBySectionID(ByVal lngQuoteSectionID As Long) As DataSet
+        QuoteItemGetDatasetBySectionID = QuotesGetDataset("QuoteItemBySectionID", "@QuoteSectionID", lngQuoteSectionID)
+    End Function
+
+    'Quote items without a lead time, with their catalogue item's LeadTimeID
+    Function QuoteItemGetDatasetForUpdateLeadID() As DataSet
+        QuoteItemGetDatasetForUpdateLeadID = QuotesGetDataset("QuoteItemForUpdateLeadID")
+    End Function
+
+    Public Sub QuoteItemUpdateQuoteSectionID(ByVal lngQuoteItemID As Long, ByVal lngQuoteSectionID As Long)
+        QuotesInsertUpdateDelete("UPDATE", "QuoteItemQuoteSectionID", "@QuoteItemID", lngQuoteItemID, "@QuoteSectionID", lngQuoteSectionID)
+    End Sub
+
+    Public Sub QuoteItemLeadTimeIDUpdate(ByVal lngQuoteItemID As Long, ByVal lngLeadTimeID As Long)
+        QuotesInsertUpdateDelete("UPDATE", "QuoteItemLeadTimeID", "@QuoteItemID", lngQuoteItemID, "@LeadTimeID", lngLeadTimeID)
+    End Sub
+#End Region
+
+#Region "QuoteFollowup"
+    Public Sub QuoteFollowupInsert(ByVal strQuoteFollowupDate As String, ByVal strQuoteFollowupTime As String, ByVal strQuoteFollowupNote As String,
+                                   ByVal strQuoteFollowupPerson As String, ByVal lngQuoteID As Long)
+        QuotesInsertUpdateDelete("INSERT", "QuoteFollowup", "@QuoteFollowupDate", strQuoteFollowupDate, "@QuoteFollowupTime", strQuoteFollowupTime,
+                                 "@QuoteFollowupNote", strQuoteFollowupNote, "@QuoteFollowupPerson", strQuoteFollowupPerson, "@QuoteID", lngQuoteID)
+    End Sub
+
+    Public Sub QuoteFollowupUpdate(ByVal lngQuoteFollowupID As Long, ByVal strQuoteFollowupNote As String)
+        QuotesInsertUpdateDelete("UPDATE", "QuoteFollowup", "@QuoteFollowupID", lngQuoteFollowupID, "@QuoteFollowupNote", strQuoteFollowupNote)
+    End Sub
+
+    Public Sub QuoteFollowupDelete(ByVal lngQuoteFollowupID As Long)
+        QuotesInsertUpdateDelete("DELETE", "QuoteFollowup", "@QuoteFollowupID", lngQuoteFollowupID)
+    End Sub
+
+    Function QuoteFollowupGetDataset(ByVal lngQuoteFollowupID As Long) As DataSet
+        QuoteFollowupGetDataset = QuotesGetDataset("QuoteFollowup", "@QuoteFollowupID", lngQuoteFollowupID)
+    End Function
+
+    Function QuoteFollowupGetDatasetByQuoteID(ByVal lngQuoteID As Long) As DataSet
+        QuoteFollowupGetDatasetByQuoteID = QuotesGetDataset("QuoteFollowupByQuoteID", "@QuoteID", lngQuoteID)
+    End Function
+#End Region
+
 End Module
