@@ -1,0 +1,112 @@
+Option Explicit On
+
+Imports System.Windows.Forms
+Imports ValtatiaQuote
+
+''' <summary>
+''' What a quote needs around it: an own company with a trading name and an employee contact that
+''' the logged-in user is linked to, a customer with a contact, two catalogue items, a lead time,
+''' the first stage and a GST rate of 10.
+''' </summary>
+Friend Class QuoteWorld
+    Friend Shared ReadOnly Property Instance As New QuoteWorld
+    Friend ReadOnly T As String = Tag()
+    Friend ReadOnly UserName As String = "User " & T
+    Friend CustomerID, CustomerContactID, EmployeeContactID As Integer
+
+    Private Sub New()
+        If clsDatabaseFunctions.StageGetDataset("Current").Tables(0).Rows.Count = 0 Then clsDatabaseFunctions.StageInsert("Current", True)
+        If clsDatabaseFunctions.ConfigurationGetDataset("GST", "", "").Tables(0).Rows.Count = 0 Then clsDatabaseFunctions.ConfigurationInsert("GST", "10")
+        clsDatabaseFunctions.LeadTimeInsert("L " & T, True)
+        Dim intOwn = NewCompany("Own " & T, "Employee")
+        clsDatabaseFunctions.TradingNamesInsert("Trading " & T, "Q" & T, intOwn)
+        EmployeeContactID = NewContact(intOwn, "Eve" & T)
+        CustomerID = NewCompany("Cust " & T, "Customer")
+        CustomerContactID = NewContact(CustomerID, "Carl" & T)
+        clsDatabaseFunctions.ItemInsert(T & "A", 100D, "Pump " & T, 0, "", 0, 0, True, True)
+        clsDatabaseFunctions.ItemInsert(T & "B", 50D, "Valve " & T, 0, "", 0, 0, True, True)
+        clsDatabaseFunctions.UsersInsert(UserName, "x", 1, True)
+        ' No form of the program links a login to its employee contact.
+        Sql("INSERT INTO UserContact (UserID, ContactID) SELECT UserID, " & EmployeeContactID & " FROM Users WHERE Username = '" & UserName & "'")
+    End Sub
+
+    Private Shared Function NewContact(intCompany As Integer, strFirstName As String) As Integer
+        clsDatabaseFunctions.ContactInsert(intCompany, 0, strFirstName, "Last", "", "Sales", "1", "", "", "2", LCase(strFirstName) & "@example.com", "", 0)
+        Return clsDatabaseFunctions.ContactGetDatasetByCompanyID(intCompany).Tables(0).Rows(0).Item("ContactID")
+    End Function
+
+    Friend Shared Sub Sql(strText As String)
+        Using conn As New SqlClient.SqlConnection(ApplicationVariables.gStringConnection)
+            conn.Open()
+            Using cmd As New SqlClient.SqlCommand(strText, conn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+End Class
+
+''' <summary>The quote jobs through frmQuoteView, frmQuoteAddEdit and their dialogs.</summary>
+Public Class QuoteJobTests
+
+    Private ReadOnly W As QuoteWorld = QuoteWorld.Instance
+
+    Public Sub New()
+        gUsername = W.UserName
+    End Sub
+
+    Private Shared Function Rows(f As frmQuoteView) As List(Of DataRow)
+        Return CType(f.dg.DataSource, DataSet).Tables(0).Rows.Cast(Of DataRow)().ToList()
+    End Function
+
+    ''' <summary>Inserts the catalogue item strCode with the quantity into the current section.</summary>
+    Private Shared Sub InsertItem(d As frmQuoteAddEdit, strCode As String, strQty As String)
+        WhenShown(Of frmItemSelect)(Sub(s)
+                                        s.txtItemCode.Text = strCode
+                                        s.btnSearch.PerformClick()
+                                        Click(s.uebItems, "Item", "Select")
+                                    End Sub)
+        WhenShown(Of frmQuoteItemEdit)(Sub(q)
+                                           q.txtQuoteItemQty.Text = strQty
+                                           q.btnSave.PerformClick()
+                                       End Sub)
+        Click(d.uebQuote, "Items", "Insert")
+    End Sub
+
+    ''' <summary>A new quote for the customer with two sections of catalogue items, saved and found in the list.</summary>
+    <Fact>
+    Public Sub NewQuoteWithTwoSectionsIsListedWithTheFormsTotal()
+        Dim strTotal As String = "", strGST As String = "", strQuoteNo As String = ""
+        Using f As New frmQuoteView(New Form)
+            f.Show()
+            WhenShown(Of frmQuoteAddEdit)(
+                Sub(d)
+                    d.cmbCustomer.Value = W.CustomerID
+                    d.cmbCustomerFirstName.Value = W.CustomerContactID
+                    d.txtQuoteDescription.Text = "Pumps " & W.T
+                    d.txtSectionDesc.Text = "Option 1"
+                    InsertItem(d, W.T & "A", "2")
+                    d.btnAddSection.PerformClick()
+                    d.txtSectionDesc.Text = "Option 2"
+                    InsertItem(d, W.T & "B", "3")
+                    Click(d.uebQuote, "Quote", "Save")
+                    Assert.Equal("Quote has been updated", d.lblQuoteMsg.Text)
+                    strTotal = d.txtEstimatedValue.Text
+                    strGST = d.txtGST.Text
+                    strQuoteNo = d.txtQuoteNo.Text
+                    d.Close()
+                End Sub)
+            Click(f.uebQuote, "Quote", "New")
+            Assert.Equal("350.00", strTotal)
+            Assert.Equal("35", strGST)
+            f.txtQuoteNo.Text = strQuoteNo
+            f.btnSearch.PerformClick()
+            Dim r = Rows(f).Single()
+            Assert.Equal(350D, CDec(r("QuoteTotalValue")))
+            Assert.Equal("Cust " & W.T, r("qQuoteCustomerCompanyCompanyName"))
+        End Using
+        Dim ds = clsDatabaseFunctions.QuoteSectionGetDatasetByQuoteID(gQuoteID)
+        Assert.Equal({"Option 1", "Option 2"}, ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(s) CStr(s("SectionDesc"))))
+        Assert.Equal({200D, 150D}, ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(s) CDec(s("SectionSubTotal"))))
+    End Sub
+
+End Class
