@@ -12,7 +12,7 @@ Friend Class QuoteWorld
     Friend Shared ReadOnly Property Instance As New QuoteWorld
     Friend ReadOnly T As String = Tag()
     Friend ReadOnly UserName As String = "User " & T
-    Friend CustomerID, CustomerContactID, EmployeeContactID As Integer
+    Friend CustomerID, CustomerContactID, EmployeeContactID, TradingNameID, ItemA As Integer
 
     Private Sub New()
         If clsDatabaseFunctions.StageGetDataset("Current").Tables(0).Rows.Count = 0 Then clsDatabaseFunctions.StageInsert("Current", True)
@@ -20,11 +20,13 @@ Friend Class QuoteWorld
         clsDatabaseFunctions.LeadTimeInsert("L " & T, True)
         Dim intOwn = NewCompany("Own " & T, "Employee")
         clsDatabaseFunctions.TradingNamesInsert("Trading " & T, "Q" & T, intOwn)
+        TradingNameID = clsDatabaseFunctions.TradingNamesGetDataset(intOwn).Tables(0).Rows(0).Item(0)
         EmployeeContactID = NewContact(intOwn, "Eve" & T)
         CustomerID = NewCompany("Cust " & T, "Customer")
         CustomerContactID = NewContact(CustomerID, "Carl" & T)
         clsDatabaseFunctions.ItemInsert(T & "A", 100D, "Pump " & T, 0, "", 0, 0, True, True)
         clsDatabaseFunctions.ItemInsert(T & "B", 50D, "Valve " & T, 0, "", 0, 0, True, True)
+        ItemA = clsDatabaseFunctions.ItemGetDatasetByItemCode(T & "A").Tables(0).Rows(0).Item(0)
         clsDatabaseFunctions.UsersInsert(UserName, "x", 1, True)
         ' No form of the program links a login to its employee contact.
         Sql("INSERT INTO UserContact (UserID, ContactID) SELECT UserID, " & EmployeeContactID & " FROM Users WHERE Username = '" & UserName & "'")
@@ -33,6 +35,18 @@ Friend Class QuoteWorld
     Private Shared Function NewContact(intCompany As Integer, strFirstName As String) As Integer
         clsDatabaseFunctions.ContactInsert(intCompany, 0, strFirstName, "Last", "", "Sales", "1", "", "", "2", LCase(strFirstName) & "@example.com", "", 0)
         Return clsDatabaseFunctions.ContactGetDatasetByCompanyID(intCompany).Tables(0).Rows(0).Item("ContactID")
+    End Function
+
+    ''' <summary>A quote of the customer with two pumps (200) in section "Option 1"; returns its QuoteNo.</summary>
+    Friend Function NewQuote(strDescription As String, dtDate As Date, Optional intStage As Integer = 1, Optional intEmployee As Integer = 0) As String
+        Dim strNo = "N" & Tag()
+        clsDatabaseFunctions.QuoteInsert(strNo, strDescription, dtDate, "Message", True, True, False, "", "20", intStage, "", "", TradingNameID, 1, 1, "",
+                                         CustomerID, CustomerContactID, If(intEmployee = 0, EmployeeContactID, intEmployee), True)
+        Dim ds As New qvwGetQuoteIDDataSet
+        Call New qvwGetQuoteIDDataAdapter().Fill(ds, strNo, True)
+        clsDatabaseFunctions.QuoteSectionInsert(strNo, "Option 1", 200)
+        clsDatabaseFunctions.QuoteItemInsert("Pump", 100D, 2, ItemA, ds.Tables(0).Rows(0).Item(0), clsDatabaseFunctions.QuoteSectionGetID(strNo), 0)
+        Return strNo
     End Function
 
     Friend Shared Sub Sql(strText As String)
@@ -56,6 +70,12 @@ Public Class QuoteJobTests
 
     Private Shared Function Rows(f As frmQuoteView) As List(Of DataRow)
         Return CType(f.dg.DataSource, DataSet).Tables(0).Rows.Cast(Of DataRow)().ToList()
+    End Function
+
+    Private Shared Function Search(f As frmQuoteView, strQuoteNo As String) As List(Of DataRow)
+        f.txtQuoteNo.Text = strQuoteNo
+        f.btnSearch.PerformClick()
+        Return Rows(f)
     End Function
 
     ''' <summary>Inserts the catalogue item strCode with the quantity into the current section.</summary>
@@ -107,6 +127,120 @@ Public Class QuoteJobTests
         Dim ds = clsDatabaseFunctions.QuoteSectionGetDatasetByQuoteID(gQuoteID)
         Assert.Equal({"Option 1", "Option 2"}, ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(s) CStr(s("SectionDesc"))))
         Assert.Equal({200D, 150D}, ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(s) CDec(s("SectionSubTotal"))))
+    End Sub
+
+    <Fact>
+    Public Sub QuoteListFiltersByNumberCustomerContactStageDatesAndItem()
+        Dim strStage = "S " & W.T & Tag()
+        clsDatabaseFunctions.StageInsert(strStage, True)
+        Dim strOld = W.NewQuote("Old", Today.AddDays(-10), clsDatabaseFunctions.StageGetDataset(strStage).Tables(0).Rows(0).Item(0))
+        Dim strNew = W.NewQuote("New", Today)
+        Using f As New frmQuoteView(New Form)
+            f.Show()
+            Dim listed = Function() Rows(f).Select(Function(r) CStr(r("QuoteNo"))).ToList()
+            Assert.Equal({strOld}, Search(f, strOld).Select(Function(r) CStr(r("QuoteNo"))))
+            f.txtQuoteNo.Text = ""
+            f.txtCustomer.Text = "Cust " & W.T
+            f.txtFirstName.Text = "Carl" & W.T
+            f.btnSearch.PerformClick()
+            Assert.Subset(listed().ToHashSet(), {strOld, strNew}.ToHashSet())
+            f.cmbStage.Text = strStage
+            f.btnSearch.PerformClick()
+            Assert.Equal({strOld}, listed())
+            f.cmbStage.Text = ""
+            f.cmbFrom.Value = Today.AddDays(-5)
+            f.btnSearch.PerformClick()
+            Assert.Contains(strNew, listed())
+            Assert.DoesNotContain(strOld, listed())
+            f.cmbFrom.Value = Today.AddDays(-20)
+            f.txtItemCode.Text = W.T & "A"
+            f.btnSearch.PerformClick()
+            Assert.Subset(listed().ToHashSet(), {strOld, strNew}.ToHashSet())
+            f.txtItemCode.Text = W.T & "B"
+            f.btnSearch.PerformClick()
+            Assert.DoesNotContain(strNew, listed())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EditedQuoteIsListedWithItsNewDescription()
+        Dim strNo = W.NewQuote("Before", Today)
+        Using f As New frmQuoteView(New Form)
+            f.Show()
+            Search(f, strNo)
+            WhenShown(Of frmQuoteAddEdit)(Sub(d)
+                                              Assert.Equal(strNo, d.txtQuoteNo.Text)
+                                              Assert.Equal(W.CustomerContactID, CInt(d.cmbCustomerFirstName.Value))
+                                              Assert.Equal("Option 1", d.txtSectionDesc.Text)
+                                              d.txtQuoteDescription.Text = "After"
+                                              Click(d.uebQuote, "Quote", "Save")
+                                              Assert.Equal("Quote has been updated", d.lblQuoteMsg.Text)
+                                              d.Close()
+                                          End Sub)
+            Click(f.uebQuote, "Quote", "Edit")
+            Assert.Equal("After", Search(f, strNo).Single()("QuoteDescription"))
+        End Using
+    End Sub
+
+    ''' <summary>A copy is a new quote of the same customer; only a copy with items has the items.</summary>
+    <Fact>
+    Public Sub CopiedQuoteHasItemsOnlyWhenCopiedWithItems()
+        Dim strNo = W.NewQuote("Source", Today)
+        Using f As New frmQuoteView(New Form)
+            f.Show()
+            For Each strCopy In {"Copy", "Copy with Items"}
+                Dim strNewNo As String = ""
+                Search(f, strNo)
+                WhenShown(Of frmQuoteAddEdit)(Sub(d)
+                                                  Click(d.uebQuote, "Quote", "Save")
+                                                  strNewNo = d.txtQuoteNo.Text
+                                                  d.Close()
+                                              End Sub)
+                Click(f.uebQuote, "Quote", strCopy)
+                Dim r = Search(f, strNewNo).Single()
+                Assert.NotEqual(strNo, strNewNo)
+                Assert.Equal("Source", r("QuoteDescription"))
+                Assert.Equal(If(strCopy = "Copy", 0D, 200D), CDec(r("QuoteTotalValue")))
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeletedQuoteLeavesTheList()
+        Dim strNo = W.NewQuote("Doomed", Today)
+        Using f As New frmQuoteView(New Form)
+            f.Show()
+            Search(f, strNo)
+            AnswerMessage(New List(Of String))
+            Click(f.uebQuote, "Quote", "Delete")
+            Assert.Empty(Search(f, strNo))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PhoneFollowupIsLoggedEditedAndDeleted()
+        Dim strNo = W.NewQuote("Calls", Today)
+        Using f As New frmQuoteView(New Form)
+            f.Show()
+            Search(f, strNo)
+            WhenShown(Of frmQuoteAddEdit)(
+                Sub(d)
+                    Dim notes = Function() CType(d.dgFollowup.DataSource, DataSet).Tables(0).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("QuoteFollowupNote"))).ToList()
+                    Click(d.uebQuote, "Followup", "Phone")
+                    Assert.Equal({"Phone Followup was sent"}, notes())
+                    WhenShown(Of frmQuoteFollowupEdit)(Sub(e)
+                                                           e.txtQuoteFollowupNote.Text = "Called back"
+                                                           e.btnSave.PerformClick()
+                                                       End Sub)
+                    Click(d.uebQuote, "Followup", "Edit")
+                    Assert.Equal({"Called back"}, notes())
+                    AnswerMessage(New List(Of String))
+                    Click(d.uebQuote, "Followup", "Delete")
+                    Assert.Empty(notes())
+                    d.Close()
+                End Sub)
+            Click(f.uebQuote, "Quote", "Edit")
+        End Using
     End Sub
 
 End Class
