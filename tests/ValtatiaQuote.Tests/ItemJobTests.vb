@@ -17,7 +17,12 @@ Friend Module JobDriver
                                  Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso (match Is Nothing OrElse match(x)))
                                  If f Is Nothing Then Return
                                  tmr.Dispose()
-                                 action(f)
+                                 Try
+                                     action(f)
+                                 Catch
+                                     f.Close()
+                                     Throw
+                                 End Try
                              End Sub
         tmr.Start()
     End Sub

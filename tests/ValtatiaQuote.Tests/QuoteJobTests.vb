@@ -243,4 +243,173 @@ Public Class QuoteJobTests
         End Using
     End Sub
 
+    Private Shared Sub SetConfiguration(strName As String, strValue As String)
+        If clsDatabaseFunctions.ConfigurationGetDataset(strName, "", "").Tables(0).Rows.Count = 0 Then
+            clsDatabaseFunctions.ConfigurationInsert(strName, strValue)
+        Else
+            clsDatabaseFunctions.ConfigurationUpdate(strName, strValue)
+        End If
+    End Sub
+
+    Private Shared Function ReportFolder() As String
+        Dim strFolder = Path.Combine(Path.GetTempPath(), "quotes " & Tag())
+        SetConfiguration("Report PDF Path", strFolder)
+        Return strFolder
+    End Function
+
+    ''' <summary>The drafts saved while action runs.</summary>
+    Private Shared Function Drafts(action As Action) As String()
+        Dim strFolder = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Drafts")
+        Directory.CreateDirectory(strFolder)
+        Dim before = Directory.GetFiles(strFolder)
+        action()
+        Return Directory.GetFiles(strFolder).Except(before).Select(Function(x) File.ReadAllText(x)).ToArray()
+    End Function
+
+    Private Shared Function Followups(strQuoteNo As String) As IEnumerable(Of String)
+        Dim ds As New qvwGetQuoteIDDataSet
+        Call New qvwGetQuoteIDDataAdapter().Fill(ds, strQuoteNo, True)
+        Return clsDatabaseFunctions.QuoteFollowupGetDatasetByQuoteID(ds.Tables(0).Rows(0).Item(0)).Tables(0).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("QuoteFollowupNote")))
+    End Function
+
+    <Fact>
+    Public Sub PreviewedQuoteIsExportedToTheReportPath()
+        Dim strNo = W.NewQuote("Preview", Today)
+        Dim strFolder = ReportFolder()
+        Using f As New frmQuoteView(New Form)
+            f.Show()
+            Search(f, strNo)
+            WhenShown(Of frmCrystalReportViewer)(Sub(v) v.Close())
+            Click(f.uebQuote, "Quote", "Preview")
+        End Using
+        Assert.True(File.Exists(Path.Combine(strFolder, "Quote No " & strNo & " - Cust " & W.T & " - Preview.pdf")))
+    End Sub
+
+    <Fact>
+    Public Sub EmailedQuoteIsADraftToTheContactWithThePdf()
+        Dim strNo = W.NewQuote("Mail", Today)
+        ReportFolder()
+        Dim strSignature = Path.GetTempFileName()
+        File.WriteAllText(strSignature, "<p>!MessageBody!</p><p>!EmployeeName!</p>")
+        SetConfiguration("Email Signature", strSignature)
+        Dim strName = "Quote No " & strNo & " - Cust " & W.T & " - Mail"
+        Using f As New frmQuoteView(New Form)
+            f.Show()
+            Search(f, strNo)
+            Dim eml = Drafts(Sub() Click(f.uebQuote, "Quote", "Email Quote")).Single()
+            Assert.Contains("To: carl" & W.T & "@example.com", eml)
+            Assert.Contains("Subject: " & strName, eml)
+            Assert.Contains("filename=""" & strName & ".pdf""", eml)
+        End Using
+        Assert.Equal({"Quote Email was sent"}, Followups(strNo))
+    End Sub
+
+    <Fact>
+    Public Sub EmailedFollowupIsADraftAndLogged()
+        Dim strNo = W.NewQuote("Chase", Today)
+        Using f As New frmQuoteView(New Form)
+            f.Show()
+            Search(f, strNo)
+            WhenShown(Of frmQuoteAddEdit)(Sub(d)
+                                              Dim eml = Drafts(Sub() Click(d.uebQuote, "Followup", "Email")).Single()
+                                              Assert.Contains("Subject: Followup on Quote No. " & strNo & " - Cust " & W.T & " - Chase", eml)
+                                              d.Close()
+                                          End Sub)
+            Click(f.uebQuote, "Quote", "Edit")
+        End Using
+        Assert.Equal({"Email Followup was sent"}, Followups(strNo))
+    End Sub
+
+    ''' <summary>From the quote form: with nothing chosen the button adds, with a choice it edits.</summary>
+    <Fact>
+    Public Sub StagePaymentAndReferralAreAddedAndEditedFromTheQuoteForm()
+        Dim t = Tag()
+        Using f As New frmQuoteView(New Form)
+            f.Show()
+            WhenShown(Of frmQuoteAddEdit)(
+                Sub(d)
+                    For Each c In {New With {.Combo = d.cmbStage, .Button = d.btnStage},
+                                   New With {.Combo = d.cmbPayment, .Button = d.btnPayment},
+                                   New With {.Combo = d.cmbReferral, .Button = d.btnReferral}}
+                        For Each strName In {"Add " & t, "Edit " & t}
+                            c.Combo.Text = If(strName.StartsWith("Add"), "", "Add " & t)
+                            WhenShown(Of Form)(Sub(a)
+                                                   Dim txt = a.Controls.Find(a.Name.Replace("frm", "txt").Replace("AddEdit", "Description"), True).Single()
+                                                   Assert.Equal(c.Combo.Text, txt.Text)
+                                                   txt.Text = strName
+                                                   CType(a.Controls.Find("btnSaveExit", True).Single(), Button).PerformClick()
+                                               End Sub, Function(a) a IsNot d AndAlso a.Name.EndsWith("AddEdit"))
+                            c.Button.PerformClick()
+                        Next
+                        c.Combo.Text = "Edit " & t
+                        Assert.NotNull(c.Combo.Value)
+                    Next
+                    d.Close()
+                End Sub)
+            Click(f.uebQuote, "Quote", "New")
+        End Using
+        Assert.Empty(clsDatabaseFunctions.StageGetDataset("Add " & t).Tables(0).Rows)
+    End Sub
+
+    <Fact>
+    Public Sub SameStatusTwiceIsRefused()
+        Dim strStatus = "Status " & Tag()
+        Dim texts As New List(Of String)
+        For i = 1 To 2
+            Using f As New frmStatusEdit
+                f.Show()
+                f.txtStatus.Text = strStatus
+                If i = 2 Then AnswerMessage(texts)
+                f.btnSaveExit.PerformClick()
+                Assert.Equal(i = 2, f.Visible)
+            End Using
+        Next
+        Assert.Equal({"Status already exists"}, texts)
+    End Sub
+
+    <Fact>
+    Public Sub ReorganizeGivesQuotesWithoutSectionsOneOption1Section()
+        Dim strNo = W.NewQuote("Old style", Today)
+        Dim ds As New qvwGetQuoteIDDataSet
+        Call New qvwGetQuoteIDDataAdapter().Fill(ds, strNo, True)
+        Dim intQuote As Integer = ds.Tables(0).Rows(0).Item(0)
+        For Each r As DataRow In clsDatabaseFunctions.QuoteItemGetByQuoteIDDataset(intQuote).Tables(0).Rows
+            clsDatabaseFunctions.QuoteItemUpdateQuoteSectionID(r("QuoteItemID"), 0)
+        Next
+        clsDatabaseFunctions.QuoteItemInsert("Valve", 50D, 1, 0, intQuote, 0, 0)
+        Using f As New frmReorganizeData
+            f.Show()
+            f.lstbarAction.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Run").PerformClick()
+            Assert.Equal("Reorganization Complete 100%", f.lblHeader.Text)
+        End Using
+        Dim sections = clsDatabaseFunctions.QuoteSectionGetDatasetByQuoteID(intQuote).Tables(0)
+        Assert.Equal("Option 1", sections.Rows.Cast(Of DataRow).Single()("SectionDesc"))
+        Assert.Equal(250D, CDec(sections.Rows(0)("SectionSubTotal")))
+    End Sub
+
+    <Fact>
+    Public Sub UnsavedQuotesGetTheCodesMessages()
+        Dim strNo = W.NewQuote("Copy me", Today)
+        Dim texts As New List(Of String)
+        Using f As New frmQuoteView(New Form)
+            f.Show()
+            WhenShown(Of frmQuoteAddEdit)(Sub(d)
+                                              AnswerMessage(texts)
+                                              Click(d.uebQuote, "Quote", "Save")
+                                              d.Close()
+                                          End Sub)
+            Click(f.uebQuote, "Quote", "New")
+            Search(f, strNo)
+            WhenShown(Of frmQuoteAddEdit)(Sub(d)
+                                              For Each strItem In {"Preview", "Email"}
+                                                  AnswerMessage(texts)
+                                                  Click(d.uebQuote, "Quote", strItem)
+                                              Next
+                                              d.Close()
+                                          End Sub)
+            Click(f.uebQuote, "Quote", "Copy")
+        End Using
+        Assert.Equal({"Please enter Customer Name.", "Please Save Quote first !", "Please Save Quote first !"}, texts)
+    End Sub
+
 End Class
