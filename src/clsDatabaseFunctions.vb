@@ -192,7 +192,7 @@ Module clsDatabaseFunctions
         End Try
     End Sub
 
-    Function ConfigurationGetDataset(ByVal strName As String, ByVal strSortColumn As String, ByVal strSortOrder As String) As DataSet
+    Function ConfigurationGetDataset(ByVal strName As String, ByVal strValue As String, ByVal strPC As String) As DataSet
         Dim dsConfigurationList As New DataSet
         Dim sdaConfigurationList As SqlClient.SqlDataAdapter
 
@@ -207,6 +207,8 @@ Module clsDatabaseFunctions
             sdaConfigurationList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
 
             sdaConfigurationList.SelectCommand.Parameters.Add("@Name", SqlDbType.VarChar).Value = strName
+            sdaConfigurationList.SelectCommand.Parameters.Add("@Value", SqlDbType.VarChar).Value = strValue
+            sdaConfigurationList.SelectCommand.Parameters.Add("@PC", SqlDbType.VarChar).Value = strPC
 
             sdaConfigurationList.Fill(dsConfigurationList)
 

@@ -1,4 +1,5 @@
--- Procedures of the set-up lookups. "" is no filter; a ...ByID procedure given 0 returns every row.
+-- Procedures of the set-up lookups. "" is no filter; names match as SQL Server compares them (case aside);
+-- a ...ByID procedure given 0 returns every row.
 
 -- Company types
 CREATE OR REPLACE FUNCTION sprocSELECTCompanyType(companytypename varchar, companytypeshow boolean)
@@ -6,7 +7,7 @@ RETURNS TABLE("CompanyTypeID" integer, "CompanyTypeName" varchar) LANGUAGE plpgs
 #variable_conflict use_variable
 BEGIN
     RETURN QUERY SELECT t.CompanyTypeID, t.CompanyTypeName FROM CompanyType t
-    WHERE (companytypename = '' OR t.CompanyTypeName = companytypename) AND t.CompanyTypeShow = companytypeshow
+    WHERE (companytypename = '' OR lower(t.CompanyTypeName) = lower(companytypename)) AND t.CompanyTypeShow = companytypeshow
     ORDER BY t.CompanyTypeName;
 END $$;
 
@@ -38,7 +39,7 @@ RETURNS TABLE("SalutationID" integer, "SalutationName" varchar) LANGUAGE plpgsql
 #variable_conflict use_variable
 BEGIN
     RETURN QUERY SELECT s.SalutationID, s.SalutationName FROM Salutation s
-    WHERE salutationname = '' OR s.SalutationName = salutationname ORDER BY s.SalutationID;
+    WHERE salutationname = '' OR lower(s.SalutationName) = lower(salutationname) ORDER BY s.SalutationID;
 END $$;
 
 CREATE OR REPLACE FUNCTION sprocSELECTSalutationByID(salutationid integer)
@@ -114,7 +115,7 @@ RETURNS TABLE("PrivilegeID" integer, "PrivilegeLevel" integer, "PrivilegeDescrip
 #variable_conflict use_variable
 BEGIN
     RETURN QUERY SELECT p.PrivilegeID, p.PrivilegeLevel, p.PrivilegeDescription FROM Privilege p
-    WHERE p.PrivilegeLevel = privilegelevel AND p.PrivilegeDescription = privilegedescription;
+    WHERE p.PrivilegeLevel = privilegelevel AND lower(p.PrivilegeDescription) = lower(privilegedescription);
 END $$;
 
 CREATE OR REPLACE FUNCTION sprocSELECTPrivilegeByID(privilegeid integer)
@@ -140,8 +141,8 @@ BEGIN
     RETURN QUERY SELECT u.UserID, u.Username, coalesce(p.PrivilegeLevel, 0), coalesce(p.PrivilegeDescription, ''),
         u.UserPassword, u.UserIsActive
     FROM Users u LEFT JOIN Privilege p ON p.PrivilegeID = u.PrivilegeID
-    WHERE (username = '' OR u.Username = username)
-      AND (privilegedescription = '' OR p.PrivilegeDescription = privilegedescription)
+    WHERE (username = '' OR lower(u.Username) = lower(username))
+      AND (privilegedescription = '' OR lower(p.PrivilegeDescription) = lower(privilegedescription))
       AND u.UserIsActive = isactive
     ORDER BY u.Username;
 END $$;
@@ -250,4 +251,17 @@ RETURNS void LANGUAGE plpgsql AS $$
 #variable_conflict use_variable
 BEGIN
     DELETE FROM Defaults d WHERE d.DefaultID = defaultid;
+END $$;
+
+-- Configuration list (replaces 20_core_procs.sql's one-filter form): frmConfigurationView filters by
+-- key, value and PC, the other callers by a key alone; each filter matches the start of its column,
+-- the very key first.
+DROP FUNCTION IF EXISTS sprocSELECTConfiguration(varchar);
+CREATE OR REPLACE FUNCTION sprocSELECTConfiguration(name varchar, value varchar, pc varchar)
+RETURNS TABLE("ConfigurationName" varchar, "ConfigurationValue" text, "ConfigurationPC" varchar) LANGUAGE plpgsql AS $$
+#variable_conflict use_variable
+BEGIN
+    RETURN QUERY SELECT c.ConfigurationName, c.ConfigurationValue, c.ConfigurationPC FROM Configuration c
+    WHERE c.ConfigurationName ILIKE name || '%' AND c.ConfigurationValue ILIKE value || '%' AND c.ConfigurationPC ILIKE pc || '%'
+    ORDER BY lower(c.ConfigurationName) <> lower(name), c.ConfigurationName;
 END $$;
