@@ -90,7 +90,7 @@ Public Class frmAttachmentEdit
             PopulateAttachmentType()
 
             'Populate Controls 
-            PopulateForm(gAttachmentForiegnID)
+            PopulateForm(gAttachmentID)
 
 
         Catch ex As Exception
