@@ -22,13 +22,17 @@ Public Class GridTests
 
     <Fact>
     Public Sub GridBindsFirstTableAndNavigatorMovesActiveRow()
-        Using f As New ValtatiaQuote.frmCompanyView
+        Using parent As New Form, f As New ValtatiaQuote.frmCompanyView(parent)
+            f.Show()
             Dim ds = Stages()
+            ' frmCompanyView's own layout sets columns 0 to 8, as CompanyGetDataset returns them.
+            For i As Integer = 2 To 8
+                ds.Tables(0).Columns.Add("Column" & i)
+            Next
             Dim initialised As New List(Of Object)
             AddHandler f.dg.InitializeLayout, Sub() f.dg.DisplayLayout.Bands(0).Columns("stageid").Hidden = True
             AddHandler f.dg.InitializeRow, Sub(s, e) initialised.Add(e.Row.Cells(0).Value)
             f.dg.DataSource = ds
-            f.Show()
 
             Assert.Same(ds, f.dg.DataSource)
             Assert.Equal(New Object() {1, 5, 7}, initialised.ToArray)
