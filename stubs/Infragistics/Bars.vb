@@ -122,7 +122,13 @@ Namespace Infragistics.Win.UltraWinExplorerBar
             End Set
         End Property
 
+        Public Sub New()
+            SetStyle(ControlStyles.Selectable, True)
+        End Sub
+
         Friend Sub Redraw()
+            ' The bar keeps the focus of a button it removes, so that no other control's Enter runs.
+            If ContainsFocus Then Focus()
             Controls.Clear()
             Dim top = 0
             For Each g In Groups
