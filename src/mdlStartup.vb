@@ -75,16 +75,16 @@ Module mdlStartUp
         Dim objDataSet As DataSet
 
         'Stages
-        objDataSet = StateGetDataset("Current")
+        objDataSet = StageGetDataset("Current")
         If objDataSet.Tables(0).Rows.Count < 1 Then StageInsert("Current", True)
 
-        objDataSet = StateGetDataset("Pending")
+        objDataSet = StageGetDataset("Pending")
         If objDataSet.Tables(0).Rows.Count < 1 Then StageInsert("Pending", True)
 
-        objDataSet = StateGetDataset("Lost")
+        objDataSet = StageGetDataset("Lost")
         If objDataSet.Tables(0).Rows.Count < 1 Then StageInsert("Lost", True)
 
-        objDataSet = StateGetDataset("Won")
+        objDataSet = StageGetDataset("Won")
         If objDataSet.Tables(0).Rows.Count < 1 Then StageInsert("Won", True)
 
 
@@ -220,5 +220,55 @@ Module mdlStartUp
 
     End Sub
 
+
+    ''' <summary>
+    ''' Shows the database dialog when the database can't be reached and carries out its choice: OK
+    ''' creates the database gStrDatabaseName at the chosen data and log files and loads the schema of
+    ''' the Database folder into it, Yes opens the server settings, No ends the program. On first run
+    ''' the dialog opens as a window rather than in the tray.
+    ''' </summary>
+    Public Sub CheckFirstTimeRun(ByVal blnViewOnly As Boolean)
+
+        Dim blnFirstTimeRun As Boolean = gStrFirstTimeRun <> "0"
+        Dim frm As New frmDatabaseConnectionLost("System can not connect to Database !", blnFirstTimeRun, blnViewOnly Or blnFirstTimeRun)
+
+        Select Case frm.ShowDialog()
+            Case DialogResult.OK
+                CreateDatabase()
+                Application.Run(New frmRestartScreen)
+            Case DialogResult.Yes
+                Application.Run(New frmQuoteDatabaseSetup)
+            Case Else
+                Application.Exit()
+        End Select
+
+    End Sub
+
+    Private Sub CreateDatabase()
+
+        Dim csb As New SqlClient.SqlConnectionStringBuilder(gStringConnection)
+        Dim cmd As SqlClient.SqlCommand
+
+        ' Neither a database name nor a file name can be a parameter here: the name is quoted as an
+        ' identifier and the files as string literals.
+        csb.InitialCatalog = "master"
+        Using sqlMaster As New SqlClient.SqlConnection(csb.ConnectionString)
+            sqlMaster.Open()
+            cmd = New SqlClient.SqlCommand(String.Format("CREATE DATABASE [{0}] ON (NAME = [{0}], FILENAME = N'{1}') LOG ON (NAME = [{0}_log], FILENAME = N'{2}')", gStrDatabaseName.Replace("]", "]]"), gStrDBFilePath.Replace("'", "''"), gStrDBLogPath.Replace("'", "''")), sqlMaster)
+            cmd.ExecuteNonQuery()
+        End Using
+
+        ' The schema files run in name order, each as one batch: tables first, then procedures.
+        csb.InitialCatalog = gStrDatabaseName
+        Using sqlNew As New SqlClient.SqlConnection(csb.ConnectionString)
+            sqlNew.Open()
+            For Each strFile As String In IO.Directory.GetFiles(IO.Path.Combine(Application.StartupPath, "Database"), "*.sql").OrderBy(Function(f) f)
+                cmd = New SqlClient.SqlCommand(IO.File.ReadAllText(strFile), sqlNew)
+                cmd.CommandTimeout = giTIMEOUT
+                cmd.ExecuteNonQuery()
+            Next
+        End Using
+
+    End Sub
 
 End Module
