@@ -220,6 +220,551 @@ Module clsDatabaseFunctions
 
 #End Region
 
+#Region "CompanyType"
+    Public Sub CompanyTypeUpdate(ByVal intCompanyTypeID As Integer, ByVal strName As String, ByVal blnShow As Boolean)
+        Try
+            CompanyTypeInsertUpdateDelete("UPDATE", intCompanyTypeID, strName, blnShow)
+        Catch myException As Exception
+            LogError("CompanyTypeUpdate:" + myException.Message)
+        End Try
+
+    End Sub
+
+    Public Sub CompanyTypeInsert(ByVal strName As String, ByVal blnShow As Boolean)
+        Try
+            CompanyTypeInsertUpdateDelete("INSERT", 0, strName, blnShow)
+        Catch myException As Exception
+            LogError("CompanyTypeInsert:" + myException.Message)
+        End Try
+
+    End Sub
+
+    Public Sub CompanyTypeInsertUpdateDelete(ByVal strOperation As String, ByVal intCompanyTypeID As Integer, ByVal strName As String, ByVal blnShow As Boolean)
+        Dim cmdCompanyType As SqlClient.SqlCommand
+
+        Try
+
+            cmdCompanyType = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdCompanyType.Connection = sqlConn
+            cmdCompanyType.CommandTimeout = giTIMEOUT
+            cmdCompanyType.CommandType = Data.CommandType.StoredProcedure
+
+            cmdCompanyType.CommandText = "sproc" + strOperation + "CompanyType"
+
+            ' A new row gets its ID from the database.
+            If strOperation <> "INSERT" Then cmdCompanyType.Parameters.Add("@CompanyTypeID", SqlDbType.Int).Value = intCompanyTypeID
+            cmdCompanyType.Parameters.Add("@CompanyTypeName", SqlDbType.VarChar).Value = strName
+            cmdCompanyType.Parameters.Add("@CompanyTypeShow", SqlDbType.Bit).Value = blnShow
+
+            cmdCompanyType.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("CompanyTypeInsertUpdateDelete:" + myException.Message)
+        Finally
+            cmdCompanyType.Dispose()
+        End Try
+    End Sub
+
+    Function CompanyTypeGetDataset(ByVal strName As String, ByVal blnShow As Boolean) As DataSet
+        Dim dsCompanyTypeList As New DataSet
+        Dim sdaCompanyTypeList As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaCompanyTypeList = New SqlClient.SqlDataAdapter("sprocSELECTCompanyType", clsDatabaseFunctions.sqlConn)
+            sdaCompanyTypeList.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaCompanyTypeList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            sdaCompanyTypeList.SelectCommand.Parameters.Add("@CompanyTypeName", SqlDbType.VarChar).Value = strName
+            sdaCompanyTypeList.SelectCommand.Parameters.Add("@CompanyTypeShow", SqlDbType.Bit).Value = blnShow
+
+            sdaCompanyTypeList.Fill(dsCompanyTypeList)
+
+        Catch myException As Exception
+            LogError("CompanyTypeGetDataset:" + myException.Message)
+        End Try
+
+        CompanyTypeGetDataset = dsCompanyTypeList
+
+    End Function
+
+#End Region
+
+#Region "Salutation"
+    Public Sub SalutationUpdate(ByVal intSalutationID As Integer, ByVal strName As String)
+        Try
+            SalutationInsertUpdateDelete("UPDATE", intSalutationID, strName)
+        Catch myException As Exception
+            LogError("SalutationUpdate:" + myException.Message)
+        End Try
+
+    End Sub
+
+    Public Sub SalutationInsert(ByVal strName As String)
+        Try
+            SalutationInsertUpdateDelete("INSERT", 0, strName)
+        Catch myException As Exception
+            LogError("SalutationInsert:" + myException.Message)
+        End Try
+
+    End Sub
+
+    Public Sub SalutationInsertUpdateDelete(ByVal strOperation As String, ByVal intSalutationID As Integer, ByVal strName As String)
+        Dim cmdSalutation As SqlClient.SqlCommand
+
+        Try
+
+            cmdSalutation = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdSalutation.Connection = sqlConn
+            cmdSalutation.CommandTimeout = giTIMEOUT
+            cmdSalutation.CommandType = Data.CommandType.StoredProcedure
+
+            cmdSalutation.CommandText = "sproc" + strOperation + "Salutation"
+
+            ' A new row gets its ID from the database.
+            If strOperation <> "INSERT" Then cmdSalutation.Parameters.Add("@SalutationID", SqlDbType.Int).Value = intSalutationID
+            cmdSalutation.Parameters.Add("@SalutationName", SqlDbType.VarChar).Value = strName
+
+            cmdSalutation.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("SalutationInsertUpdateDelete:" + myException.Message)
+        Finally
+            cmdSalutation.Dispose()
+        End Try
+    End Sub
+
+    Function SalutationGetDataset(ByVal strName As String) As DataSet
+        Dim dsSalutationList As New DataSet
+        Dim sdaSalutationList As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaSalutationList = New SqlClient.SqlDataAdapter("sprocSELECTSalutation", clsDatabaseFunctions.sqlConn)
+            sdaSalutationList.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaSalutationList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            sdaSalutationList.SelectCommand.Parameters.Add("@SalutationName", SqlDbType.VarChar).Value = strName
+
+            sdaSalutationList.Fill(dsSalutationList)
+
+        Catch myException As Exception
+            LogError("SalutationGetDataset:" + myException.Message)
+        End Try
+
+        SalutationGetDataset = dsSalutationList
+
+    End Function
+
+#End Region
+
+#Region "Department"
+    Public Sub DepartmentUpdate(ByVal intDepartmentID As Integer, ByVal strCode As String, ByVal strName As String)
+        Try
+            DepartmentInsertUpdateDelete("UPDATE", intDepartmentID, strCode, strName)
+        Catch myException As Exception
+            LogError("DepartmentUpdate:" + myException.Message)
+        End Try
+
+    End Sub
+
+    Public Sub DepartmentInsert(ByVal strCode As String, ByVal strName As String)
+        Try
+            DepartmentInsertUpdateDelete("INSERT", 0, strCode, strName)
+        Catch myException As Exception
+            LogError("DepartmentInsert:" + myException.Message)
+        End Try
+
+    End Sub
+
+    Public Sub DepartmentInsertUpdateDelete(ByVal strOperation As String, ByVal intDepartmentID As Integer, ByVal strCode As String, ByVal strName As String)
+        Dim cmdDepartment As SqlClient.SqlCommand
+
+        Try
+
+            cmdDepartment = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdDepartment.Connection = sqlConn
+            cmdDepartment.CommandTimeout = giTIMEOUT
+            cmdDepartment.CommandType = Data.CommandType.StoredProcedure
+
+            cmdDepartment.CommandText = "sproc" + strOperation + "Department"
+
+            ' A new row gets its ID from the database.
+            If strOperation <> "INSERT" Then cmdDepartment.Parameters.Add("@DepartmentID", SqlDbType.Int).Value = intDepartmentID
+            cmdDepartment.Parameters.Add("@DepartmentCode", SqlDbType.VarChar).Value = strCode
+            cmdDepartment.Parameters.Add("@DepartmentName", SqlDbType.VarChar).Value = strName
+
+            cmdDepartment.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("DepartmentInsertUpdateDelete:" + myException.Message)
+        Finally
+            cmdDepartment.Dispose()
+        End Try
+    End Sub
+
+    Function DepartmentGetDataset(ByVal strCode As String, ByVal strName As String) As DataSet
+        Dim dsDepartmentList As New DataSet
+        Dim sdaDepartmentList As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaDepartmentList = New SqlClient.SqlDataAdapter("sprocSELECTDepartment", clsDatabaseFunctions.sqlConn)
+            sdaDepartmentList.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaDepartmentList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            sdaDepartmentList.SelectCommand.Parameters.Add("@DepartmentCode", SqlDbType.VarChar).Value = strCode
+            sdaDepartmentList.SelectCommand.Parameters.Add("@DepartmentName", SqlDbType.VarChar).Value = strName
+
+            sdaDepartmentList.Fill(dsDepartmentList)
+
+        Catch myException As Exception
+            LogError("DepartmentGetDataset:" + myException.Message)
+        End Try
+
+        DepartmentGetDataset = dsDepartmentList
+
+    End Function
+
+#End Region
+
+#Region "Privilege"
+    Public Sub PrivilegeInsert(ByVal intLevel As Integer, ByVal strDescription As String)
+        Try
+            PrivilegeInsertUpdateDelete("INSERT", intLevel, strDescription)
+        Catch myException As Exception
+            LogError("PrivilegeInsert:" + myException.Message)
+        End Try
+
+    End Sub
+
+    Public Sub PrivilegeInsertUpdateDelete(ByVal strOperation As String, ByVal intLevel As Integer, ByVal strDescription As String)
+        Dim cmdPrivilege As SqlClient.SqlCommand
+
+        Try
+
+            cmdPrivilege = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdPrivilege.Connection = sqlConn
+            cmdPrivilege.CommandTimeout = giTIMEOUT
+            cmdPrivilege.CommandType = Data.CommandType.StoredProcedure
+
+            cmdPrivilege.CommandText = "sproc" + strOperation + "Privilege"
+
+            cmdPrivilege.Parameters.Add("@PrivilegeLevel", SqlDbType.Int).Value = intLevel
+            cmdPrivilege.Parameters.Add("@PrivilegeDescription", SqlDbType.VarChar).Value = strDescription
+
+            cmdPrivilege.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("PrivilegeInsertUpdateDelete:" + myException.Message)
+        Finally
+            cmdPrivilege.Dispose()
+        End Try
+    End Sub
+
+    Function PrivilegeGetDatasetByLevelByDesc(ByVal intLevel As Integer, ByVal strDescription As String) As DataSet
+        Dim dsPrivilegeList As New DataSet
+        Dim sdaPrivilegeList As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaPrivilegeList = New SqlClient.SqlDataAdapter("sprocSELECTPrivilegeByLevelByDesc", clsDatabaseFunctions.sqlConn)
+            sdaPrivilegeList.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaPrivilegeList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            sdaPrivilegeList.SelectCommand.Parameters.Add("@PrivilegeLevel", SqlDbType.Int).Value = intLevel
+            sdaPrivilegeList.SelectCommand.Parameters.Add("@PrivilegeDescription", SqlDbType.VarChar).Value = strDescription
+
+            sdaPrivilegeList.Fill(dsPrivilegeList)
+
+        Catch myException As Exception
+            LogError("PrivilegeGetDatasetByLevelByDesc:" + myException.Message)
+        End Try
+
+        PrivilegeGetDatasetByLevelByDesc = dsPrivilegeList
+
+    End Function
+
+#End Region
+
+#Region "Users"
+    Public Sub UsersUpdate(ByVal intUserID As Integer, ByVal strUsername As String, ByVal strPassword As String, ByVal intPrivilegeID As Integer, ByVal blnIsActive As Boolean)
+        Try
+            UsersInsertUpdateDelete("UPDATE", intUserID, strUsername, strPassword, intPrivilegeID, blnIsActive)
+        Catch myException As Exception
+            LogError("UsersUpdate:" + myException.Message)
+        End Try
+
+    End Sub
+
+    Public Sub UsersInsert(ByVal strUsername As String, ByVal strPassword As String, ByVal intPrivilegeID As Integer, ByVal blnIsActive As Boolean)
+        Try
+            UsersInsertUpdateDelete("INSERT", 0, strUsername, strPassword, intPrivilegeID, blnIsActive)
+        Catch myException As Exception
+            LogError("UsersInsert:" + myException.Message)
+        End Try
+
+    End Sub
+
+    Public Sub UsersInsertUpdateDelete(ByVal strOperation As String, ByVal intUserID As Integer, ByVal strUsername As String, ByVal strPassword As String, ByVal intPrivilegeID As Integer, ByVal blnIsActive As Boolean)
+        Dim cmdUsers As SqlClient.SqlCommand
+
+        Try
+
+            cmdUsers = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdUsers.Connection = sqlConn
+            cmdUsers.CommandTimeout = giTIMEOUT
+            cmdUsers.CommandType = Data.CommandType.StoredProcedure
+
+            cmdUsers.CommandText = "sproc" + strOperation + "Users"
+
+            ' A new row gets its ID from the database.
+            If strOperation <> "INSERT" Then cmdUsers.Parameters.Add("@UserID", SqlDbType.Int).Value = intUserID
+            cmdUsers.Parameters.Add("@Username", SqlDbType.VarChar).Value = strUsername
+            cmdUsers.Parameters.Add("@UserPassword", SqlDbType.VarChar).Value = strPassword
+            cmdUsers.Parameters.Add("@PrivilegeID", SqlDbType.Int).Value = intPrivilegeID
+            cmdUsers.Parameters.Add("@UserIsActive", SqlDbType.Bit).Value = blnIsActive
+
+            cmdUsers.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("UsersInsertUpdateDelete:" + myException.Message)
+        Finally
+            cmdUsers.Dispose()
+        End Try
+    End Sub
+
+    Function UsersGetDataset(ByVal strUsername As String, ByVal strPrivilege As String, ByVal blnIsActive As Boolean) As DataSet
+        Dim dsUsersList As New DataSet
+        Dim sdaUsersList As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaUsersList = New SqlClient.SqlDataAdapter("sprocSELECTUsers", clsDatabaseFunctions.sqlConn)
+            sdaUsersList.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaUsersList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            sdaUsersList.SelectCommand.Parameters.Add("@Username", SqlDbType.VarChar).Value = strUsername
+            sdaUsersList.SelectCommand.Parameters.Add("@PrivilegeDescription", SqlDbType.VarChar).Value = strPrivilege
+            sdaUsersList.SelectCommand.Parameters.Add("@IsActive", SqlDbType.Bit).Value = blnIsActive
+
+            sdaUsersList.Fill(dsUsersList)
+
+        Catch myException As Exception
+            LogError("UsersGetDataset:" + myException.Message)
+        End Try
+
+        UsersGetDataset = dsUsersList
+
+    End Function
+
+#End Region
+
+#Region "AttachmentType"
+    Public Sub AttachmentTypeUpdate(ByVal intAttachmentTypeID As Integer, ByVal strDescription As String)
+        Try
+            AttachmentTypeInsertUpdateDelete("UPDATE", intAttachmentTypeID, strDescription)
+        Catch myException As Exception
+            LogError("AttachmentTypeUpdate:" + myException.Message)
+        End Try
+
+    End Sub
+
+    Public Sub AttachmentTypeInsert(ByVal strDescription As String)
+        Try
+            AttachmentTypeInsertUpdateDelete("INSERT", 0, strDescription)
+        Catch myException As Exception
+            LogError("AttachmentTypeInsert:" + myException.Message)
+        End Try
+
+    End Sub
+
+    Public Sub AttachmentTypeInsertUpdateDelete(ByVal strOperation As String, ByVal intAttachmentTypeID As Integer, ByVal strDescription As String)
+        Dim cmdAttachmentType As SqlClient.SqlCommand
+
+        Try
+
+            cmdAttachmentType = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdAttachmentType.Connection = sqlConn
+            cmdAttachmentType.CommandTimeout = giTIMEOUT
+            cmdAttachmentType.CommandType = Data.CommandType.StoredProcedure
+
+            cmdAttachmentType.CommandText = "sproc" + strOperation + "AttachmentType"
+
+            ' A new row gets its ID from the database.
+            If strOperation <> "INSERT" Then cmdAttachmentType.Parameters.Add("@AttachmentTypeID", SqlDbType.Int).Value = intAttachmentTypeID
+            cmdAttachmentType.Parameters.Add("@AttachmentTypeDescription", SqlDbType.VarChar).Value = strDescription
+
+            cmdAttachmentType.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("AttachmentTypeInsertUpdateDelete:" + myException.Message)
+        Finally
+            cmdAttachmentType.Dispose()
+        End Try
+    End Sub
+
+    Function AttachmentTypeGetDataset(ByVal strDescription As String) As DataSet
+        Dim dsAttachmentTypeList As New DataSet
+        Dim sdaAttachmentTypeList As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaAttachmentTypeList = New SqlClient.SqlDataAdapter("sprocSELECTAttachmentType", clsDatabaseFunctions.sqlConn)
+            sdaAttachmentTypeList.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaAttachmentTypeList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            sdaAttachmentTypeList.SelectCommand.Parameters.Add("@AttachmentTypeDescription", SqlDbType.VarChar).Value = strDescription
+
+            sdaAttachmentTypeList.Fill(dsAttachmentTypeList)
+
+        Catch myException As Exception
+            LogError("AttachmentTypeGetDataset:" + myException.Message)
+        End Try
+
+        AttachmentTypeGetDataset = dsAttachmentTypeList
+
+    End Function
+
+#End Region
+
+#Region "Default"
+    Public Sub DefaultUpdate(ByVal intDefaultID As Integer, ByVal strName As String, ByVal strValue As String)
+        Try
+            DefaultInsertUpdateDelete("UPDATE", intDefaultID, strName, strValue)
+        Catch myException As Exception
+            LogError("DefaultUpdate:" + myException.Message)
+        End Try
+
+    End Sub
+
+    Public Sub DefaultInsert(ByVal strName As String, ByVal strValue As String)
+        Try
+            DefaultInsertUpdateDelete("INSERT", 0, strName, strValue)
+        Catch myException As Exception
+            LogError("DefaultInsert:" + myException.Message)
+        End Try
+
+    End Sub
+
+    Public Sub DefaultInsertUpdateDelete(ByVal strOperation As String, ByVal intDefaultID As Integer, ByVal strName As String, ByVal strValue As String)
+        Dim cmdDefault As SqlClient.SqlCommand
+
+        Try
+
+            cmdDefault = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdDefault.Connection = sqlConn
+            cmdDefault.CommandTimeout = giTIMEOUT
+            cmdDefault.CommandType = Data.CommandType.StoredProcedure
+
+            cmdDefault.CommandText = "sproc" + strOperation + "Default"
+
+            ' A new row gets its ID from the database.
+            If strOperation <> "INSERT" Then cmdDefault.Parameters.Add("@DefaultID", SqlDbType.Int).Value = intDefaultID
+            cmdDefault.Parameters.Add("@DefaultName", SqlDbType.VarChar).Value = strName
+            cmdDefault.Parameters.Add("@DefaultValue", SqlDbType.VarChar).Value = strValue
+
+            cmdDefault.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("DefaultInsertUpdateDelete:" + myException.Message)
+        Finally
+            cmdDefault.Dispose()
+        End Try
+    End Sub
+
+    Function DefaultGetDataset() As DataSet
+        Dim dsDefaultList As New DataSet
+        Dim sdaDefaultList As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaDefaultList = New SqlClient.SqlDataAdapter("sprocSELECTDefault", clsDatabaseFunctions.sqlConn)
+            sdaDefaultList.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaDefaultList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            sdaDefaultList.Fill(dsDefaultList)
+
+        Catch myException As Exception
+            LogError("DefaultGetDataset:" + myException.Message)
+        End Try
+
+        DefaultGetDataset = dsDefaultList
+
+    End Function
+
+#End Region
+
 #Region "Country"
     Public Sub CountryDelete(ByVal strCode As String, ByVal strCountry As String)
         Try
@@ -492,18 +1037,18 @@ Module clsDatabaseFunctions
 
     End Sub
 
-    Public Sub CompanyUpdate(ByVal strCode As String, ByVal strCompany As String)
+    Public Sub CompanyUpdate(ByVal intCompanyID As Integer, ByVal strCode As String, ByVal strCompany As String, ByVal strABN As String, ByVal blnIsActive As Boolean, ByVal strNote As String, ByVal intCompanyTypeID As Integer, ByVal strWebsite As String)
         Try
-            CompanyInsertUpdateDelete("UPDATE", strCode, strCompany)
+            CompanyInsertUpdateDelete("UPDATE", intCompanyID, strCode, strCompany, strABN, blnIsActive, strNote, intCompanyTypeID, strWebsite)
         Catch myException As Exception
             LogError("CompanyUpdate:" + myException.Message)
         End Try
 
     End Sub
 
-    Public Sub CompanyInsert(ByVal strCode As String, ByVal strCompany As String)
+    Public Sub CompanyInsert(ByVal strCode As String, ByVal strCompany As String, ByVal strABN As String, ByVal blnIsActive As Boolean, ByVal strNote As String, ByVal intCompanyTypeID As Integer, ByVal strWebsite As String)
         Try
-            CompanyInsertUpdateDelete("INSERT", strCode, strCompany)
+            CompanyInsertUpdateDelete("INSERT", 0, strCode, strCompany, strABN, blnIsActive, strNote, intCompanyTypeID, strWebsite)
         Catch myException As Exception
             LogError("CompanyInsert:" + myException.Message)
         End Try
@@ -540,7 +1085,44 @@ Module clsDatabaseFunctions
         End Try
     End Sub
 
-    Function CompanyGetDataset(ByVal strCode As String, ByVal strCompany As String) As DataSet
+    Public Sub CompanyInsertUpdateDelete(ByVal strOperation As String, ByVal intCompanyID As Integer, ByVal strCode As String, ByVal strCompany As String, ByVal strABN As String, ByVal blnIsActive As Boolean, ByVal strNote As String, ByVal intCompanyTypeID As Integer, ByVal strWebsite As String)
+        Dim cmdCompany As SqlClient.SqlCommand
+
+        Try
+
+            cmdCompany = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdCompany.Connection = sqlConn
+            cmdCompany.CommandTimeout = giTIMEOUT
+            cmdCompany.CommandType = Data.CommandType.StoredProcedure
+
+            cmdCompany.CommandText = "sproc" + strOperation + "Company"
+
+            'A company being inserted has no ID yet
+            If strOperation = "UPDATE" Then cmdCompany.Parameters.Add("@CompanyID", SqlDbType.Int).Value = intCompanyID
+            cmdCompany.Parameters.Add("@Code", SqlDbType.VarChar).Value = strCode
+            cmdCompany.Parameters.Add("@Company", SqlDbType.VarChar).Value = strCompany
+            cmdCompany.Parameters.Add("@ABN", SqlDbType.VarChar).Value = strABN
+            cmdCompany.Parameters.Add("@IsActive", SqlDbType.Bit).Value = blnIsActive
+            cmdCompany.Parameters.Add("@Note", SqlDbType.VarChar).Value = strNote
+            cmdCompany.Parameters.Add("@CompanyTypeID", SqlDbType.Int).Value = intCompanyTypeID
+            cmdCompany.Parameters.Add("@Website", SqlDbType.VarChar).Value = strWebsite
+
+            cmdCompany.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("CompanyInsertUpdateDelete:" + myException.Message)
+        Finally
+            cmdCompany.Dispose()
+        End Try
+    End Sub
+
+    Function CompanyGetDataset(ByVal strCode As String, ByVal strCompany As String, ByVal strCompanyTypeName As String, ByVal blnIsActive As Boolean, ByVal blnCompanyTypeShow As Boolean) As DataSet
         Dim dsCompanyList As New DataSet
         Dim sdaCompanyList As SqlClient.SqlDataAdapter
 
@@ -556,6 +1138,9 @@ Module clsDatabaseFunctions
 
             sdaCompanyList.SelectCommand.Parameters.Add("@Code", SqlDbType.VarChar).Value = strCode
             sdaCompanyList.SelectCommand.Parameters.Add("@Company", SqlDbType.VarChar).Value = strCompany
+            sdaCompanyList.SelectCommand.Parameters.Add("@CompanyTypeName", SqlDbType.VarChar).Value = strCompanyTypeName
+            sdaCompanyList.SelectCommand.Parameters.Add("@IsActive", SqlDbType.Bit).Value = blnIsActive
+            sdaCompanyList.SelectCommand.Parameters.Add("@CompanyTypeShow", SqlDbType.Bit).Value = blnCompanyTypeShow
 
             sdaCompanyList.Fill(dsCompanyList)
 
@@ -566,6 +1151,823 @@ Module clsDatabaseFunctions
         CompanyGetDataset = dsCompanyList
 
     End Function
+
+#End Region
+
+#Region "Contact"
+    Public Sub ContactUpdate(ByVal intContactID As Integer, ByVal intCompanyID As Integer, ByVal intSalutationID As Integer, ByVal strFirstName As String, ByVal strLastName As String, ByVal strCode As String, ByVal strPosition As String, ByVal strPhone1 As String, ByVal strPhone2 As String, ByVal strMobile As String, ByVal strFax As String, ByVal strEmail As String, ByVal strNote As String, ByVal intDepartmentID As Integer)
+        Try
+            ContactInsertUpdate("UPDATE", intContactID, intCompanyID, intSalutationID, strFirstName, strLastName, strCode, strPosition, strPhone1, strPhone2, strMobile, strFax, strEmail, strNote, intDepartmentID)
+        Catch myException As Exception
+            LogError("ContactUpdate:" + myException.Message)
+        End Try
+
+    End Sub
+
+    Public Sub ContactInsert(ByVal intCompanyID As Integer, ByVal intSalutationID As Integer, ByVal strFirstName As String, ByVal strLastName As String, ByVal strCode As String, ByVal strPosition As String, ByVal strPhone1 As String, ByVal strPhone2 As String, ByVal strMobile As String, ByVal strFax As String, ByVal strEmail As String, ByVal strNote As String, ByVal intDepartmentID As Integer)
+        Try
+            ContactInsertUpdate("INSERT", 0, intCompanyID, intSalutationID, strFirstName, strLastName, strCode, strPosition, strPhone1, strPhone2, strMobile, strFax, strEmail, strNote, intDepartmentID)
+        Catch myException As Exception
+            LogError("ContactInsert:" + myException.Message)
+        End Try
+
+    End Sub
+
+    Public Sub ContactInsertUpdate(ByVal strOperation As String, ByVal intContactID As Integer, ByVal intCompanyID As Integer, ByVal intSalutationID As Integer, ByVal strFirstName As String, ByVal strLastName As String, ByVal strCode As String, ByVal strPosition As String, ByVal strPhone1 As String, ByVal strPhone2 As String, ByVal strMobile As String, ByVal strFax As String, ByVal strEmail As String, ByVal strNote As String, ByVal intDepartmentID As Integer)
+        Dim cmdContact As SqlClient.SqlCommand
+
+        Try
+
+            cmdContact = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdContact.Connection = sqlConn
+            cmdContact.CommandTimeout = giTIMEOUT
+            cmdContact.CommandType = Data.CommandType.StoredProcedure
+
+            cmdContact.CommandText = "sproc" + strOperation + "Contact"
+
+            'A contact being inserted has no ID yet
+            If strOperation = "UPDATE" Then cmdContact.Parameters.Add("@ContactID", SqlDbType.Int).Value = intContactID
+            cmdContact.Parameters.Add("@CompanyID", SqlDbType.Int).Value = intCompanyID
+            cmdContact.Parameters.Add("@SalutationID", SqlDbType.Int).Value = intSalutationID
+            cmdContact.Parameters.Add("@ContactFirstName", SqlDbType.VarChar).Value = strFirstName
+            cmdContact.Parameters.Add("@ContactLastName", SqlDbType.VarChar).Value = strLastName
+            cmdContact.Parameters.Add("@ContactCode", SqlDbType.VarChar).Value = strCode
+            cmdContact.Parameters.Add("@ContactPosition", SqlDbType.VarChar).Value = strPosition
+            cmdContact.Parameters.Add("@ContactPhone1", SqlDbType.VarChar).Value = strPhone1
+            cmdContact.Parameters.Add("@ContactPhone2", SqlDbType.VarChar).Value = strPhone2
+            cmdContact.Parameters.Add("@ContactMobile", SqlDbType.VarChar).Value = strMobile
+            cmdContact.Parameters.Add("@ContactFax", SqlDbType.VarChar).Value = strFax
+            cmdContact.Parameters.Add("@ContactEmail", SqlDbType.VarChar).Value = strEmail
+            cmdContact.Parameters.Add("@ContactNote", SqlDbType.VarChar).Value = strNote
+            cmdContact.Parameters.Add("@DepartmentID", SqlDbType.Int).Value = intDepartmentID
+
+            cmdContact.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("ContactInsertUpdate:" + myException.Message)
+        Finally
+            cmdContact.Dispose()
+        End Try
+    End Sub
+
+    Function ContactGetDatasetByCompanyID(ByVal intCompanyID As Integer) As DataSet
+        Dim dsContactList As New DataSet
+        Dim sdaContactList As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaContactList = New SqlClient.SqlDataAdapter("sprocSELECTContactByCompanyID", clsDatabaseFunctions.sqlConn)
+            sdaContactList.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaContactList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            sdaContactList.SelectCommand.Parameters.Add("@CompanyID", SqlDbType.Int).Value = intCompanyID
+
+            sdaContactList.Fill(dsContactList)
+
+        Catch myException As Exception
+            LogError("ContactGetDatasetByCompanyID:" + myException.Message)
+        End Try
+
+        ContactGetDatasetByCompanyID = dsContactList
+
+    End Function
+
+    Function ContactGetDatasetByContactID(ByVal intContactID As Integer) As DataSet
+        Dim dsContactList As New DataSet
+        Dim sdaContactList As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaContactList = New SqlClient.SqlDataAdapter("sprocSELECTContactByContactID", clsDatabaseFunctions.sqlConn)
+            sdaContactList.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaContactList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            sdaContactList.SelectCommand.Parameters.Add("@ContactID", SqlDbType.Int).Value = intContactID
+
+            sdaContactList.Fill(dsContactList)
+
+        Catch myException As Exception
+            LogError("ContactGetDatasetByContactID:" + myException.Message)
+        End Try
+
+        ContactGetDatasetByContactID = dsContactList
+
+    End Function
+
+#End Region
+
+#Region "Address"
+    Public Sub AddressDelete(ByVal intAddressID As Integer)
+        Dim cmdAddress As SqlClient.SqlCommand
+
+        Try
+
+            cmdAddress = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdAddress.Connection = sqlConn
+            cmdAddress.CommandTimeout = giTIMEOUT
+            cmdAddress.CommandType = Data.CommandType.StoredProcedure
+
+            cmdAddress.CommandText = "sprocDELETEAddress"
+
+            cmdAddress.Parameters.Add("@AddressID", SqlDbType.Int).Value = intAddressID
+
+            cmdAddress.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("AddressDelete:" + myException.Message)
+        Finally
+            cmdAddress.Dispose()
+        End Try
+    End Sub
+
+    Public Sub AddressUpdate(ByVal intAddressID As Integer, ByVal strLine1 As String, ByVal strLine2 As String, ByVal intAddressTypeID As Integer, ByVal intSuburbID As Integer, ByVal intStateID As Integer, ByVal intPostcodeID As Integer, ByVal intCountryID As Integer, ByVal intCompanyID As Integer)
+        Try
+            AddressInsertUpdate("UPDATE", intAddressID, strLine1, strLine2, intAddressTypeID, intSuburbID, intStateID, intPostcodeID, intCountryID, intCompanyID)
+        Catch myException As Exception
+            LogError("AddressUpdate:" + myException.Message)
+        End Try
+
+    End Sub
+
+    Public Sub AddressInsert(ByVal strLine1 As String, ByVal strLine2 As String, ByVal intAddressTypeID As Integer, ByVal intSuburbID As Integer, ByVal intStateID As Integer, ByVal intPostcodeID As Integer, ByVal intCountryID As Integer, ByVal intCompanyID As Integer)
+        Try
+            AddressInsertUpdate("INSERT", 0, strLine1, strLine2, intAddressTypeID, intSuburbID, intStateID, intPostcodeID, intCountryID, intCompanyID)
+        Catch myException As Exception
+            LogError("AddressInsert:" + myException.Message)
+        End Try
+
+    End Sub
+
+    Public Sub AddressInsertUpdate(ByVal strOperation As String, ByVal intAddressID As Integer, ByVal strLine1 As String, ByVal strLine2 As String, ByVal intAddressTypeID As Integer, ByVal intSuburbID As Integer, ByVal intStateID As Integer, ByVal intPostcodeID As Integer, ByVal intCountryID As Integer, ByVal intCompanyID As Integer)
+        Dim cmdAddress As SqlClient.SqlCommand
+
+        Try
+
+            cmdAddress = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdAddress.Connection = sqlConn
+            cmdAddress.CommandTimeout = giTIMEOUT
+            cmdAddress.CommandType = Data.CommandType.StoredProcedure
+
+            cmdAddress.CommandText = "sproc" + strOperation + "Address"
+
+            'An address being inserted has no ID yet
+            If strOperation = "UPDATE" Then cmdAddress.Parameters.Add("@AddressID", SqlDbType.Int).Value = intAddressID
+            cmdAddress.Parameters.Add("@AddressLine1", SqlDbType.VarChar).Value = strLine1
+            cmdAddress.Parameters.Add("@AddressLine2", SqlDbType.VarChar).Value = strLine2
+            cmdAddress.Parameters.Add("@AddressTypeID", SqlDbType.Int).Value = intAddressTypeID
+            cmdAddress.Parameters.Add("@SuburbID", SqlDbType.Int).Value = intSuburbID
+            cmdAddress.Parameters.Add("@StateID", SqlDbType.Int).Value = intStateID
+            cmdAddress.Parameters.Add("@PostcodeID", SqlDbType.Int).Value = intPostcodeID
+            cmdAddress.Parameters.Add("@CountryID", SqlDbType.Int).Value = intCountryID
+            cmdAddress.Parameters.Add("@CompanyID", SqlDbType.Int).Value = intCompanyID
+
+            cmdAddress.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("AddressInsertUpdate:" + myException.Message)
+        Finally
+            cmdAddress.Dispose()
+        End Try
+    End Sub
+
+    Function AddressGetDataset(ByVal intCompanyID As Integer) As DataSet
+        Dim dsAddressList As New DataSet
+        Dim sdaAddressList As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaAddressList = New SqlClient.SqlDataAdapter("sprocSELECTAddress", clsDatabaseFunctions.sqlConn)
+            sdaAddressList.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaAddressList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            sdaAddressList.SelectCommand.Parameters.Add("@CompanyID", SqlDbType.Int).Value = intCompanyID
+
+            sdaAddressList.Fill(dsAddressList)
+
+        Catch myException As Exception
+            LogError("AddressGetDataset:" + myException.Message)
+        End Try
+
+        AddressGetDataset = dsAddressList
+
+    End Function
+
+#End Region
+
+#Region "AddressType"
+    Function AddressTypeGetDataset(ByVal strAddressTypeName As String) As DataSet
+        Dim dsAddressTypeList As New DataSet
+        Dim sdaAddressTypeList As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaAddressTypeList = New SqlClient.SqlDataAdapter("sprocSELECTAddressType", clsDatabaseFunctions.sqlConn)
+            sdaAddressTypeList.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaAddressTypeList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            sdaAddressTypeList.SelectCommand.Parameters.Add("@AddressTypeName", SqlDbType.VarChar).Value = strAddressTypeName
+
+            sdaAddressTypeList.Fill(dsAddressTypeList)
+
+        Catch myException As Exception
+            LogError("AddressTypeGetDataset:" + myException.Message)
+        End Try
+
+        AddressTypeGetDataset = dsAddressTypeList
+
+    End Function
+
+    Public Sub AddressTypeInsert(ByVal strAddressTypeName As String, ByVal blnIsActive As Boolean)
+        Dim cmdAddressType As SqlClient.SqlCommand
+
+        Try
+
+            cmdAddressType = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdAddressType.Connection = sqlConn
+            cmdAddressType.CommandTimeout = giTIMEOUT
+            cmdAddressType.CommandType = Data.CommandType.StoredProcedure
+
+            cmdAddressType.CommandText = "sprocINSERTAddressType"
+
+            cmdAddressType.Parameters.Add("@AddressTypeName", SqlDbType.VarChar).Value = strAddressTypeName
+            cmdAddressType.Parameters.Add("@AddressTypeIsActive", SqlDbType.Bit).Value = blnIsActive
+
+            cmdAddressType.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("AddressTypeInsert:" + myException.Message)
+        Finally
+            cmdAddressType.Dispose()
+        End Try
+    End Sub
+
+#End Region
+
+#Region "Suburb"
+    Function SuburbGetDataset(ByVal strSuburbName As String) As DataSet
+        Dim dsSuburbList As New DataSet
+        Dim sdaSuburbList As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaSuburbList = New SqlClient.SqlDataAdapter("sprocSELECTSuburb", clsDatabaseFunctions.sqlConn)
+            sdaSuburbList.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaSuburbList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            sdaSuburbList.SelectCommand.Parameters.Add("@SuburbName", SqlDbType.VarChar).Value = strSuburbName
+
+            sdaSuburbList.Fill(dsSuburbList)
+
+        Catch myException As Exception
+            LogError("SuburbGetDataset:" + myException.Message)
+        End Try
+
+        SuburbGetDataset = dsSuburbList
+
+    End Function
+
+    Public Sub SuburbInsert(ByVal strSuburbName As String)
+        Dim cmdSuburb As SqlClient.SqlCommand
+
+        Try
+
+            cmdSuburb = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdSuburb.Connection = sqlConn
+            cmdSuburb.CommandTimeout = giTIMEOUT
+            cmdSuburb.CommandType = Data.CommandType.StoredProcedure
+
+            cmdSuburb.CommandText = "sprocINSERTSuburb"
+
+            cmdSuburb.Parameters.Add("@SuburbName", SqlDbType.VarChar).Value = strSuburbName
+
+            cmdSuburb.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("SuburbInsert:" + myException.Message)
+        Finally
+            cmdSuburb.Dispose()
+        End Try
+    End Sub
+
+#End Region
+
+#Region "Postcode"
+    Function PostcodeGetDataset(ByVal strPostcodeNumber As String) As DataSet
+        Dim dsPostcodeList As New DataSet
+        Dim sdaPostcodeList As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaPostcodeList = New SqlClient.SqlDataAdapter("sprocSELECTPostcode", clsDatabaseFunctions.sqlConn)
+            sdaPostcodeList.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaPostcodeList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            sdaPostcodeList.SelectCommand.Parameters.Add("@PostcodeNumber", SqlDbType.VarChar).Value = strPostcodeNumber
+
+            sdaPostcodeList.Fill(dsPostcodeList)
+
+        Catch myException As Exception
+            LogError("PostcodeGetDataset:" + myException.Message)
+        End Try
+
+        PostcodeGetDataset = dsPostcodeList
+
+    End Function
+
+    Function PostcodeGetDatasetByPostCodeID(ByVal intPostcodeID As Integer) As DataSet
+        Dim dsPostcodeList As New DataSet
+        Dim sdaPostcodeList As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaPostcodeList = New SqlClient.SqlDataAdapter("sprocSELECTPostcodeByPostCodeID", clsDatabaseFunctions.sqlConn)
+            sdaPostcodeList.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaPostcodeList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            sdaPostcodeList.SelectCommand.Parameters.Add("@PostcodeID", SqlDbType.Int).Value = intPostcodeID
+
+            sdaPostcodeList.Fill(dsPostcodeList)
+
+        Catch myException As Exception
+            LogError("PostcodeGetDatasetByPostCodeID:" + myException.Message)
+        End Try
+
+        PostcodeGetDatasetByPostCodeID = dsPostcodeList
+
+    End Function
+
+    Public Sub PostcodeInsert(ByVal strPostcodeNumber As String)
+        Dim cmdPostcode As SqlClient.SqlCommand
+
+        Try
+
+            cmdPostcode = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdPostcode.Connection = sqlConn
+            cmdPostcode.CommandTimeout = giTIMEOUT
+            cmdPostcode.CommandType = Data.CommandType.StoredProcedure
+
+            cmdPostcode.CommandText = "sprocINSERTPostcode"
+
+            cmdPostcode.Parameters.Add("@PostcodeNumber", SqlDbType.VarChar).Value = strPostcodeNumber
+
+            cmdPostcode.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("PostcodeInsert:" + myException.Message)
+        Finally
+            cmdPostcode.Dispose()
+        End Try
+    End Sub
+
+    Public Sub PostcodeUpdate(ByVal intPostcodeID As Integer, ByVal strPostcodeNumber As String)
+        Dim cmdPostcode As SqlClient.SqlCommand
+
+        Try
+
+            cmdPostcode = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdPostcode.Connection = sqlConn
+            cmdPostcode.CommandTimeout = giTIMEOUT
+            cmdPostcode.CommandType = Data.CommandType.StoredProcedure
+
+            cmdPostcode.CommandText = "sprocUPDATEPostcode"
+
+            cmdPostcode.Parameters.Add("@PostcodeID", SqlDbType.Int).Value = intPostcodeID
+            cmdPostcode.Parameters.Add("@PostcodeNumber", SqlDbType.VarChar).Value = strPostcodeNumber
+
+            cmdPostcode.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("PostcodeUpdate:" + myException.Message)
+        Finally
+            cmdPostcode.Dispose()
+        End Try
+    End Sub
+
+#End Region
+
+#Region "State"
+    Function StateGetDataset(ByVal strStateName As String) As DataSet
+        Dim dsStateList As New DataSet
+        Dim sdaStateList As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaStateList = New SqlClient.SqlDataAdapter("sprocSELECTState", clsDatabaseFunctions.sqlConn)
+            sdaStateList.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaStateList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            sdaStateList.SelectCommand.Parameters.Add("@StateName", SqlDbType.VarChar).Value = strStateName
+
+            sdaStateList.Fill(dsStateList)
+
+        Catch myException As Exception
+            LogError("StateGetDataset:" + myException.Message)
+        End Try
+
+        StateGetDataset = dsStateList
+
+    End Function
+
+    Public Sub StateInsert(ByVal strStateName As String)
+        Dim cmdState As SqlClient.SqlCommand
+
+        Try
+
+            cmdState = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdState.Connection = sqlConn
+            cmdState.CommandTimeout = giTIMEOUT
+            cmdState.CommandType = Data.CommandType.StoredProcedure
+
+            cmdState.CommandText = "sprocINSERTState"
+
+            cmdState.Parameters.Add("@StateName", SqlDbType.VarChar).Value = strStateName
+
+            cmdState.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("StateInsert:" + myException.Message)
+        Finally
+            cmdState.Dispose()
+        End Try
+    End Sub
+
+#End Region
+
+#Region "TradingNames"
+    Function TradingNamesGetDataset(ByVal intCompanyID As Integer) As DataSet
+        Dim dsTradingNamesList As New DataSet
+        Dim sdaTradingNamesList As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaTradingNamesList = New SqlClient.SqlDataAdapter("sprocSELECTTradingNames", clsDatabaseFunctions.sqlConn)
+            sdaTradingNamesList.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaTradingNamesList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            sdaTradingNamesList.SelectCommand.Parameters.Add("@CompanyID", SqlDbType.Int).Value = intCompanyID
+
+            sdaTradingNamesList.Fill(dsTradingNamesList)
+
+        Catch myException As Exception
+            LogError("TradingNamesGetDataset:" + myException.Message)
+        End Try
+
+        TradingNamesGetDataset = dsTradingNamesList
+
+    End Function
+
+    Function TradingNamesGetDatasetByTradingNameID(ByVal intTradingNameID As Integer) As DataSet
+        Dim dsTradingNamesList As New DataSet
+        Dim sdaTradingNamesList As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaTradingNamesList = New SqlClient.SqlDataAdapter("sprocSELECTTradingNamesByTradingNameID", clsDatabaseFunctions.sqlConn)
+            sdaTradingNamesList.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaTradingNamesList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            sdaTradingNamesList.SelectCommand.Parameters.Add("@TradingNameID", SqlDbType.Int).Value = intTradingNameID
+
+            sdaTradingNamesList.Fill(dsTradingNamesList)
+
+        Catch myException As Exception
+            LogError("TradingNamesGetDatasetByTradingNameID:" + myException.Message)
+        End Try
+
+        TradingNamesGetDatasetByTradingNameID = dsTradingNamesList
+
+    End Function
+
+    Public Sub TradingNamesInsert(ByVal strDescription As String, ByVal strCode As String, ByVal intCompanyID As Integer)
+        Dim cmdTradingNames As SqlClient.SqlCommand
+
+        Try
+
+            cmdTradingNames = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdTradingNames.Connection = sqlConn
+            cmdTradingNames.CommandTimeout = giTIMEOUT
+            cmdTradingNames.CommandType = Data.CommandType.StoredProcedure
+
+            cmdTradingNames.CommandText = "sprocINSERTTradingNames"
+
+            cmdTradingNames.Parameters.Add("@TradingNameDescription", SqlDbType.VarChar).Value = strDescription
+            cmdTradingNames.Parameters.Add("@TradingNameCode", SqlDbType.VarChar).Value = strCode
+            cmdTradingNames.Parameters.Add("@CompanyID", SqlDbType.Int).Value = intCompanyID
+
+            cmdTradingNames.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("TradingNamesInsert:" + myException.Message)
+        Finally
+            cmdTradingNames.Dispose()
+        End Try
+    End Sub
+
+    Public Sub TradingNamesUpdate(ByVal intTradingNameID As Integer, ByVal strCode As String, ByVal strDescription As String)
+        Dim cmdTradingNames As SqlClient.SqlCommand
+
+        Try
+
+            cmdTradingNames = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdTradingNames.Connection = sqlConn
+            cmdTradingNames.CommandTimeout = giTIMEOUT
+            cmdTradingNames.CommandType = Data.CommandType.StoredProcedure
+
+            cmdTradingNames.CommandText = "sprocUPDATETradingNames"
+
+            cmdTradingNames.Parameters.Add("@TradingNameID", SqlDbType.Int).Value = intTradingNameID
+            cmdTradingNames.Parameters.Add("@TradingNameCode", SqlDbType.VarChar).Value = strCode
+            cmdTradingNames.Parameters.Add("@TradingNameDescription", SqlDbType.VarChar).Value = strDescription
+
+            cmdTradingNames.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("TradingNamesUpdate:" + myException.Message)
+        Finally
+            cmdTradingNames.Dispose()
+        End Try
+    End Sub
+
+    Public Sub TradingNamesDelete(ByVal intTradingNameID As Integer)
+        Dim cmdTradingNames As SqlClient.SqlCommand
+
+        Try
+
+            cmdTradingNames = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdTradingNames.Connection = sqlConn
+            cmdTradingNames.CommandTimeout = giTIMEOUT
+            cmdTradingNames.CommandType = Data.CommandType.StoredProcedure
+
+            cmdTradingNames.CommandText = "sprocDELETETradingNames"
+
+            cmdTradingNames.Parameters.Add("@TradingNameID", SqlDbType.Int).Value = intTradingNameID
+
+            cmdTradingNames.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("TradingNamesDelete:" + myException.Message)
+        Finally
+            cmdTradingNames.Dispose()
+        End Try
+    End Sub
+
+#End Region
+
+#Region "Attachment"
+    Function AttachmentGetDataset(ByVal intAttachmentID As Integer) As DataSet
+        Dim dsAttachmentList As New DataSet
+        Dim sdaAttachmentList As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaAttachmentList = New SqlClient.SqlDataAdapter("sprocSELECTAttachment", clsDatabaseFunctions.sqlConn)
+            sdaAttachmentList.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaAttachmentList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            sdaAttachmentList.SelectCommand.Parameters.Add("@AttachmentID", SqlDbType.Int).Value = intAttachmentID
+
+            sdaAttachmentList.Fill(dsAttachmentList)
+
+        Catch myException As Exception
+            LogError("AttachmentGetDataset:" + myException.Message)
+        End Try
+
+        AttachmentGetDataset = dsAttachmentList
+
+    End Function
+
+    Public Sub AttachmentInsert(ByVal strFileName As String, ByVal intAttachmentTypeID As Integer, ByVal intForeignID As Integer)
+        Dim cmdAttachment As SqlClient.SqlCommand
+
+        Try
+
+            cmdAttachment = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdAttachment.Connection = sqlConn
+            cmdAttachment.CommandTimeout = giTIMEOUT
+            cmdAttachment.CommandType = Data.CommandType.StoredProcedure
+
+            cmdAttachment.CommandText = "sprocINSERTAttachment"
+
+            cmdAttachment.Parameters.Add("@AttachmentFileName", SqlDbType.VarChar).Value = strFileName
+            cmdAttachment.Parameters.Add("@AttachmentTypeID", SqlDbType.Int).Value = intAttachmentTypeID
+            cmdAttachment.Parameters.Add("@AttachmentForeignID", SqlDbType.Int).Value = intForeignID
+
+            cmdAttachment.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("AttachmentInsert:" + myException.Message)
+        Finally
+            cmdAttachment.Dispose()
+        End Try
+    End Sub
+
+    Public Sub AttachmentUpdate(ByVal intAttachmentID As Integer, ByVal strFileName As String, ByVal intAttachmentTypeID As Integer, ByVal intForeignID As Integer)
+        Dim cmdAttachment As SqlClient.SqlCommand
+
+        Try
+
+            cmdAttachment = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdAttachment.Connection = sqlConn
+            cmdAttachment.CommandTimeout = giTIMEOUT
+            cmdAttachment.CommandType = Data.CommandType.StoredProcedure
+
+            cmdAttachment.CommandText = "sprocUPDATEAttachment"
+
+            cmdAttachment.Parameters.Add("@AttachmentID", SqlDbType.Int).Value = intAttachmentID
+            cmdAttachment.Parameters.Add("@AttachmentFileName", SqlDbType.VarChar).Value = strFileName
+            cmdAttachment.Parameters.Add("@AttachmentTypeID", SqlDbType.Int).Value = intAttachmentTypeID
+            cmdAttachment.Parameters.Add("@AttachmentForeignID", SqlDbType.Int).Value = intForeignID
+
+            cmdAttachment.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("AttachmentUpdate:" + myException.Message)
+        Finally
+            cmdAttachment.Dispose()
+        End Try
+    End Sub
+
+#End Region
+
+#Region "License"
+    Function LicenseGetDataset(ByVal strFieldName As String, ByVal strFieldValue As String) As DataSet
+        Dim dsLicenseList As New DataSet
+        Dim sdaLicenseList As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaLicenseList = New SqlClient.SqlDataAdapter("sprocSELECTLicense", clsDatabaseFunctions.sqlConn)
+            sdaLicenseList.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaLicenseList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            sdaLicenseList.SelectCommand.Parameters.Add("@LicenseFieldName", SqlDbType.VarChar).Value = strFieldName
+            sdaLicenseList.SelectCommand.Parameters.Add("@LicenseFieldValue", SqlDbType.VarChar).Value = strFieldValue
+
+            sdaLicenseList.Fill(dsLicenseList)
+
+        Catch myException As Exception
+            LogError("LicenseGetDataset:" + myException.Message)
+        End Try
+
+        LicenseGetDataset = dsLicenseList
+
+    End Function
+
+    Public Sub LicenseInsert(ByVal strFieldName As String, ByVal strFieldValue As String)
+        Dim cmdLicense As SqlClient.SqlCommand
+
+        Try
+
+            cmdLicense = New SqlClient.SqlCommand
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdLicense.Connection = sqlConn
+            cmdLicense.CommandTimeout = giTIMEOUT
+            cmdLicense.CommandType = Data.CommandType.StoredProcedure
+
+            cmdLicense.CommandText = "sprocINSERTLicense"
+
+            cmdLicense.Parameters.Add("@LicenseFieldName", SqlDbType.VarChar).Value = strFieldName
+            cmdLicense.Parameters.Add("@LicenseFieldValue", SqlDbType.VarChar).Value = strFieldValue
+
+            cmdLicense.ExecuteNonQuery()
+
+        Catch myException As Exception
+            LogError("LicenseInsert:" + myException.Message)
+        Finally
+            cmdLicense.Dispose()
+        End Try
+    End Sub
 
 #End Region
 
@@ -656,6 +2058,392 @@ Module clsDatabaseFunctions
     End Function
 
 
+#End Region
+
+#Region "Quotes procedures"
+
+    'Fills ds from "sprocSELECT" + strTable; objParameters holds @-name and value pairs
+    Public Sub QuotesFill(ByVal ds As DataSet, ByVal strTable As String, ByVal ParamArray objParameters() As Object)
+        Dim sdaQuotes As SqlClient.SqlDataAdapter
+
+        Try
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call ConnectToDatabase()
+            End If
+
+            sdaQuotes = New SqlClient.SqlDataAdapter("sprocSELECT" + strTable, clsDatabaseFunctions.sqlConn)
+            sdaQuotes.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaQuotes.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+
+            QuotesAddParameters(sdaQuotes.SelectCommand, objParameters)
+
+            sdaQuotes.Fill(ds)
+
+        Catch myException As Exception
+            LogError("sprocSELECT" + strTable + ":" + myException.Message)
+        End Try
+
+    End Sub
+
+    Function QuotesGetDataset(ByVal strTable As String, ByVal ParamArray objParameters() As Object) As DataSet
+        Dim dsQuotesList As New DataSet
+
+        QuotesFill(dsQuotesList, strTable, objParameters)
+
+        QuotesGetDataset = dsQuotesList
+
+    End Function
+
+    'Runs "sproc" + strOperation + strTable; True when it ran without error
+    Public Function QuotesInsertUpdateDelete(ByVal strOperation As String, ByVal strTable As String, ByVal ParamArray objParameters() As Object) As Boolean
+        Dim cmdQuotes As New SqlClient.SqlCommand
+
+        Try
+
+            'OPen Connection
+            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
+                Call clsDatabaseFunctions.ConnectToDatabase()
+            End If
+
+            cmdQuotes.Connection = sqlConn
+            cmdQuotes.CommandTimeout = giTIMEOUT
+            cmdQuotes.CommandType = Data.CommandType.StoredProcedure
+
+            cmdQuotes.CommandText = "sproc" + strOperation + strTable
+
+            QuotesAddParameters(cmdQuotes, objParameters)
+
+            cmdQuotes.ExecuteNonQuery()
+            QuotesInsertUpdateDelete = True
+
+        Catch myException As Exception
+            LogError("sproc" + strOperation + strTable + ":" + myException.Message)
+            QuotesInsertUpdateDelete = False
+        Finally
+            cmdQuotes.Dispose()
+        End Try
+    End Function
+
+    Private Sub QuotesAddParameters(ByVal cmdQuotes As SqlClient.SqlCommand, ByVal objParameters() As Object)
+        For i As Integer = 0 To objParameters.Length - 2 Step 2
+            Dim objValue As Object = objParameters(i + 1)
+            Select Case True
+                Case TypeOf objValue Is String
+                    cmdQuotes.Parameters.Add(objParameters(i), SqlDbType.VarChar).Value = objValue
+                Case TypeOf objValue Is Boolean
+                    cmdQuotes.Parameters.Add(objParameters(i), SqlDbType.Bit).Value = objValue
+                Case TypeOf objValue Is Date
+                    cmdQuotes.Parameters.Add(objParameters(i), SqlDbType.DateTime).Value = objValue
+                Case TypeOf objValue Is Decimal, TypeOf objValue Is Double
+                    cmdQuotes.Parameters.Add(objParameters(i), SqlDbType.Decimal).Value = CDec(objValue)
+                Case Else
+                    cmdQuotes.Parameters.Add(objParameters(i), SqlDbType.Int).Value = CInt(objValue)
+            End Select
+        Next
+    End Sub
+
+    Private Function QuotesGetID(ByVal strTable As String, ByVal ParamArray objParameters() As Object) As Long
+        Dim dsQuotesID As DataSet = QuotesGetDataset(strTable, objParameters)
+
+        If dsQuotesID.Tables.Count > 0 AndAlso dsQuotesID.Tables(0).Rows.Count > 0 Then
+            QuotesGetID = CLng(dsQuotesID.Tables(0).Rows(0).Item(0))
+        End If
+
+    End Function
+
+#End Region
+
+#Region "Stage"
+    Function StageGetDataset(ByVal strStageDescription As String) As DataSet
+        StageGetDataset = QuotesGetDataset("Stage", "@StageDescription", strStageDescription)
+    End Function
+
+    Function StageGetDatasetByStageID(ByVal lngStageID As Long) As DataSet
+        StageGetDatasetByStageID = QuotesGetDataset("StageByStageID", "@StageID", lngStageID)
+    End Function
+
+    Public Sub StageInsert(ByVal strStageDescription As String, ByVal blnStageIsActive As Boolean)
+        QuotesInsertUpdateDelete("INSERT", "Stage", "@StageDescription", strStageDescription, "@StageIsActive", blnStageIsActive)
+    End Sub
+
+    Public Sub StageUpdate(ByVal lngStageID As Long, ByVal strStageDescription As String, ByVal blnStageIsActive As Boolean)
+        QuotesInsertUpdateDelete("UPDATE", "Stage", "@StageID", lngStageID, "@StageDescription", strStageDescription, "@StageIsActive", blnStageIsActive)
+    End Sub
+#End Region
+
+#Region "Payment"
+    Function PaymentGetDataset(ByVal strPaymentDescription As String) As DataSet
+        PaymentGetDataset = QuotesGetDataset("Payment", "@PaymentDescription", strPaymentDescription)
+    End Function
+
+    Function PaymentGetDatasetByPaymentID(ByVal lngPaymentID As Long) As DataSet
+        PaymentGetDatasetByPaymentID = QuotesGetDataset("PaymentByPaymentID", "@PaymentID", lngPaymentID)
+    End Function
+
+    Public Sub PaymentInsert(ByVal strPaymentDescription As String, ByVal blnPaymentIsActive As Boolean)
+        QuotesInsertUpdateDelete("INSERT", "Payment", "@PaymentDescription", strPaymentDescription, "@PaymentIsActive", blnPaymentIsActive)
+    End Sub
+
+    Public Sub PaymentUpdate(ByVal lngPaymentID As Long, ByVal strPaymentDescription As String, ByVal blnPaymentIsActive As Boolean)
+        QuotesInsertUpdateDelete("UPDATE", "Payment", "@PaymentID", lngPaymentID, "@PaymentDescription", strPaymentDescription, "@PaymentIsActive", blnPaymentIsActive)
+    End Sub
+#End Region
+
+#Region "Referral"
+    Function ReferralGetDataset(ByVal strReferralDescription As String) As DataSet
+        ReferralGetDataset = QuotesGetDataset("Referral", "@ReferralDescription", strReferralDescription)
+    End Function
+
+    Function ReferralGetDatasetByReferralID(ByVal lngReferralID As Long) As DataSet
+        ReferralGetDatasetByReferralID = QuotesGetDataset("ReferralByReferralID", "@ReferralID", lngReferralID)
+    End Function
+
+    Public Sub ReferralInsert(ByVal strReferralDescription As String, ByVal blnReferralIsActive As Boolean)
+        QuotesInsertUpdateDelete("INSERT", "Referral", "@ReferralDescription", strReferralDescription, "@ReferralIsActive", blnReferralIsActive)
+    End Sub
+
+    Public Sub ReferralUpdate(ByVal lngReferralID As Long, ByVal strReferralDescription As String, ByVal blnReferralIsActive As Boolean)
+        QuotesInsertUpdateDelete("UPDATE", "Referral", "@ReferralID", lngReferralID, "@ReferralDescription", strReferralDescription, "@ReferralIsActive", blnReferralIsActive)
+    End Sub
+#End Region
+
+#Region "LeadTime"
+    Function LeadTimeGetDataset() As DataSet
+        LeadTimeGetDataset = QuotesGetDataset("LeadTime")
+    End Function
+
+    Function LeadTimeGetDatasetByLeadTimeID(ByVal lngLeadTimeID As Long) As DataSet
+        LeadTimeGetDatasetByLeadTimeID = QuotesGetDataset("LeadTimeByLeadTimeID", "@LeadTimeID", lngLeadTimeID)
+    End Function
+
+    Public Sub LeadTimeInsert(ByVal strLeadTimeDescription As String, ByVal blnLeadTimeIsActive As Boolean)
+        QuotesInsertUpdateDelete("INSERT", "LeadTime", "@LeadTimeDescription", strLeadTimeDescription, "@LeadTimeIsActive", blnLeadTimeIsActive)
+    End Sub
+
+    Public Sub LeadTimeUpdate(ByVal lngLeadTimeID As Long, ByVal strLeadTimeDescription As String, ByVal blnLeadTimeIsActive As Boolean)
+        QuotesInsertUpdateDelete("UPDATE", "LeadTime", "@LeadTimeID", lngLeadTimeID, "@LeadTimeDescription", strLeadTimeDescription, "@LeadTimeIsActive", blnLeadTimeIsActive)
+    End Sub
+
+    'The item's lead time, 0 when it has none
+    Function GetLeadTimeValue(ByVal lngItemID As Long) As Long
+        GetLeadTimeValue = QuotesGetID("LeadTimeValue", "@ItemID", lngItemID)
+    End Function
+
+    Function GetLeadTimeValueByQuoteItemID(ByVal lngQuoteItemID As Long) As Long
+        GetLeadTimeValueByQuoteItemID = QuotesGetID("LeadTimeValueByQuoteItemID", "@QuoteItemID", lngQuoteItemID)
+    End Function
+#End Region
+
+#Region "Warranty"
+    Function WarrantyGetDataset(ByVal strWarrantyDescription As String) As DataSet
+        WarrantyGetDataset = QuotesGetDataset("Warranty", "@WarrantyDescription", strWarrantyDescription)
+    End Function
+
+    Public Sub WarrantyInsert(ByVal strWarrantyDescription As String, ByVal blnWarrantyIsActive As Boolean)
+        QuotesInsertUpdateDelete("INSERT", "Warranty", "@WarrantyDescription", strWarrantyDescription, "@WarrantyIsActive", blnWarrantyIsActive)
+    End Sub
+#End Region
+
+#Region "Status"
+    Public Sub StatusInsert(ByVal strStatusName As String)
+        QuotesInsertUpdateDelete("INSERT", "Status", "@StatusName", strStatusName)
+    End Sub
+#End Region
+
+#Region "UserContact"
+    Function QuoteUserContactGetDatasetByUserID(ByVal lngUserID As Long) As DataSet
+        QuoteUserContactGetDatasetByUserID = QuotesGetDataset("QuoteUserContactByUserID", "@UserID", lngUserID)
+    End Function
+
+    Function GetEmployeeContact() As DataSet
+        GetEmployeeContact = QuotesGetDataset("EmployeeContact")
+    End Function
+#End Region
+
+#Region "Item"
+    Function ItemGetDataset(ByVal strItemCode As String, ByVal strItemDescription As String, ByVal strCompanyName As String) As DataSet
+        ItemGetDataset = QuotesGetDataset("Item", "@ItemCode", strItemCode, "@ItemDescription", strItemDescription, "@CompanyName", strCompanyName)
+    End Function
+
+    Function ItemGetDatasetByItemID(ByVal lngItemID As Long) As DataSet
+        ItemGetDatasetByItemID = QuotesGetDataset("ItemByItemID", "@ItemID", lngItemID)
+    End Function
+
+    Function ItemGetDatasetByItemCode(ByVal strItemCode As String) As DataSet
+        ItemGetDatasetByItemCode = QuotesGetDataset("ItemByItemCode", "@ItemCode", strItemCode)
+    End Function
+
+    Public Sub ItemInsert(ByVal strItemCode As String, ByVal decItemPrice As Decimal, ByVal strItemDescription As String, ByVal intLeadTimeID As Integer, ByVal strItemNote As String,
+                          ByVal intWarrantyID As Integer, ByVal intCompanyID As Integer, ByVal blnItemIsTaxable As Boolean, ByVal blnItemIsActive As Boolean)
+        QuotesInsertUpdateDelete("INSERT", "Item", "@ItemCode", strItemCode, "@ItemPrice", decItemPrice, "@ItemDescription", strItemDescription, "@LeadTimeID", intLeadTimeID,
+                                 "@ItemNote", strItemNote, "@WarrantyID", intWarrantyID, "@CompanyID", intCompanyID, "@ItemIsTaxable", blnItemIsTaxable, "@ItemIsActive", blnItemIsActive)
+    End Sub
+
+    Public Sub ItemUpdate(ByVal lngItemID As Long, ByVal strItemCode As String, ByVal decItemPrice As Decimal, ByVal strItemDescription As String, ByVal intLeadTimeID As Integer, ByVal strItemNote As String,
+                          ByVal intWarrantyID As Integer, ByVal intCompanyID As Integer, ByVal blnItemIsTaxable As Boolean, ByVal blnItemIsActive As Boolean)
+        QuotesInsertUpdateDelete("UPDATE", "Item", "@ItemID", lngItemID, "@ItemCode", strItemCode, "@ItemPrice", decItemPrice, "@ItemDescription", strItemDescription, "@LeadTimeID", intLeadTimeID,
+                                 "@ItemNote", strItemNote, "@WarrantyID", intWarrantyID, "@CompanyID", intCompanyID, "@ItemIsTaxable", blnItemIsTaxable, "@ItemIsActive", blnItemIsActive)
+    End Sub
+#End Region
+
+#Region "Quote"
+    'GST and freight come as the text boxes' values; empty text is 0
+    Public Sub QuoteInsert(ByVal strQuoteNo As String, ByVal strQuoteDescription As String, ByVal dtQuoteDateTime As Date, ByVal strQuoteMessage As String,
+                           ByVal blnQuoteColourLetterHead As Boolean, ByVal blnQuotePrintTermsConditions As Boolean, ByVal blnQuoteIsVerbal As Boolean,
+                           ByVal objQuoteGST As Object, ByVal objQuoteFreight As Object, ByVal intStageID As Integer, ByVal strQuoteProfIndemnity As String,
+                           ByVal strQuoteCurrencyVariation As String, ByVal intTradingNameID As Integer, ByVal intPaymentID As Integer, ByVal intReferralID As Integer,
+                           ByVal strQuoteLostTo As String, ByVal intCustomerCompanyID As Integer, ByVal intCustomerContactID As Integer,
+                           ByVal intEmployeeContactID As Integer, ByVal blnQuoteIsActive As Boolean)
+        QuotesInsertUpdateDelete("INSERT", "Quote", "@QuoteNo", strQuoteNo, "@QuoteDescription", strQuoteDescription, "@QuoteDateTime", dtQuoteDateTime,
+                                 "@QuoteMessage", strQuoteMessage, "@QuoteColourLetterHead", blnQuoteColourLetterHead, "@QuotePrintTermsConditions", blnQuotePrintTermsConditions,
+                                 "@QuoteIsVerbal", blnQuoteIsVerbal, "@QuoteGST", Val(objQuoteGST), "@QuoteFreight", Val(objQuoteFreight), "@StageID", intStageID,
+                                 "@QuoteProfIndemnity", strQuoteProfIndemnity, "@QuoteCurrencyVariation", strQuoteCurrencyVariation, "@TradingNameID", intTradingNameID,
+                                 "@PaymentID", intPaymentID, "@ReferralID", intReferralID, "@QuoteLostTo", strQuoteLostTo, "@CustomerCompanyID", intCustomerCompanyID,
+                                 "@CustomerContactID", intCustomerContactID, "@EmployeeContactID", intEmployeeContactID, "@QuoteIsActive", blnQuoteIsActive)
+    End Sub
+
+    Public Function QuoteUpdate(ByVal lngQuoteID As Long, ByVal strQuoteNo As String, ByVal dtQuoteDateTime As Date, ByVal intCustomerCompanyID As Integer,
+                                ByVal intCustomerContactID As Integer, ByVal intTradingNameID As Integer, ByVal intEmployeeContactID As Integer, ByVal strQuoteMessage As String,
+                                ByVal decQuoteFreight As Decimal, ByVal strQuoteProfIndemnity As String, ByVal strQuoteDescription As String,
+                                ByVal strQuoteCurrencyVariation As String, ByVal intPaymentID As Integer, ByVal intStageID As Integer, ByVal decQuoteGST As Decimal,
+                                ByVal intReferralID As Integer, ByVal strQuoteLostTo As String, ByVal blnQuoteIsVerbal As Boolean) As Boolean
+        QuoteUpdate = QuotesInsertUpdateDelete("UPDATE", "Quote", "@QuoteID", lngQuoteID, "@QuoteNo", strQuoteNo, "@QuoteDateTime", dtQuoteDateTime,
+                                               "@CustomerCompanyID", intCustomerCompanyID, "@CustomerContactID", intCustomerContactID, "@TradingNameID", intTradingNameID,
+                                               "@EmployeeContactID", intEmployeeContactID, "@QuoteMessage", strQuoteMessage, "@QuoteFreight", decQuoteFreight,
+                                               "@QuoteProfIndemnity", strQuoteProfIndemnity, "@QuoteDescription", strQuoteDescription,
+                                               "@QuoteCurrencyVariation", strQuoteCurrencyVariation, "@PaymentID", intPaymentID, "@StageID", intStageID,
+                                               "@QuoteGST", decQuoteGST, "@ReferralID", intReferralID, "@QuoteLostTo", strQuoteLostTo, "@QuoteIsVerbal", blnQuoteIsVerbal)
+    End Function
+
+    'A quote is kept and marked inactive
+    Public Sub QuoteDelete(ByVal lngQuoteID As Long, ByVal blnQuoteIsActive As Boolean)
+        QuotesInsertUpdateDelete("DELETE", "Quote", "@QuoteID", lngQuoteID, "@QuoteIsActive", blnQuoteIsActive)
+    End Sub
+
+    Function QuoteGetDatasetByQuoteID(ByVal lngQuoteID As Long) As DataSet
+        QuoteGetDatasetByQuoteID = QuotesGetDataset("QuoteByQuoteID", "@QuoteID", lngQuoteID)
+    End Function
+
+    Function QuoteActiveGetDataset(ByVal strQuoteNo As String, ByVal strCompanyName As String, ByVal strContactFirstName As String, ByVal strContactLastName As String,
+                                   ByVal strStageDescription As String, ByVal dtDateFrom As Date, ByVal dtDateTo As Date) As DataSet
+        QuoteActiveGetDataset = QuotesGetDataset("QuoteActive", "@QuoteNo", strQuoteNo, "@CompanyName", strCompanyName, "@ContactFirstName", strContactFirstName,
+                                                 "@ContactLastName", strContactLastName, "@StageDescription", strStageDescription, "@DateFrom", dtDateFrom, "@DateTo", dtDateTo)
+    End Function
+
+    Function QuoteGetDataset(ByVal strQuoteNo As String, ByVal strCompanyName As String, ByVal strContactFirstName As String, ByVal strContactLastName As String,
+                             ByVal strStageDescription As String, ByVal dtDateFrom As Date, ByVal dtDateTo As Date, ByVal strItemCode As String, ByVal strItemDescription As String) As DataSet
+        QuoteGetDataset = QuotesGetDataset("Quote", "@QuoteNo", strQuoteNo, "@CompanyName", strCompanyName, "@ContactFirstName", strContactFirstName,
+                                           "@ContactLastName", strContactLastName, "@StageDescription", strStageDescription, "@DateFrom", dtDateFrom, "@DateTo", dtDateTo,
+                                           "@ItemCode", strItemCode, "@ItemDescription", strItemDescription)
+    End Function
+
+    Function QuoteGetAllQuoteID(ByVal dtDateFrom As Date, ByVal dtDateTo As Date) As DataSet
+        QuoteGetAllQuoteID = QuotesGetDataset("QuoteAllQuoteID", "@DateFrom", dtDateFrom, "@DateTo", dtDateTo)
+    End Function
+
+    'Quotes whose items have no section yet, with their SubTotal
+    Function QuoteGetDatasetFromQuoteItem() As DataSet
+        QuoteGetDatasetFromQuoteItem = QuotesGetDataset("QuoteFromQuoteItem")
+    End Function
+#End Region
+
+#Region "QuoteSection"
+    Public Sub QuoteSectionInsert(ByVal strQuoteSectionCode As String, ByVal strQuoteSectionDesc As String, ByVal dblQuoteSectionSubTotal As Double)
+        QuotesInsertUpdateDelete("INSERT", "QuoteSection", "@QuoteSectionCode", strQuoteSectionCode, "@QuoteSectionDesc", strQuoteSectionDesc, "@QuoteSectionSubTotal", dblQuoteSectionSubTotal)
+    End Sub
+
+    Public Function QuoteSectionUpdate(ByVal lngQuoteSectionID As Long, ByVal strQuoteSectionDesc As String, ByVal decQuoteSectionSubTotal As Decimal) As Boolean
+        QuoteSectionUpdate = QuotesInsertUpdateDelete("UPDATE", "QuoteSection", "@QuoteSectionID", lngQuoteSectionID, "@QuoteSectionDesc", strQuoteSectionDesc, "@QuoteSectionSubTotal", decQuoteSectionSubTotal)
+    End Function
+
+    Public Function QuoteSectionDelete(ByVal lngQuoteSectionID As Long) As Boolean
+        QuoteSectionDelete = QuotesInsertUpdateDelete("DELETE", "QuoteSection", "@QuoteSectionID", lngQuoteSectionID)
+    End Function
+
+    'Sections of a quote's items: SectionID, SectionCode, SectionDesc, SectionSubTotal
+    Function QuoteSectionGetDatasetByQuoteID(ByVal lngQuoteID As Long) As DataSet
+        QuoteSectionGetDatasetByQuoteID = QuotesGetDataset("QuoteSectionByQuoteID", "@QuoteID", lngQuoteID)
+    End Function
+
+    Function QuoteSectionGetDatasetBySectionID(ByVal lngQuoteSectionID As Long) As DataSet
+        QuoteSectionGetDatasetBySectionID = QuotesGetDataset("QuoteSectionBySectionID", "@QuoteSectionID", lngQuoteSectionID)
+    End Function
+
+    Function QuoteSectionGetID(ByVal strQuoteSectionCode As String) As Long
+        QuoteSectionGetID = QuotesGetID("QuoteSectionID", "@QuoteSectionCode", strQuoteSectionCode)
+    End Function
+
+    'Sections without items
+    Function GetEmptyQuoteSection() As DataSet
+        GetEmptyQuoteSection = QuotesGetDataset("EmptyQuoteSection")
+    End Function
+#End Region
+
+#Region "QuoteItem"
+    Public Sub QuoteItemInsert(ByVal strQuoteItemDescription As String, ByVal decQuoteItemPrice As Decimal, ByVal intQuoteItemQty As Integer, ByVal lngItemID As Long,
+                               ByVal lngQuoteID As Long, ByVal lngQuoteSectionID As Long, ByVal lngLeadTimeID As Long)
+        QuotesInsertUpdateDelete("INSERT", "QuoteItem", "@QuoteItemDescription", strQuoteItemDescription, "@QuoteItemPrice", decQuoteItemPrice, "@QuoteItemQty", intQuoteItemQty,
+                                 "@ItemID", lngItemID, "@QuoteID", lngQuoteID, "@QuoteSectionID", lngQuoteSectionID, "@LeadTimeID", lngLeadTimeID)
+    End Sub
+
+    Public Sub QuoteItemUpdate(ByVal lngQuoteItemID As Long, ByVal strQuoteItemDescription As String, ByVal decQuoteItemPrice As Decimal, ByVal intQuoteItemQty As Integer, ByVal lngLeadTimeID As Long)
+        QuotesInsertUpdateDelete("UPDATE", "QuoteItem", "@QuoteItemID", lngQuoteItemID, "@QuoteItemDescription", strQuoteItemDescription, "@QuoteItemPrice", decQuoteItemPrice,
+                                 "@QuoteItemQty", intQuoteItemQty, "@LeadTimeID", lngLeadTimeID)
+    End Sub
+
+    Public Sub QuoteItemDelete(ByVal lngQuoteItemID As Long)
+        QuotesInsertUpdateDelete("DELETE", "QuoteItem", "@QuoteItemID", lngQuoteItemID)
+    End Sub
+
+    Function QuoteItemGetByQuoteIDDataset(ByVal lngQuoteID As Long) As DataSet
+        QuoteItemGetByQuoteIDDataset = QuotesGetDataset("QuoteItemByQuoteID", "@QuoteID", lngQuoteID)
+    End Function
+
+    Function QuoteItemGetByQuoteItemIDDataset(ByVal lngQuoteItemID As Long) As DataSet
+        QuoteItemGetByQuoteItemIDDataset = QuotesGetDataset("QuoteItemByQuoteItemID", "@QuoteItemID", lngQuoteItemID)
+    End Function
+
+    Function QuoteItemGetDatasetBySectionID(ByVal lngQuoteSectionID As Long) As DataSet
+        QuoteItemGetDatasetBySectionID = QuotesGetDataset("QuoteItemBySectionID", "@QuoteSectionID", lngQuoteSectionID)
+    End Function
+
+    'Quote items without a lead time, with their catalogue item's LeadTimeID
+    Function QuoteItemGetDatasetForUpdateLeadID() As DataSet
+        QuoteItemGetDatasetForUpdateLeadID = QuotesGetDataset("QuoteItemForUpdateLeadID")
+    End Function
+
+    Public Sub QuoteItemUpdateQuoteSectionID(ByVal lngQuoteItemID As Long, ByVal lngQuoteSectionID As Long)
+        QuotesInsertUpdateDelete("UPDATE", "QuoteItemQuoteSectionID", "@QuoteItemID", lngQuoteItemID, "@QuoteSectionID", lngQuoteSectionID)
+    End Sub
+
+    Public Sub QuoteItemLeadTimeIDUpdate(ByVal lngQuoteItemID As Long, ByVal lngLeadTimeID As Long)
+        QuotesInsertUpdateDelete("UPDATE", "QuoteItemLeadTimeID", "@QuoteItemID", lngQuoteItemID, "@LeadTimeID", lngLeadTimeID)
+    End Sub
+#End Region
+
+#Region "QuoteFollowup"
+    Public Sub QuoteFollowupInsert(ByVal strQuoteFollowupDate As String, ByVal strQuoteFollowupTime As String, ByVal strQuoteFollowupNote As String,
+                                   ByVal strQuoteFollowupPerson As String, ByVal lngQuoteID As Long)
+        QuotesInsertUpdateDelete("INSERT", "QuoteFollowup", "@QuoteFollowupDate", strQuoteFollowupDate, "@QuoteFollowupTime", strQuoteFollowupTime,
+                                 "@QuoteFollowupNote", strQuoteFollowupNote, "@QuoteFollowupPerson", strQuoteFollowupPerson, "@QuoteID", lngQuoteID)
+    End Sub
+
+    Public Sub QuoteFollowupUpdate(ByVal lngQuoteFollowupID As Long, ByVal strQuoteFollowupNote As String)
+        QuotesInsertUpdateDelete("UPDATE", "QuoteFollowup", "@QuoteFollowupID", lngQuoteFollowupID, "@QuoteFollowupNote", strQuoteFollowupNote)
+    End Sub
+
+    Public Sub QuoteFollowupDelete(ByVal lngQuoteFollowupID As Long)
+        QuotesInsertUpdateDelete("DELETE", "QuoteFollowup", "@QuoteFollowupID", lngQuoteFollowupID)
+    End Sub
+
+    Function QuoteFollowupGetDataset(ByVal lngQuoteFollowupID As Long) As DataSet
+        QuoteFollowupGetDataset = QuotesGetDataset("QuoteFollowup", "@QuoteFollowupID", lngQuoteFollowupID)
+    End Function
+
+    Function QuoteFollowupGetDatasetByQuoteID(ByVal lngQuoteID As Long) As DataSet
+        QuoteFollowupGetDatasetByQuoteID = QuotesGetDataset("QuoteFollowupByQuoteID", "@QuoteID", lngQuoteID)
+    End Function
 #End Region
 
 End Module
