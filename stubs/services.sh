@@ -5,7 +5,9 @@
 #     when it is missing, and made again when those files changed since this script made it;
 #  3. the SQL Server stand-in (stubs/SqlServer) on 127.0.0.1:$SQLSERVER_PORT (default 1433), built if
 #     needed and started in the background (log: stubs/SqlServer/out/sqlserver-<port>.log) unless
-#     something already answers on that port.
+#     something already answers on that port;
+#  4. the licence server stand-in (stubs/LicenceServer), refusing every request, on 127.0.0.1:$LICENCE_PORT
+#     (default 14380, App.config's LicenceServer), the same way (log: stubs/LicenceServer/out/).
 set -euo pipefail
 root="$(cd "$(dirname "$0")/.." && pwd)"
 port="${SQLSERVER_PORT:-1433}"
@@ -27,7 +29,7 @@ if [ -z "$(psql -d postgres -tAc "SELECT 1 FROM pg_database WHERE datname = '$db
   psql -q -d postgres -c "COMMENT ON DATABASE $db IS '$sum'"
 fi
 
-answers() { (exec 3<>"/dev/tcp/127.0.0.1/$port") 2>/dev/null; }
+answers() { (exec 3<>"/dev/tcp/127.0.0.1/${1:-$port}") 2>/dev/null; }
 if ! answers; then
   out="$root/stubs/SqlServer/out"
   if [ ! -f "$out/SqlServer.dll" ] || [ -n "$(find "$root/stubs/SqlServer" -maxdepth 1 -newer "$out/SqlServer.dll" -name '*.vb*')" ]; then
@@ -36,4 +38,15 @@ if ! answers; then
   nohup dotnet "$out/SqlServer.dll" "$port" </dev/null >>"$out/sqlserver-$port.log" 2>&1 &
   for _ in $(seq 60); do answers && break; sleep 0.5; done
   answers || { echo "SQL Server stand-in did not start; see $out/sqlserver-$port.log" >&2; exit 1; }
+fi
+
+lport="${LICENCE_PORT:-14380}"
+if ! answers "$lport"; then
+  lout="$root/stubs/LicenceServer/out"
+  if [ ! -f "$lout/LicenceServer.dll" ] || [ -n "$(find "$root/stubs/LicenceServer" -maxdepth 1 -newer "$lout/LicenceServer.dll" -name '*.vb*')" ]; then
+    dotnet build "$root/stubs/LicenceServer/LicenceServer.vbproj" -c Release -o "$lout" -nologo -v q >/dev/null
+  fi
+  nohup dotnet "$lout/LicenceServer.dll" "$lport" </dev/null >>"$lout/licenceserver-$lport.log" 2>&1 &
+  for _ in $(seq 60); do answers "$lport" && break; sleep 0.5; done
+  answers "$lport" || { echo "Licence server stand-in did not start; see $lout/licenceserver-$lport.log" >&2; exit 1; }
 fi
