@@ -186,11 +186,19 @@ Public Class SetupPageTests
                                                  CType(f.Controls("cmbPrivilege"), ComboBox).Text = "Administrator"
                                                  Save("txtUsername", "", strUser, "txtPassword", "", "pw1")(f)
                                              End Sub)
-            Assert.Equal(1, clsDatabaseFunctions.LoginGetDataset(strUser, "pw1").Tables(0).Rows.Count)
             page.txtUserName.Text = strUser
             page.cmbPrivileges.Text = "Administrator"
             page.btnSearch.PerformClick()
             Assert.Equal(1, page.dg.Rows.Count)
+            Using login As New frmLogin(False)
+                login.Show()
+                login.txtUsername.Text = strUser
+                login.txtPassword.Text = "pw1"
+                ApplicationVariables.gResult = 0
+                login.btnLogin.PerformClick()
+                Assert.Equal(1, ApplicationVariables.gResult)
+                Assert.Equal(page.dg.ActiveRow.Cells(0).Value, ApplicationVariables.gUserID)
+            End Using
 
             ' The login follows the user's new password.
             Run(page.lstbarAction, "Update", Save("txtUsername", strUser, strUser, "txtPassword", "pw1", "pw2"))
