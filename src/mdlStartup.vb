@@ -258,11 +258,12 @@ Module mdlStartUp
             cmd.ExecuteNonQuery()
         End Using
 
-        ' The schema files run in name order, each as one batch: tables first, then procedures.
+        ' The schema files beside the program run in name order, each as one batch: tables first, then
+        ' procedures.
         csb.InitialCatalog = gStrDatabaseName
         Using sqlNew As New SqlClient.SqlConnection(csb.ConnectionString)
             sqlNew.Open()
-            For Each strFile As String In IO.Directory.GetFiles(IO.Path.Combine(Application.StartupPath, "Database"), "*.sql").OrderBy(Function(f) f)
+            For Each strFile As String In IO.Directory.GetFiles(IO.Path.Combine(IO.Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly.Location), "Database"), "*.sql").OrderBy(Function(f) f)
                 cmd = New SqlClient.SqlCommand(IO.File.ReadAllText(strFile), sqlNew)
                 cmd.CommandTimeout = giTIMEOUT
                 cmd.ExecuteNonQuery()
