@@ -167,6 +167,7 @@ Partial Class frmMainQuote
         '
         'dtPkStartDate
         '
+        Me.dtPkStartDate.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.dtPkStartDate.Location = New System.Drawing.Point(6, 38)
         Me.dtPkStartDate.Name = "dtPkStartDate"
         Me.dtPkStartDate.Size = New System.Drawing.Size(160, 20)
@@ -182,6 +183,7 @@ Partial Class frmMainQuote
         '
         'dtPkEndDate
         '
+        Me.dtPkEndDate.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.dtPkEndDate.Location = New System.Drawing.Point(6, 80)
         Me.dtPkEndDate.Name = "dtPkEndDate"
         Me.dtPkEndDate.Size = New System.Drawing.Size(160, 20)
