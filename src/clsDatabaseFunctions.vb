@@ -2261,6 +2261,11 @@ Module clsDatabaseFunctions
     Function GetEmployeeContact() As DataSet
         GetEmployeeContact = QuotesGetDataset("EmployeeContact")
     End Function
+
+    'Sets the user's employee contact, linking a user that has none yet
+    Public Sub UserContactUpdate(ByVal lngUserID As Long, ByVal lngContactID As Long)
+        QuotesInsertUpdateDelete("UPDATE", "UserContact", "@UserID", lngUserID, "@ContactID", lngContactID)
+    End Sub
 #End Region
 
 #Region "Item"

@@ -25,6 +25,8 @@ Partial Class frmUserEdit
         Me.txtPassword = New Infragistics.Win.UltraWinEditors.UltraTextEditor
         Me.UltraLabel3 = New Infragistics.Win.Misc.UltraLabel
         Me.cmbPrivilege = New Infragistics.Win.UltraWinGrid.UltraCombo
+        Me.UltraLabel4 = New Infragistics.Win.Misc.UltraLabel
+        Me.cmbContact = New Infragistics.Win.UltraWinGrid.UltraCombo
         Me.chkIsActive = New Infragistics.Win.UltraWinEditors.UltraCheckEditor
         Me.btnSaveExit = New Infragistics.Win.Misc.UltraButton
         Me.btnExit = New Infragistics.Win.Misc.UltraButton
@@ -76,41 +78,58 @@ Partial Class frmUserEdit
         Me.cmbPrivilege.Size = New System.Drawing.Size(220, 21)
         Me.cmbPrivilege.TabIndex = 2
         '
+        'UltraLabel4
+        '
+        Me.UltraLabel4.Location = New System.Drawing.Point(12, 93)
+        Me.UltraLabel4.Name = "UltraLabel4"
+        Me.UltraLabel4.Size = New System.Drawing.Size(100, 21)
+        Me.UltraLabel4.TabIndex = 13
+        Me.UltraLabel4.Text = "Employee :"
+        '
+        'cmbContact
+        '
+        Me.cmbContact.Location = New System.Drawing.Point(118, 91)
+        Me.cmbContact.Name = "cmbContact"
+        Me.cmbContact.Size = New System.Drawing.Size(220, 21)
+        Me.cmbContact.TabIndex = 3
+        '
         'chkIsActive
         '
         Me.chkIsActive.Checked = True
         Me.chkIsActive.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.chkIsActive.Location = New System.Drawing.Point(118, 91)
+        Me.chkIsActive.Location = New System.Drawing.Point(118, 118)
         Me.chkIsActive.Name = "chkIsActive"
         Me.chkIsActive.Size = New System.Drawing.Size(120, 20)
-        Me.chkIsActive.TabIndex = 3
+        Me.chkIsActive.TabIndex = 4
         Me.chkIsActive.Text = "Is Active"
         '
         'btnSaveExit
         '
-        Me.btnSaveExit.Location = New System.Drawing.Point(134, 123)
+        Me.btnSaveExit.Location = New System.Drawing.Point(134, 150)
         Me.btnSaveExit.Name = "btnSaveExit"
         Me.btnSaveExit.Size = New System.Drawing.Size(100, 30)
-        Me.btnSaveExit.TabIndex = 4
+        Me.btnSaveExit.TabIndex = 5
         Me.btnSaveExit.Text = "Save / Exit"
         '
         'btnExit
         '
-        Me.btnExit.Location = New System.Drawing.Point(238, 123)
+        Me.btnExit.Location = New System.Drawing.Point(238, 150)
         Me.btnExit.Name = "btnExit"
         Me.btnExit.Size = New System.Drawing.Size(100, 30)
-        Me.btnExit.TabIndex = 5
+        Me.btnExit.TabIndex = 6
         Me.btnExit.Text = "Cancel"
         '
         'frmUserEdit
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(350, 163)
+        Me.ClientSize = New System.Drawing.Size(350, 190)
         Me.ControlBox = False
         Me.Controls.Add(Me.btnExit)
         Me.Controls.Add(Me.btnSaveExit)
         Me.Controls.Add(Me.chkIsActive)
+        Me.Controls.Add(Me.cmbContact)
+        Me.Controls.Add(Me.UltraLabel4)
         Me.Controls.Add(Me.cmbPrivilege)
         Me.Controls.Add(Me.UltraLabel3)
         Me.Controls.Add(Me.txtPassword)
@@ -131,6 +150,8 @@ Partial Class frmUserEdit
     Friend WithEvents txtPassword As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents cmbPrivilege As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmbContact As Infragistics.Win.UltraWinGrid.UltraCombo
     Friend WithEvents chkIsActive As Infragistics.Win.UltraWinEditors.UltraCheckEditor
     Friend WithEvents btnSaveExit As Infragistics.Win.Misc.UltraButton
     Friend WithEvents btnExit As Infragistics.Win.Misc.UltraButton

@@ -19,6 +19,12 @@ Public Class frmUserEdit
             End If
             ' The login that frmLogin checks follows the user; only an active user has one.
             If Me.chkIsActive.Checked Then clsDatabaseFunctions.LoginInsert(Me.txtUsername.Text, Me.txtPassword.Text)
+            ' The employee contact is the one the quote form takes for this user's quotes.
+            If Me.cmbContact.Value IsNot Nothing Then
+                Dim lngUserID As Long = gUserID
+                If lngUserID = 0 Then lngUserID = clsDatabaseFunctions.UsersGetDataset(Me.txtUsername.Text, "", Me.chkIsActive.Checked).Tables(0).Rows(0).Item("UserID")
+                clsDatabaseFunctions.UserContactUpdate(lngUserID, Me.cmbContact.Value)
+            End If
         Catch ex As Exception
             MessageBox.Show("Error performing action" & ex.Message)
         End Try
@@ -35,6 +41,15 @@ Public Class frmUserEdit
         Me.cmbPrivilege.DisplayMember = "PrivilegeDescription"
         Me.cmbPrivilege.DataBind()
 
+        ' The employees are the contacts of the program owner's own ("Default") company.
+        Dim dsOwn As DataSet = clsDatabaseFunctions.CompanyGetDataset("", "", "Default", True, False)
+        If dsOwn.Tables(0).Rows.Count > 0 Then
+            Me.cmbContact.DataSource = clsDatabaseFunctions.ContactGetDatasetByCompanyID(dsOwn.Tables(0).Rows(0).Item("CompanyID"))
+            Me.cmbContact.ValueMember = "ContactID"
+            Me.cmbContact.DisplayMember = "ContactFirstName"
+            Me.cmbContact.DataBind()
+        End If
+
         If gUserID <> 0 Then
             Dim ds As New xUsersDataSet
             Dim da As New xUsersDataAdapter
@@ -45,6 +60,8 @@ Public Class frmUserEdit
             Me.txtPassword.Text = m_strPassword
             Me.cmbPrivilege.Value = ds.xUsers(0).Item("PrivilegeID")
             Me.chkIsActive.Checked = CBool(ds.xUsers(0).Item("UserIsActive"))
+            Dim dsContact As DataSet = clsDatabaseFunctions.QuoteUserContactGetDatasetByUserID(gUserID)
+            If dsContact.Tables(0).Rows.Count > 0 Then Me.cmbContact.Value = dsContact.Tables(0).Rows(0).Item("ContactID")
         End If
     End Sub
 End Class

@@ -163,6 +163,17 @@ BEGIN
         FROM usercontact u JOIN contact c ON c.contactid = u.contactid ORDER BY c.contactfirstname, c.contactlastname;
 END $$;
 
+-- Sets the user's employee contact; a user without one gets a new link.
+CREATE OR REPLACE FUNCTION sprocUPDATEUserContact(userid integer, contactid integer)
+RETURNS void LANGUAGE plpgsql AS $$
+#variable_conflict use_variable
+BEGIN
+    UPDATE usercontact u SET contactid = contactid WHERE u.userid = userid;
+    IF NOT FOUND THEN
+        INSERT INTO usercontact (userid, contactid) VALUES (userid, contactid);
+    END IF;
+END $$;
+
 -- ---------- Item catalogue ----------
 
 CREATE OR REPLACE FUNCTION sprocSELECTItem(itemcode varchar, itemdescription varchar, companyname varchar)
