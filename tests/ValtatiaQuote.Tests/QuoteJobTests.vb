@@ -183,5 +183,293 @@ Public Class QuoteJobTests
             Assert.Equal({"Option A:200.00", "Option B:102.00"}, dtSections.Rows.Cast(Of DataRow).Select(Function(r) r("SectionDesc") & ":" & r("SectionSubTotal")))
         End Using
     End Sub
+    <Fact>
+    Public Sub UserEditLinksTheEmployeeANewQuoteTakesAndAnUnsavedQuoteIsRefused()
+        Dim strUser As String = "u" & Unique()
+        Dim intAnn As Integer = ContactID(s_intOwnID, "Ann", "Other" & strRun, "ann@example.com")
+        Using page As New frmUsersView
+            page.Show()
+            Run(Sub() page.lstbarAction.Controls.OfType(Of Button).First(Function(b) b.Text = "Insert").PerformClick(),
+                Answer(Of frmUserEdit)(Sub(f)
+                                           f.txtUsername.Text = strUser
+                                           f.txtPassword.Text = "pw"
+                                           f.cmbContact.Value = intAnn
+                                           f.btnSaveExit.PerformClick()
+                                       End Sub))
+        End Using
+
+        gUsername = strUser
+        Dim strShown As String = ""
+        Using view = QuoteView("")
+            Dim seen = Run(Sub() Click(view.uebQuote, "Quote", "New"),
+                           Answer(Of frmQuoteAddEdit)(Sub(f)
+                                                          strShown = f.cmbEmployeeFirstName.Text & " " & f.txtEmployeeLastName.Text & "|" & f.txtQuoteNo.Text
+                                                          Click(f.uebQuote, "Quote", "Save")
+                                                          Click(f.uebQuote, "Quote", "Preview")
+                                                          Click(f.uebQuote, "Quote", "Email")
+                                                      End Sub))
+            Assert.Equal({"frmQuoteAddEdit", "Please enter Customer Name.", "Please save a quote to first !", "Please save a quote first !"}, seen)
+        End Using
+        Assert.Matches("^Ann Other" & strRun & "\|\w+" & Today.ToString("yyMMdd") & "AO\d+$", strShown)
+    End Sub
+
+    <Fact>
+    Public Sub QuoteListFiltersByNumberCustomerContactStageDatesAndItem()
+        Dim strNo As String = Unique()
+        NewQuote(strNo & "1")
+        NewQuote(strNo & "2", Today.AddDays(-10), StageGetDataset("Won").Tables(0).Rows(0)("StageID"), False)
+        NewQuote(strNo & "3", Today.AddMonths(-2), blnItems:=False)
+        Using view = QuoteView(strNo)
+            Dim search = Function(filter As Action)
+                             filter()
+                             view.btnSearch.PerformClick()
+                             Return String.Join(",", Column(view.dg, "QuoteNo").Select(Function(o) CStr(o).Substring(strNo.Length)).OrderBy(Function(x) x))
+                         End Function
+            ' The list starts a month back.
+            Assert.Equal("1,2", search(Sub() Return))
+            Assert.Equal("1,2,3", search(Sub() view.cmbFrom.Value = Today.AddMonths(-3)))
+            Assert.Equal("2,3", search(Sub() view.cmbTo.Value = Today.AddDays(-5)))
+            Assert.Equal("2", search(Sub() view.cmbStage.Text = "Won"))
+            Assert.Equal("", search(Sub() view.cmbTo.Value = Today.AddDays(-20)))
+            view.cmbTo.Value = Today
+            view.cmbStage.Text = ""
+            Assert.Equal("1,2,3", search(Sub() view.txtCustomer.Text = "c" & strRun))
+            Assert.Equal("", search(Sub() view.txtCustomer.Text = "Nobody"))
+            view.txtCustomer.Text = ""
+            Assert.Equal("1,2,3", search(Sub()
+                                             view.txtFirstName.Text = "Carl"
+                                             view.txtLastName.Text = "Buyer" & strRun
+                                         End Sub))
+            Assert.Equal("", search(Sub() view.txtFirstName.Text = "Eve"))
+            view.txtFirstName.Text = ""
+            Assert.Equal("1", search(Sub() view.txtItemCode.Text = "B" & strRun))
+            Assert.Equal("1", search(Sub()
+                                         view.txtItemCode.Text = ""
+                                         view.txtItemDesc.Text = "option a"
+                                     End Sub))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EditedQuoteLoadsItsSectionsAndIsListedWithTheNewLineAndDescription()
+        Dim strNo As String = Unique()
+        NewQuote(strNo)
+        Dim strLoaded As String = "", strLine As String = ""
+        Dim quote = Answer(Of frmQuoteAddEdit)(Sub(f)
+                                                   strLoaded = String.Join("|", f.txtQuoteNo.Text, f.cmbCustomer.Text, f.txtEmail.Text, f.cmbStage.Text, f.txtEstimatedValue.Text,
+                                                                           f.lblSectionStatus.Text, f.txtSectionDesc.Text, f.lblSubTotal.Text, f.dgItems.Rows.Count)
+                                                   f.btnNextSection.PerformClick()
+                                                   strLoaded &= "|" & f.txtSectionDesc.Text & "|" & f.lblSubTotal.Text
+                                                   Click(f.uebQuote, "Items", "Edit")
+                                                   f.txtQuoteDescription.Text = "Pumps and valves"
+                                                   Click(f.uebQuote, "Quote", "Save")
+                                                   strLoaded &= "|" & f.lblSubTotal.Text & "|" & f.txtEstimatedValue.Text & "|" & f.lblQuoteMsg.Text
+                                               End Sub)
+        Dim line = Answer(Of frmQuoteItemEdit)(Sub(f)
+                                                   strLine = f.txtQuoteItemDescription.Text & "|" & f.txtQuoteItemQty.Text & "|" & f.txtQuoteItemPrice.Text & "|" & f.cmbQuoteItemLeadTime.Text
+                                                   f.txtQuoteItemQty.Text = "10"
+                                                   f.btnSave.PerformClick()
+                                               End Sub)
+        Using view = QuoteView(strNo)
+            Run(Sub() Click(view.uebQuote, "Quote", "Edit"), quote, line)
+            Assert.Equal(strNo & "|Company C" & strRun & "|carl@example.com|Current|302.00|Section 1 of 2|Option A|200.00|1|Option B|102.00|255.00|455.00|Quote has been updated", strLoaded)
+            Assert.Equal("Item Option B|4|25.50|Lead " & strRun, strLine)
+            Assert.Equal({CObj("Pumps and valves"), 455D, 45.5D}, {"QuoteDescription", "QuoteTotalValue", "QuoteGST"}.Select(Function(c) view.dg.Rows(0).Cells(c).Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CopiedQuoteIsRefusedPreviewAndEmailUntilSavedUnderANewNumberWithOrWithoutItsItems()
+        Dim strNo As String = Unique()
+        Dim intSourceID As Integer = NewQuote(strNo)
+        Dim copies As New List(Of String)
+        Dim copy = Answer(Of frmQuoteAddEdit)(Sub(f)
+                                                  Click(f.uebQuote, "Quote", "Preview")
+                                                  Click(f.uebQuote, "Quote", "Email")
+                                                  Click(f.uebQuote, "Quote", "Save")
+                                                  copies.Add(f.txtQuoteNo.Text)
+                                              End Sub)
+        Using view = QuoteView(strNo)
+            Assert.Equal({"frmQuoteAddEdit", "Please Save Quote first !", "Please Save Quote first !"}, Run(Sub() Click(view.uebQuote, "Quote", "Copy"), copy))
+            Run(Sub() Click(view.uebQuote, "Quote", "Copy with Items"), Answer(Of frmQuoteAddEdit)(Sub(f)
+                                                                                                      Click(f.uebQuote, "Quote", "Save")
+                                                                                                      copies.Add(f.txtQuoteNo.Text)
+                                                                                                  End Sub))
+            For Each strCopy In copies
+                view.txtQuoteNo.Text = strCopy
+                view.btnSearch.PerformClick()
+                Assert.Equal({CObj(strCopy), "Pumps", "Carl"}, {"QuoteNo", "QuoteDescription", "qCustomerContactContactFirstName"}.Select(Function(c) view.dg.Rows(0).Cells(c).Value))
+            Next
+            Assert.NotEqual(copies(0), copies(1))
+            Assert.DoesNotContain(strNo, copies)
+            ' The plain copy has no items; the copy with items has both sections with their lines.
+            Assert.Equal(302D, CDec(view.dg.Rows(0).Cells("QuoteTotalValue").Value))
+            Dim dtSections = QuoteSectionGetDatasetByQuoteID(view.dg.Rows(0).Cells("QuoteID").Value).Tables(0)
+            Assert.Equal({"Option A:200.00", "Option B:102.00"}, dtSections.Rows.Cast(Of DataRow).Select(Function(r) r("SectionDesc") & ":" & r("SectionSubTotal")))
+            view.txtQuoteNo.Text = copies(0)
+            view.btnSearch.PerformClick()
+            Assert.Equal(0D, CDec(view.dg.Rows(0).Cells("QuoteTotalValue").Value))
+        End Using
+        Assert.Equal(2, QuoteItemGetByQuoteIDDataset(intSourceID).Tables(0).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub DeletedQuoteLeavesTheListAndAnEmptyListHasNothingToDelete()
+        Dim strNo As String = Unique()
+        NewQuote(strNo)
+        Using view = QuoteView(strNo)
+            Assert.Equal(1, view.dg.Rows.Count)
+            Assert.Equal({"Are you sure you want to delete quote?"}, Run(Sub() Click(view.uebQuote, "Quote", "Delete"), OK))
+            Assert.Empty(view.dg.Rows)
+            Assert.Equal({"There is no record for the action to be done"}, Run(Sub() Click(view.uebQuote, "Quote", "Delete")))
+        End Using
+        Dim ds As New qvwGetQuoteIDDataSet
+        Call New qvwGetQuoteIDDataAdapter().Fill(ds, strNo, False)
+        Assert.Equal(1, ds.Tables(0).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub PhoneFollowupIsLoggedEditedAndDeleted()
+        Dim strNo As String = Unique()
+        NewQuote(strNo)
+        Dim notes As New List(Of String)
+        Dim shown = Sub(f As frmQuoteAddEdit) notes.Add(String.Join(",", f.dgFollowup.Rows.Select(Function(r) r.Cells("QuoteFollowupNote").Value & "/" & r.Cells("QuoteFollowupPerson").Value)))
+        Dim quote = Answer(Of frmQuoteAddEdit)(Sub(f)
+                                                   Click(f.uebQuote, "Followup", "Phone")
+                                                   shown(f)
+                                                   Click(f.uebQuote, "Followup", "Edit")
+                                                   shown(f)
+                                                   Click(f.uebQuote, "Followup", "Delete")
+                                                   shown(f)
+                                               End Sub)
+        Dim edit = Answer(Of frmQuoteFollowupEdit)(Sub(f)
+                                                       notes.Add(f.txtQuoteFollowupNote.Text)
+                                                       f.txtQuoteFollowupNote.Text = "Called back"
+                                                       f.btnSave.PerformClick()
+                                                   End Sub)
+        Using view = QuoteView(strNo)
+            Assert.Equal({"frmQuoteAddEdit", "frmQuoteFollowupEdit", "Are you sure you want to delete followup?"}, Run(Sub() Click(view.uebQuote, "Quote", "Edit"), quote, edit, OK))
+        End Using
+        Dim strPerson As String = "/" & gUsername
+        Assert.Equal({"Phone Followup was sent" & strPerson, "Phone Followup was sent", "Called back" & strPerson, ""}, notes)
+    End Sub
+
+    <Fact>
+    Public Sub QuoteFormPreviewsAndEmailsTheQuoteAndAFollowupAsTheListEmailsAFollowup()
+        Dim strSignature As String = Path.Combine(Path.GetTempPath(), "quote-signature.html")
+        File.WriteAllText(strSignature, "<p>!MessageBody!</p><p>!EmployeeName!, employee@company.example</p>")
+        Config("Email Signature", strSignature)
+        Dim strNo As String = Unique()
+        Dim intQuoteID As Integer = NewQuote(strNo)
+        Dim strName As String = "Quote No " & strNo & " - Company C" & strRun & " - Pumps"
+        Dim strPdf As String = Path.Combine(strPdfFolder, strName & ".pdf")
+        File.Delete(strPdf)
+        Dim strDrafts As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, ConfigurationManager.AppSettings("OutlookDraftsFolder"))
+        Directory.CreateDirectory(strDrafts)
+        Dim astrBefore As String() = Directory.GetFiles(strDrafts)
+        Dim blnPdfAtPreview As Boolean, strNotes As String = ""
+        Dim quote = Answer(Of frmQuoteAddEdit)(Sub(f)
+                                                   Click(f.uebQuote, "Quote", "Preview")
+                                                   blnPdfAtPreview = File.Exists(strPdf)
+                                                   Click(f.uebQuote, "Quote", "Email")
+                                                   Click(f.uebQuote, "Followup", "Email")
+                                                   strNotes = String.Join(",", Column(f.dgFollowup, "QuoteFollowupNote"))
+                                               End Sub)
+        Using view = QuoteView(strNo)
+            Run(Sub() Click(view.uebQuote, "Quote", "Edit"), quote)
+            Run(Sub() Click(view.uebQuote, "Quote", "Email Followup"))
+        End Using
+        Assert.True(blnPdfAtPreview)
+        Assert.Equal("Quote Email was sent,Email Followup was sent", strNotes)
+
+        Dim emls = Directory.GetFiles(strDrafts).Except(astrBefore).OrderBy(Function(x) x).Select(Function(x) File.ReadAllText(x)).ToList()
+        Dim body = Function(eml As String) Encoding.UTF8.GetString(Convert.FromBase64String(eml.Split({"base64" & vbCrLf & vbCrLf}, StringSplitOptions.None)(1).Split("-"c)(0)))
+        Dim strFollowup As String = "Subject: Followup on Quote No. " & strNo & " - Company C" & strRun & " - Pumps" & vbCrLf
+        Assert.Equal(3, emls.Count)
+        Assert.All(emls, Sub(eml) Assert.Contains("To: carl@example.com" & vbCrLf, eml))
+        Assert.Contains("Subject: " & strName & vbCrLf, emls(0))
+        Assert.Contains(Convert.ToBase64String(File.ReadAllBytes(strPdf)), emls(0).Replace(vbCrLf, ""))
+        Assert.Contains("Thank you for the opportunity to quote", body(emls(0)))
+        Assert.Contains("Eve Quoter" & strRun & "</font>, eve@example.com</p>", body(emls(0)))
+        Assert.Contains(strFollowup, emls(1))
+        Assert.Contains(strFollowup, emls(2))
+        Assert.Contains("Just a quick follow-up", body(emls(2)))
+        Assert.Equal(3, QuoteFollowupGetDatasetByQuoteID(intQuoteID).Tables(0).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub StagePaymentAndReferralAreAddedAndEditedFromTheQuoteForm()
+        Dim strName As String = Unique()
+        Dim loaded As New List(Of String)
+        Dim describe = Function(strNew As String) Answer(Of Form)(Sub(d)
+                                                                      Dim txt = d.Controls.OfType(Of Infragistics.Win.UltraWinEditors.UltraTextEditor).Single()
+                                                                      loaded.Add(txt.Text)
+                                                                      txt.Text = strNew
+                                                                      DirectCast(d.Controls("btnSaveExit"), Button).PerformClick()
+                                                                  End Sub)
+        Dim quote = Answer(Of frmQuoteAddEdit)(Sub(f)
+                                                   For Each c In {(f.cmbStage, f.btnStage), (f.cmbPayment, f.btnPayment), (f.cmbReferral, f.btnReferral)}
+                                                       ' With nothing chosen the button adds; with a row chosen it edits that row.
+                                                       c.Item1.Text = ""
+                                                       c.Item2.PerformClick()
+                                                       c.Item1.Text = strName & "1"
+                                                       c.Item2.PerformClick()
+                                                   Next
+                                               End Sub)
+        Using view = QuoteView("")
+            Dim seen = Run(Sub() Click(view.uebQuote, "Quote", "New"), quote, describe(strName & "1"), describe(strName & "2"), describe(strName & "1"),
+                           describe(strName & "2"), describe(strName & "1"), describe(strName & "2"))
+            Assert.Equal({"frmQuoteAddEdit", "frmStageAddEdit", "frmStageAddEdit", "frmPaymentAddEdit", "frmPaymentAddEdit", "frmReferralAddEdit", "frmReferralAddEdit"}, seen)
+        End Using
+        Assert.Equal({"", strName & "1", "", strName & "1", "", strName & "1"}, loaded)
+        Assert.Equal({1, 1, 1}, {StageGetDataset(strName & "2"), PaymentGetDataset(strName & "2"), ReferralGetDataset(strName & "2")}.Select(Function(ds) ds.Tables(0).Rows.Count))
+        Assert.Equal({0, 0, 0}, {StageGetDataset(strName & "1"), PaymentGetDataset(strName & "1"), ReferralGetDataset(strName & "1")}.Select(Function(ds) ds.Tables(0).Rows.Count))
+    End Sub
+
+    <Fact>
+    Public Sub StatusIsAddedOnceAndRefusedTheSecondTime()
+        Dim strStatus As String = Unique()
+        Dim blnStillOpen As Boolean
+        Dim save = Function() Answer(Of frmStatusEdit)(Sub(f)
+                                                           f.txtStatus.Text = strStatus
+                                                           f.btnSaveExit.PerformClick()
+                                                           blnStillOpen = f.Visible
+                                                       End Sub)
+        Using main As New frmMainQuote
+            main.Show()
+            Assert.Equal({"frmStatusEdit"}, Run(Sub() StartJobTests.ClickEntry(main, "Setup", "Statuses"), save()))
+            Assert.False(blnStillOpen)
+            Assert.Equal({"frmStatusEdit", "Status already exists"}, Run(Sub() StartJobTests.ClickEntry(main, "Setup", "Statuses"), save()))
+            Assert.True(blnStillOpen)
+        End Using
+        Dim ds As New vwStatusDataSet
+        Call New vwStatusDataAdapter().Fill(ds, strStatus)
+        Assert.Equal(1, ds.Tables(0).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ReorganizeGivesEachQuoteWithoutSectionsOneOption1SectionAndItsItemsTheirLeadTime()
+        Dim quoteIDs = {NewQuote(Unique(), blnItems:=False), NewQuote(Unique(), blnItems:=False)}
+        For Each intQuoteID In quoteIDs
+            QuoteItemInsert("Old line A", 10D, 3, s_intItemA, intQuoteID, 0, 0)
+            QuoteItemInsert("Old line B", 5D, 2, s_intItemB, intQuoteID, 0, 0)
+        Next
+        Dim strHeader As String = ""
+        Using main As New frmMainQuote
+            main.Show()
+            Run(Sub() StartJobTests.ClickEntry(main, "Setup", "Reorganize Data"),
+                Answer(Of frmReorganizeData)(Sub(f)
+                                                 f.lstbarAction.Controls.OfType(Of Button).First(Function(b) b.Text = "Run").PerformClick()
+                                                 strHeader = f.lblHeader.Text
+                                             End Sub))
+        End Using
+        Assert.Equal("Reorganization Complete 100%", strHeader)
+        For Each intQuoteID In quoteIDs
+            Dim dtSections = QuoteSectionGetDatasetByQuoteID(intQuoteID).Tables(0)
+            Assert.Equal({"Option 1:40.00"}, dtSections.Rows.Cast(Of DataRow).Select(Function(r) r("SectionDesc") & ":" & r("SectionSubTotal")))
+            Dim dtItems = QuoteItemGetDatasetBySectionID(dtSections.Rows(0)("SectionID")).Tables(0)
+            Assert.Equal({s_intLeadTimeID, s_intLeadTimeID}, dtItems.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("LeadTimeID"))))
+        Next
+    End Sub
 
 End Class
