@@ -439,7 +439,7 @@ Public Class frmQuoteView
             ApplicationVariables.gQuoteID = Me.dg.ActiveRow.Cells.Item(0).Value
             ApplicationVariables.gUpdateQuote = True
             ApplicationVariables.gCopyQuote = False
-            ApplicationVariables.gCopyQuoteWithItems = True
+            ApplicationVariables.gCopyQuoteWithItems = False
             Dim frm As New frmQuoteAddEdit
             frm.ShowDialog()
 
