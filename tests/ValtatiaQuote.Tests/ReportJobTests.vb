@@ -81,8 +81,9 @@ Public Class ReportJobTests
         Dim strTag As String = "P" & Guid.NewGuid().ToString("N").Substring(0, 8)
         SaveQuote(strTag, dtDay, SaveContacts(strTag, "Eric"), "Eric")
 
-        Dim shown = RunPage("Quote Report", dtDay.AddDays(1), dtDay, strTag)
-        Assert.Equal(Period("rptQuoteDetails", dtDay.AddDays(1), dtDay), shown.Item1)
+        ' All employees' quotes.
+        Dim shown = RunPage("Quotes By Employee", dtDay.AddDays(1), dtDay, strTag)
+        Assert.Equal(Period("rptQuoteByEmployee", dtDay.AddDays(1), dtDay), shown.Item1)
         Assert.Equal(0, shown.Item3.Rows.Count)
     End Sub
 
