@@ -7,7 +7,7 @@ Namespace Infragistics.Win
     Friend Module BarButtons
         ''' <summary>Adds a full-width button below the previous ones; returns the next free top.</summary>
         Function AddButton(bar As Control, text As String, image As Image, top As Integer, height As Integer, click As EventHandler) As Integer
-            Dim b As New Button With {.Text = text, .Image = image, .Location = New Point(0, top), .Height = height,
+            Dim b As New BarButton With {.Text = text, .Image = image, .Location = New Point(0, top), .Height = height,
                 .Width = bar.ClientSize.Width, .Anchor = AnchorStyles.Left Or AnchorStyles.Right Or AnchorStyles.Top}
             If image IsNot Nothing Then b.TextImageRelation = TextImageRelation.ImageAboveText
             AddHandler b.Click, click
@@ -15,6 +15,14 @@ Namespace Infragistics.Win
             Return top + height
         End Function
     End Module
+
+    ''' <summary>A bar's button takes no focus, so a click leaves the focused field (and its Enter) alone.</summary>
+    Friend Class BarButton
+        Inherits Button
+        Public Sub New()
+            SetStyle(ControlStyles.Selectable, False)
+        End Sub
+    End Class
 
 End Namespace
 
@@ -122,13 +130,7 @@ Namespace Infragistics.Win.UltraWinExplorerBar
             End Set
         End Property
 
-        Public Sub New()
-            SetStyle(ControlStyles.Selectable, True)
-        End Sub
-
         Friend Sub Redraw()
-            ' The bar keeps the focus of a button it removes, so that no other control's Enter runs.
-            If ContainsFocus Then Focus()
             Controls.Clear()
             Dim top = 0
             For Each g In Groups
