@@ -7,22 +7,34 @@ Namespace Infragistics.Win
     Friend Module BarButtons
         ''' <summary>Adds a full-width button below the previous ones; returns the next free top.</summary>
         Function AddButton(bar As Control, text As String, image As Image, top As Integer, height As Integer, click As EventHandler) As Integer
-            Dim b As New BarButton With {.Text = text, .Image = image, .Location = New Point(0, top), .Height = height,
+            Dim b As New Button With {.Text = text, .Image = image, .Location = New Point(0, top), .Height = height,
                 .Width = bar.ClientSize.Width, .Anchor = AnchorStyles.Left Or AnchorStyles.Right Or AnchorStyles.Top}
             If image IsNot Nothing Then b.TextImageRelation = TextImageRelation.ImageAboveText
             AddHandler b.Click, click
             bar.Controls.Add(b)
             Return top + height
         End Function
-    End Module
 
-    ''' <summary>A bar's button takes no focus, so a click leaves the focused field (and its Enter) alone.</summary>
-    Friend Class BarButton
-        Inherits Button
-        Public Sub New()
-            SetStyle(ControlStyles.Selectable, False)
+        ''' <summary>
+        ''' Removes the bar's buttons. A removed button that had the focus would hand it to the form's
+        ''' next field and run that field's Enter, so the bar's own empty keeper takes it instead.
+        ''' </summary>
+        Sub ClearBar(bar As Control)
+            Dim keeper = bar.Controls.OfType(Of FocusKeeper)().FirstOrDefault()
+            If keeper Is Nothing Then
+                keeper = New FocusKeeper With {.Size = Size.Empty}
+                bar.Controls.Add(keeper)
+            End If
+            If bar.ContainsFocus Then keeper.Focus()
+            For Each b In bar.Controls.OfType(Of Button)().Where(Function(x) x IsNot keeper).ToList()
+                bar.Controls.Remove(b)
+            Next
         End Sub
-    End Class
+
+        Friend Class FocusKeeper
+            Inherits Button
+        End Class
+    End Module
 
 End Namespace
 
@@ -131,7 +143,7 @@ Namespace Infragistics.Win.UltraWinExplorerBar
         End Property
 
         Friend Sub Redraw()
-            Controls.Clear()
+            ClearBar(Me)
             Dim top = 0
             For Each g In Groups
                 Dim grp = g
@@ -261,7 +273,7 @@ Namespace Infragistics.Win.UltraWinListBar
         Public Event ItemSelected(sender As Object, e As ItemEventArgs)
 
         Friend Sub Redraw()
-            Controls.Clear()
+            ClearBar(Me)
             ApplyAppearance(Appearance, Me)
             Dim top = 0
             For Each g In Groups
