@@ -14,6 +14,26 @@ Namespace Infragistics.Win
             bar.Controls.Add(b)
             Return top + height
         End Function
+
+        ''' <summary>
+        ''' Removes the bar's buttons. A removed button that had the focus would hand it to the form's
+        ''' next field and run that field's Enter, so the bar's own empty keeper takes it instead.
+        ''' </summary>
+        Sub ClearBar(bar As Control)
+            Dim keeper = bar.Controls.OfType(Of FocusKeeper)().FirstOrDefault()
+            If keeper Is Nothing Then
+                keeper = New FocusKeeper With {.Size = Size.Empty}
+                bar.Controls.Add(keeper)
+            End If
+            If bar.ContainsFocus Then keeper.Focus()
+            For Each b In bar.Controls.OfType(Of Button)().Where(Function(x) x IsNot keeper).ToList()
+                bar.Controls.Remove(b)
+            Next
+        End Sub
+
+        Friend Class FocusKeeper
+            Inherits Button
+        End Class
     End Module
 
 End Namespace
@@ -122,14 +142,8 @@ Namespace Infragistics.Win.UltraWinExplorerBar
             End Set
         End Property
 
-        Public Sub New()
-            SetStyle(ControlStyles.Selectable, True)
-        End Sub
-
         Friend Sub Redraw()
-            ' The bar keeps the focus of a button it removes, so that no other control's Enter runs.
-            If ContainsFocus Then Focus()
-            Controls.Clear()
+            ClearBar(Me)
             Dim top = 0
             For Each g In Groups
                 Dim grp = g
@@ -259,7 +273,7 @@ Namespace Infragistics.Win.UltraWinListBar
         Public Event ItemSelected(sender As Object, e As ItemEventArgs)
 
         Friend Sub Redraw()
-            Controls.Clear()
+            ClearBar(Me)
             ApplyAppearance(Appearance, Me)
             Dim top = 0
             For Each g In Groups
