@@ -175,12 +175,6 @@ BEGIN
 END $$;
 
 -- Makes the contact the user's employee contact.
-CREATE OR REPLACE FUNCTION sprocINSERTUserContact(userid integer, contactid integer)
-RETURNS void LANGUAGE plpgsql AS $$
-BEGIN
-    INSERT INTO usercontact (userid, contactid) VALUES (userid, contactid);
-END $$;
-
 -- ---------- Item catalogue ----------
 
 CREATE OR REPLACE FUNCTION sprocSELECTItem(itemcode varchar, itemdescription varchar, companyname varchar)

@@ -92,8 +92,7 @@ Public Class ReportJobTests
         Dim strTag As String = "E" & Guid.NewGuid().ToString("N").Substring(0, 8)
         Dim contacts = SaveContacts(strTag, "Eric" & strTag, "Fay" & strTag)
         UsersInsert(strTag, "pw", 1, True)
-        QuotesInsertUpdateDelete("INSERT", "UserContact", "@UserID", CInt(UsersGetDataset(strTag, "", True).Tables(0).Rows(0)(0)),
-                                 "@ContactID", contacts("Eric" & strTag)("ContactID"))
+        UserContactUpdate(CInt(UsersGetDataset(strTag, "", True).Tables(0).Rows(0)(0)), contacts("Eric" & strTag)("ContactID"))
         SaveQuote(strTag & 0, dtDay, contacts, "Eric" & strTag)
         SaveQuote(strTag & 1, dtDay.AddDays(2), contacts, "Eric" & strTag)
         SaveQuote(strTag & 2, dtDay, contacts, "Fay" & strTag)
