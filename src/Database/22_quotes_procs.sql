@@ -174,7 +174,6 @@ BEGIN
     END IF;
 END $$;
 
--- Makes the contact the user's employee contact.
 -- ---------- Item catalogue ----------
 
 CREATE OR REPLACE FUNCTION sprocSELECTItem(itemcode varchar, itemdescription varchar, companyname varchar)
