@@ -1,4 +1,5 @@
 -- Procedures of the quotes, item catalogue and their look-ups (clsDatabaseFunctions, dsQuotes.vb).
+-- Names and codes looked up by their whole text match as SQL Server compares them (case aside).
 -- Parameters carry the column names, so each body resolves a bare name to the parameter
 -- (#variable_conflict use_variable) and qualifies every column.
 
@@ -9,7 +10,7 @@ RETURNS TABLE("StageID" integer, "StageDescription" varchar, "StageIsActive" boo
 #variable_conflict use_variable
 BEGIN
     RETURN QUERY SELECT s.stageid, s.stagedescription, s.stageisactive FROM stage s
-        WHERE stagedescription = '' OR s.stagedescription = stagedescription ORDER BY s.stageid;
+        WHERE stagedescription = '' OR lower(s.stagedescription) = lower(stagedescription) ORDER BY s.stageid;
 END $$;
 
 CREATE OR REPLACE FUNCTION sprocSELECTStageByStageID(stageid integer)
@@ -38,7 +39,7 @@ RETURNS TABLE("PaymentID" integer, "PaymentDescription" varchar, "PaymentIsActiv
 #variable_conflict use_variable
 BEGIN
     RETURN QUERY SELECT p.paymentid, p.paymentdescription, p.paymentisactive FROM payment p
-        WHERE paymentdescription = '' OR p.paymentdescription = paymentdescription ORDER BY p.paymentid;
+        WHERE paymentdescription = '' OR lower(p.paymentdescription) = lower(paymentdescription) ORDER BY p.paymentid;
 END $$;
 
 CREATE OR REPLACE FUNCTION sprocSELECTPaymentByPaymentID(paymentid integer)
@@ -67,7 +68,7 @@ RETURNS TABLE("ReferralID" integer, "ReferralDescription" varchar, "ReferralIsAc
 #variable_conflict use_variable
 BEGIN
     RETURN QUERY SELECT r.referralid, r.referraldescription, r.referralisactive FROM referral r
-        WHERE referraldescription = '' OR r.referraldescription = referraldescription ORDER BY r.referralid;
+        WHERE referraldescription = '' OR lower(r.referraldescription) = lower(referraldescription) ORDER BY r.referralid;
 END $$;
 
 CREATE OR REPLACE FUNCTION sprocSELECTReferralByReferralID(referralid integer)
@@ -123,7 +124,7 @@ RETURNS TABLE("WarrantyID" integer, "WarrantyDescription" varchar, "WarrantyIsAc
 #variable_conflict use_variable
 BEGIN
     RETURN QUERY SELECT w.warrantyid, w.warrantydescription, w.warrantyisactive FROM warranty w
-        WHERE warrantydescription = '' OR w.warrantydescription = warrantydescription ORDER BY w.warrantyid;
+        WHERE warrantydescription = '' OR lower(w.warrantydescription) = lower(warrantydescription) ORDER BY w.warrantyid;
 END $$;
 
 CREATE OR REPLACE FUNCTION sprocINSERTWarranty(warrantydescription varchar, warrantyisactive boolean)
@@ -144,7 +145,7 @@ CREATE OR REPLACE FUNCTION sprocSELECTvwStatus(statusname varchar)
 RETURNS TABLE("StatusID" integer, "StatusName" varchar) LANGUAGE plpgsql AS $$
 #variable_conflict use_variable
 BEGIN
-    RETURN QUERY SELECT s.statusid, s.statusname FROM status s WHERE s.statusname = statusname;
+    RETURN QUERY SELECT s.statusid, s.statusname FROM status s WHERE lower(s.statusname) = lower(statusname);
 END $$;
 
 -- ---------- Employee contacts ----------
@@ -208,7 +209,7 @@ CREATE OR REPLACE FUNCTION sprocSELECTItemByItemCode(itemcode varchar)
 RETURNS TABLE("ItemID" integer, "ItemCode" varchar) LANGUAGE plpgsql AS $$
 #variable_conflict use_variable
 BEGIN
-    RETURN QUERY SELECT i.itemid, i.itemcode FROM item i WHERE i.itemcode = itemcode;
+    RETURN QUERY SELECT i.itemid, i.itemcode FROM item i WHERE lower(i.itemcode) = lower(itemcode);
 END $$;
 
 CREATE OR REPLACE FUNCTION sprocINSERTItem(itemcode varchar, itemprice numeric, itemdescription varchar, leadtimeid integer,
@@ -288,7 +289,7 @@ BEGIN
           AND (contactfirstname = '' OR cc.contactfirstname ILIKE '%' || contactfirstname || '%')
           AND (contactlastname = '' OR cc.contactlastname ILIKE '%' || contactlastname || '%')
           AND (stagedescription = '' OR s.stagedescription ILIKE '%' || stagedescription || '%')
-          AND (employeefirstname = '' OR ec.contactfirstname = employeefirstname)
+          AND (employeefirstname = '' OR lower(ec.contactfirstname) = lower(employeefirstname))
           AND (itemcode = '' AND itemdescription = '' OR EXISTS (SELECT 1 FROM quoteitem qi LEFT JOIN item i ON i.itemid = qi.itemid
                 WHERE qi.quoteid = q.quoteid AND (itemcode = '' OR i.itemcode ILIKE '%' || itemcode || '%')
                   AND (itemdescription = '' OR qi.quoteitemdescription ILIKE '%' || itemdescription || '%')))

@@ -182,15 +182,16 @@ Public Class ItemJobTests
         End Using
     End Sub
 
+    ' SQL Server compares codes case aside.
     <Fact>
     Public Sub SecondItemWithAnExistingCodeIsRefused()
-        Dim t = Tag()
+        Dim t = "a" & Tag()
         NewItem(t, "Pump", 0)
         Dim texts As New List(Of String)
         Using f As New frmItemView(New Form)
             f.Show()
             WhenShown(Of frmItemAddEdit)(Sub(d)
-                                             d.txtItemCode.Text = t
+                                             d.txtItemCode.Text = UCase(t)
                                              d.txtItemPrice.Text = "1"
                                              AnswerMessage(texts)
                                              d.btnSave.PerformClick()
