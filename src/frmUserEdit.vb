@@ -41,8 +41,8 @@ Public Class frmUserEdit
         Me.cmbPrivilege.DisplayMember = "PrivilegeDescription"
         Me.cmbPrivilege.DataBind()
 
-        ' The employees are the contacts of the program owner's own ("Default") company.
-        Dim dsOwn As DataSet = clsDatabaseFunctions.CompanyGetDataset("", "", "Default", True, False)
+        ' The employees are the contacts of the "Employee" company, whose trading names number their quotes.
+        Dim dsOwn As DataSet = clsDatabaseFunctions.CompanyGetDataset("", "", "Employee", True, True)
         If dsOwn.Tables(0).Rows.Count > 0 Then
             Me.cmbContact.DataSource = clsDatabaseFunctions.ContactGetDatasetByCompanyID(dsOwn.Tables(0).Rows(0).Item("CompanyID"))
             Me.cmbContact.ValueMember = "ContactID"

@@ -12,6 +12,11 @@ CREATE TABLE IF NOT EXISTS Company (
     CompanyWebsite text NOT NULL DEFAULT ''
 );
 
+-- The program owner's own company, which the company information page edits. Its type is "Default",
+-- the first company type that LoadProgramDefaults inserts (ID 1).
+INSERT INTO Company (CompanyCode, CompanyName, CompanyTypeID) SELECT 'OWN', 'Our Company', 1
+    WHERE NOT EXISTS (SELECT 1 FROM Company);
+
 CREATE TABLE IF NOT EXISTS Contact (
     ContactID serial PRIMARY KEY,
     CompanyID integer,

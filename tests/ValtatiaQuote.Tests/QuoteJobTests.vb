@@ -53,9 +53,9 @@ Public Class QuoteJobTests
         For Each s In {"Current", "Won"}
             If StageGetDataset(s).Tables(0).Rows.Count = 0 Then StageInsert(s, True)
         Next
-        ' The own company is the one "Default" company (the company information page's).
-        If CompanyGetDataset("", "", "Default", True, False).Tables(0).Rows.Count = 0 Then CompanyID("OWN", "Default", False)
-        s_intOwnID = CompanyGetDataset("", "", "Default", True, False).Tables(0).Rows(0)("CompanyID")
+        ' The employees are contacts of the "Employee" company, whose trading names number the quotes.
+        If CompanyGetDataset("", "", "Employee", True, True).Tables(0).Rows.Count = 0 Then CompanyID("STAFF", "Employee", True)
+        s_intOwnID = CompanyGetDataset("", "", "Employee", True, True).Tables(0).Rows(0)("CompanyID")
         If TradingNamesGetDataset(s_intOwnID).Tables(0).Rows.Count = 0 Then TradingNamesInsert("Own Trading", "TQ", s_intOwnID)
         s_intEmployeeID = ContactID(s_intOwnID, "Eve", "Quoter" & strRun, "eve@example.com")
         UsersInsert("quoter" & strRun, "pw", 0, True)
