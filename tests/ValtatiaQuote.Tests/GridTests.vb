@@ -40,6 +40,8 @@ Public Class GridTests
             Assert.False(CType(f.dg, DataGridView).Columns(0).Visible)
             Assert.Throws(Of ArgumentException)(Function() f.dg.DisplayLayout.Bands(0).Columns("NoSuchColumn"))
 
+            ' As PopulateDG does when there are rows (the database may have no company yet).
+            f.gridNav.Visible = True
             f.gridNav.MyGrid = f.dg
             f.gridNav.btnLast.PerformClick()
             Assert.Equal(7, f.dg.ActiveRow.Cells(0).Value)
