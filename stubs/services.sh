@@ -2,7 +2,7 @@
 # Starts what the program and its tests need, and is safe to run again:
 #  1. PostgreSQL (the installed cluster), with a superuser role for this OS user;
 #  2. the database $DATABASE (default cyrofenquotationsystem), made from src/Database/*.sql in name order
-#     when it is missing, and made again when those files changed since this script made it;
+#     when it is missing (made anew when FRESH is set, as the tests' database is);
 #  3. the SQL Server stand-in (stubs/SqlServer) on 127.0.0.1:$SQLSERVER_PORT (default 1433), built if
 #     needed and started in the background (log: stubs/SqlServer/out/sqlserver-<port>.log) unless
 #     something already answers on that port;
@@ -21,12 +21,10 @@ for _ in $(seq 60); do pg_isready -q && break; sleep 0.5; done
 su postgres -c "psql -tAc \"SELECT 1 FROM pg_roles WHERE rolname = '$user'\"" | grep -q 1 ||
   su postgres -c "createuser -s $user"
 
-sum="schema $(cat "$root"/src/Database/*.sql | md5sum | cut -d' ' -f1)"
-have="$(psql -d postgres -tAc "SELECT coalesce(shobj_description(oid, 'pg_database'), '') FROM pg_database WHERE datname = '$db'")"
-if [ -z "$(psql -d postgres -tAc "SELECT 1 FROM pg_database WHERE datname = '$db'")" ] || { [ -n "$have" ] && [ "$have" != "$sum" ]; }; then
-  psql -q -d postgres -c "DROP DATABASE IF EXISTS $db WITH (FORCE)" -c "CREATE DATABASE $db"
+[ -n "${FRESH:-}" ] && psql -q -d postgres -c "DROP DATABASE IF EXISTS $db WITH (FORCE)"
+if [ -z "$(psql -d postgres -tAc "SELECT 1 FROM pg_database WHERE datname = '$db'")" ]; then
+  psql -q -d postgres -c "CREATE DATABASE $db"
   for f in "$root"/src/Database/*.sql; do psql -q -v ON_ERROR_STOP=1 -d "$db" -f "$f" >/dev/null; done
-  psql -q -d postgres -c "COMMENT ON DATABASE $db IS '$sum'"
 fi
 
 answers() { (exec 3<>"/dev/tcp/127.0.0.1/${1:-$port}") 2>/dev/null; }
