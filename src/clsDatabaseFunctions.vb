@@ -2062,11 +2062,11 @@ Module clsDatabaseFunctions
 
 #End Region
 
-#Region "Quotes procedures"
+#Region "Stored procedures"
 
     'Fills ds from "sprocSELECT" + strTable; objParameters holds @-name and value pairs
-    Public Sub QuotesFill(ByVal ds As DataSet, ByVal strTable As String, ByVal ParamArray objParameters() As Object)
-        Dim sdaQuotes As SqlClient.SqlDataAdapter
+    Public Sub ProcedureFill(ByVal ds As DataSet, ByVal strTable As String, ByVal ParamArray objParameters() As Object)
+        Dim sdaProcedure As SqlClient.SqlDataAdapter
 
         Try
             'OPen Connection
@@ -2074,13 +2074,13 @@ Module clsDatabaseFunctions
                 Call ConnectToDatabase()
             End If
 
-            sdaQuotes = New SqlClient.SqlDataAdapter("sprocSELECT" + strTable, clsDatabaseFunctions.sqlConn)
-            sdaQuotes.SelectCommand.CommandTimeout = giTIMEOUT
-            sdaQuotes.SelectCommand.CommandType = Data.CommandType.StoredProcedure
+            sdaProcedure = New SqlClient.SqlDataAdapter("sprocSELECT" + strTable, clsDatabaseFunctions.sqlConn)
+            sdaProcedure.SelectCommand.CommandTimeout = giTIMEOUT
+            sdaProcedure.SelectCommand.CommandType = Data.CommandType.StoredProcedure
 
-            QuotesAddParameters(sdaQuotes.SelectCommand, objParameters)
+            ProcedureAddParameters(sdaProcedure.SelectCommand, objParameters)
 
-            sdaQuotes.Fill(ds)
+            sdaProcedure.Fill(ds)
 
         Catch myException As Exception
             LogError("sprocSELECT" + strTable + ":" + myException.Message)
@@ -2088,18 +2088,18 @@ Module clsDatabaseFunctions
 
     End Sub
 
-    Function QuotesGetDataset(ByVal strTable As String, ByVal ParamArray objParameters() As Object) As DataSet
-        Dim dsQuotesList As New DataSet
+    Function ProcedureGetDataset(ByVal strTable As String, ByVal ParamArray objParameters() As Object) As DataSet
+        Dim dsProcedureList As New DataSet
 
-        QuotesFill(dsQuotesList, strTable, objParameters)
+        ProcedureFill(dsProcedureList, strTable, objParameters)
 
-        QuotesGetDataset = dsQuotesList
+        ProcedureGetDataset = dsProcedureList
 
     End Function
 
     'Runs "sproc" + strOperation + strTable; True when it ran without error
-    Public Function QuotesInsertUpdateDelete(ByVal strOperation As String, ByVal strTable As String, ByVal ParamArray objParameters() As Object) As Boolean
-        Dim cmdQuotes As New SqlClient.SqlCommand
+    Public Function ProcedureInsertUpdateDelete(ByVal strOperation As String, ByVal strTable As String, ByVal ParamArray objParameters() As Object) As Boolean
+        Dim cmdProcedure As New SqlClient.SqlCommand
 
         Try
 
@@ -2108,48 +2108,48 @@ Module clsDatabaseFunctions
                 Call clsDatabaseFunctions.ConnectToDatabase()
             End If
 
-            cmdQuotes.Connection = sqlConn
-            cmdQuotes.CommandTimeout = giTIMEOUT
-            cmdQuotes.CommandType = Data.CommandType.StoredProcedure
+            cmdProcedure.Connection = sqlConn
+            cmdProcedure.CommandTimeout = giTIMEOUT
+            cmdProcedure.CommandType = Data.CommandType.StoredProcedure
 
-            cmdQuotes.CommandText = "sproc" + strOperation + strTable
+            cmdProcedure.CommandText = "sproc" + strOperation + strTable
 
-            QuotesAddParameters(cmdQuotes, objParameters)
+            ProcedureAddParameters(cmdProcedure, objParameters)
 
-            cmdQuotes.ExecuteNonQuery()
-            QuotesInsertUpdateDelete = True
+            cmdProcedure.ExecuteNonQuery()
+            ProcedureInsertUpdateDelete = True
 
         Catch myException As Exception
             LogError("sproc" + strOperation + strTable + ":" + myException.Message)
-            QuotesInsertUpdateDelete = False
+            ProcedureInsertUpdateDelete = False
         Finally
-            cmdQuotes.Dispose()
+            cmdProcedure.Dispose()
         End Try
     End Function
 
-    Private Sub QuotesAddParameters(ByVal cmdQuotes As SqlClient.SqlCommand, ByVal objParameters() As Object)
+    Private Sub ProcedureAddParameters(ByVal cmdProcedure As SqlClient.SqlCommand, ByVal objParameters() As Object)
         For i As Integer = 0 To objParameters.Length - 2 Step 2
             Dim objValue As Object = objParameters(i + 1)
             Select Case True
                 Case TypeOf objValue Is String
-                    cmdQuotes.Parameters.Add(objParameters(i), SqlDbType.VarChar).Value = objValue
+                    cmdProcedure.Parameters.Add(objParameters(i), SqlDbType.VarChar).Value = objValue
                 Case TypeOf objValue Is Boolean
-                    cmdQuotes.Parameters.Add(objParameters(i), SqlDbType.Bit).Value = objValue
+                    cmdProcedure.Parameters.Add(objParameters(i), SqlDbType.Bit).Value = objValue
                 Case TypeOf objValue Is Date
-                    cmdQuotes.Parameters.Add(objParameters(i), SqlDbType.DateTime).Value = objValue
+                    cmdProcedure.Parameters.Add(objParameters(i), SqlDbType.DateTime).Value = objValue
                 Case TypeOf objValue Is Decimal, TypeOf objValue Is Double
-                    cmdQuotes.Parameters.Add(objParameters(i), SqlDbType.Decimal).Value = CDec(objValue)
+                    cmdProcedure.Parameters.Add(objParameters(i), SqlDbType.Decimal).Value = CDec(objValue)
                 Case Else
-                    cmdQuotes.Parameters.Add(objParameters(i), SqlDbType.Int).Value = CInt(objValue)
+                    cmdProcedure.Parameters.Add(objParameters(i), SqlDbType.Int).Value = CInt(objValue)
             End Select
         Next
     End Sub
 
-    Private Function QuotesGetID(ByVal strTable As String, ByVal ParamArray objParameters() As Object) As Long
-        Dim dsQuotesID As DataSet = QuotesGetDataset(strTable, objParameters)
+    Private Function ProcedureGetID(ByVal strTable As String, ByVal ParamArray objParameters() As Object) As Long
+        Dim dsProcedureID As DataSet = ProcedureGetDataset(strTable, objParameters)
 
-        If dsQuotesID.Tables.Count > 0 AndAlso dsQuotesID.Tables(0).Rows.Count > 0 Then
-            QuotesGetID = CLng(dsQuotesID.Tables(0).Rows(0).Item(0))
+        If dsProcedureID.Tables.Count > 0 AndAlso dsProcedureID.Tables(0).Rows.Count > 0 Then
+            ProcedureGetID = CLng(dsProcedureID.Tables(0).Rows(0).Item(0))
         End If
 
     End Function
@@ -2158,138 +2158,138 @@ Module clsDatabaseFunctions
 
 #Region "Stage"
     Function StageGetDataset(ByVal strStageDescription As String) As DataSet
-        StageGetDataset = QuotesGetDataset("Stage", "@StageDescription", strStageDescription)
+        StageGetDataset = ProcedureGetDataset("Stage", "@StageDescription", strStageDescription)
     End Function
 
     Function StageGetDatasetByStageID(ByVal lngStageID As Long) As DataSet
-        StageGetDatasetByStageID = QuotesGetDataset("StageByStageID", "@StageID", lngStageID)
+        StageGetDatasetByStageID = ProcedureGetDataset("StageByStageID", "@StageID", lngStageID)
     End Function
 
     Public Sub StageInsert(ByVal strStageDescription As String, ByVal blnStageIsActive As Boolean)
-        QuotesInsertUpdateDelete("INSERT", "Stage", "@StageDescription", strStageDescription, "@StageIsActive", blnStageIsActive)
+        ProcedureInsertUpdateDelete("INSERT", "Stage", "@StageDescription", strStageDescription, "@StageIsActive", blnStageIsActive)
     End Sub
 
     Public Sub StageUpdate(ByVal lngStageID As Long, ByVal strStageDescription As String, ByVal blnStageIsActive As Boolean)
-        QuotesInsertUpdateDelete("UPDATE", "Stage", "@StageID", lngStageID, "@StageDescription", strStageDescription, "@StageIsActive", blnStageIsActive)
+        ProcedureInsertUpdateDelete("UPDATE", "Stage", "@StageID", lngStageID, "@StageDescription", strStageDescription, "@StageIsActive", blnStageIsActive)
     End Sub
 #End Region
 
 #Region "Payment"
     Function PaymentGetDataset(ByVal strPaymentDescription As String) As DataSet
-        PaymentGetDataset = QuotesGetDataset("Payment", "@PaymentDescription", strPaymentDescription)
+        PaymentGetDataset = ProcedureGetDataset("Payment", "@PaymentDescription", strPaymentDescription)
     End Function
 
     Function PaymentGetDatasetByPaymentID(ByVal lngPaymentID As Long) As DataSet
-        PaymentGetDatasetByPaymentID = QuotesGetDataset("PaymentByPaymentID", "@PaymentID", lngPaymentID)
+        PaymentGetDatasetByPaymentID = ProcedureGetDataset("PaymentByPaymentID", "@PaymentID", lngPaymentID)
     End Function
 
     Public Sub PaymentInsert(ByVal strPaymentDescription As String, ByVal blnPaymentIsActive As Boolean)
-        QuotesInsertUpdateDelete("INSERT", "Payment", "@PaymentDescription", strPaymentDescription, "@PaymentIsActive", blnPaymentIsActive)
+        ProcedureInsertUpdateDelete("INSERT", "Payment", "@PaymentDescription", strPaymentDescription, "@PaymentIsActive", blnPaymentIsActive)
     End Sub
 
     Public Sub PaymentUpdate(ByVal lngPaymentID As Long, ByVal strPaymentDescription As String, ByVal blnPaymentIsActive As Boolean)
-        QuotesInsertUpdateDelete("UPDATE", "Payment", "@PaymentID", lngPaymentID, "@PaymentDescription", strPaymentDescription, "@PaymentIsActive", blnPaymentIsActive)
+        ProcedureInsertUpdateDelete("UPDATE", "Payment", "@PaymentID", lngPaymentID, "@PaymentDescription", strPaymentDescription, "@PaymentIsActive", blnPaymentIsActive)
     End Sub
 #End Region
 
 #Region "Referral"
     Function ReferralGetDataset(ByVal strReferralDescription As String) As DataSet
-        ReferralGetDataset = QuotesGetDataset("Referral", "@ReferralDescription", strReferralDescription)
+        ReferralGetDataset = ProcedureGetDataset("Referral", "@ReferralDescription", strReferralDescription)
     End Function
 
     Function ReferralGetDatasetByReferralID(ByVal lngReferralID As Long) As DataSet
-        ReferralGetDatasetByReferralID = QuotesGetDataset("ReferralByReferralID", "@ReferralID", lngReferralID)
+        ReferralGetDatasetByReferralID = ProcedureGetDataset("ReferralByReferralID", "@ReferralID", lngReferralID)
     End Function
 
     Public Sub ReferralInsert(ByVal strReferralDescription As String, ByVal blnReferralIsActive As Boolean)
-        QuotesInsertUpdateDelete("INSERT", "Referral", "@ReferralDescription", strReferralDescription, "@ReferralIsActive", blnReferralIsActive)
+        ProcedureInsertUpdateDelete("INSERT", "Referral", "@ReferralDescription", strReferralDescription, "@ReferralIsActive", blnReferralIsActive)
     End Sub
 
     Public Sub ReferralUpdate(ByVal lngReferralID As Long, ByVal strReferralDescription As String, ByVal blnReferralIsActive As Boolean)
-        QuotesInsertUpdateDelete("UPDATE", "Referral", "@ReferralID", lngReferralID, "@ReferralDescription", strReferralDescription, "@ReferralIsActive", blnReferralIsActive)
+        ProcedureInsertUpdateDelete("UPDATE", "Referral", "@ReferralID", lngReferralID, "@ReferralDescription", strReferralDescription, "@ReferralIsActive", blnReferralIsActive)
     End Sub
 #End Region
 
 #Region "LeadTime"
     Function LeadTimeGetDataset() As DataSet
-        LeadTimeGetDataset = QuotesGetDataset("LeadTime")
+        LeadTimeGetDataset = ProcedureGetDataset("LeadTime")
     End Function
 
     Function LeadTimeGetDatasetByLeadTimeID(ByVal lngLeadTimeID As Long) As DataSet
-        LeadTimeGetDatasetByLeadTimeID = QuotesGetDataset("LeadTimeByLeadTimeID", "@LeadTimeID", lngLeadTimeID)
+        LeadTimeGetDatasetByLeadTimeID = ProcedureGetDataset("LeadTimeByLeadTimeID", "@LeadTimeID", lngLeadTimeID)
     End Function
 
     Public Sub LeadTimeInsert(ByVal strLeadTimeDescription As String, ByVal blnLeadTimeIsActive As Boolean)
-        QuotesInsertUpdateDelete("INSERT", "LeadTime", "@LeadTimeDescription", strLeadTimeDescription, "@LeadTimeIsActive", blnLeadTimeIsActive)
+        ProcedureInsertUpdateDelete("INSERT", "LeadTime", "@LeadTimeDescription", strLeadTimeDescription, "@LeadTimeIsActive", blnLeadTimeIsActive)
     End Sub
 
     Public Sub LeadTimeUpdate(ByVal lngLeadTimeID As Long, ByVal strLeadTimeDescription As String, ByVal blnLeadTimeIsActive As Boolean)
-        QuotesInsertUpdateDelete("UPDATE", "LeadTime", "@LeadTimeID", lngLeadTimeID, "@LeadTimeDescription", strLeadTimeDescription, "@LeadTimeIsActive", blnLeadTimeIsActive)
+        ProcedureInsertUpdateDelete("UPDATE", "LeadTime", "@LeadTimeID", lngLeadTimeID, "@LeadTimeDescription", strLeadTimeDescription, "@LeadTimeIsActive", blnLeadTimeIsActive)
     End Sub
 
     'The item's lead time, 0 when it has none
     Function GetLeadTimeValue(ByVal lngItemID As Long) As Long
-        GetLeadTimeValue = QuotesGetID("LeadTimeValue", "@ItemID", lngItemID)
+        GetLeadTimeValue = ProcedureGetID("LeadTimeValue", "@ItemID", lngItemID)
     End Function
 
     Function GetLeadTimeValueByQuoteItemID(ByVal lngQuoteItemID As Long) As Long
-        GetLeadTimeValueByQuoteItemID = QuotesGetID("LeadTimeValueByQuoteItemID", "@QuoteItemID", lngQuoteItemID)
+        GetLeadTimeValueByQuoteItemID = ProcedureGetID("LeadTimeValueByQuoteItemID", "@QuoteItemID", lngQuoteItemID)
     End Function
 #End Region
 
 #Region "Warranty"
     Function WarrantyGetDataset(ByVal strWarrantyDescription As String) As DataSet
-        WarrantyGetDataset = QuotesGetDataset("Warranty", "@WarrantyDescription", strWarrantyDescription)
+        WarrantyGetDataset = ProcedureGetDataset("Warranty", "@WarrantyDescription", strWarrantyDescription)
     End Function
 
     Public Sub WarrantyInsert(ByVal strWarrantyDescription As String, ByVal blnWarrantyIsActive As Boolean)
-        QuotesInsertUpdateDelete("INSERT", "Warranty", "@WarrantyDescription", strWarrantyDescription, "@WarrantyIsActive", blnWarrantyIsActive)
+        ProcedureInsertUpdateDelete("INSERT", "Warranty", "@WarrantyDescription", strWarrantyDescription, "@WarrantyIsActive", blnWarrantyIsActive)
     End Sub
 #End Region
 
 #Region "Status"
     Public Sub StatusInsert(ByVal strStatusName As String)
-        QuotesInsertUpdateDelete("INSERT", "Status", "@StatusName", strStatusName)
+        ProcedureInsertUpdateDelete("INSERT", "Status", "@StatusName", strStatusName)
     End Sub
 #End Region
 
 #Region "UserContact"
     Function QuoteUserContactGetDatasetByUserID(ByVal lngUserID As Long) As DataSet
-        QuoteUserContactGetDatasetByUserID = QuotesGetDataset("QuoteUserContactByUserID", "@UserID", lngUserID)
+        QuoteUserContactGetDatasetByUserID = ProcedureGetDataset("QuoteUserContactByUserID", "@UserID", lngUserID)
     End Function
 
     Function GetEmployeeContact() As DataSet
-        GetEmployeeContact = QuotesGetDataset("EmployeeContact")
+        GetEmployeeContact = ProcedureGetDataset("EmployeeContact")
     End Function
 
     'Sets the user's employee contact, linking a user that has none yet
     Public Sub UserContactUpdate(ByVal lngUserID As Long, ByVal lngContactID As Long)
-        QuotesInsertUpdateDelete("UPDATE", "UserContact", "@UserID", lngUserID, "@ContactID", lngContactID)
+        ProcedureInsertUpdateDelete("UPDATE", "UserContact", "@UserID", lngUserID, "@ContactID", lngContactID)
     End Sub
 #End Region
 
 #Region "Item"
     Function ItemGetDataset(ByVal strItemCode As String, ByVal strItemDescription As String, ByVal strCompanyName As String) As DataSet
-        ItemGetDataset = QuotesGetDataset("Item", "@ItemCode", strItemCode, "@ItemDescription", strItemDescription, "@CompanyName", strCompanyName)
+        ItemGetDataset = ProcedureGetDataset("Item", "@ItemCode", strItemCode, "@ItemDescription", strItemDescription, "@CompanyName", strCompanyName)
     End Function
 
     Function ItemGetDatasetByItemID(ByVal lngItemID As Long) As DataSet
-        ItemGetDatasetByItemID = QuotesGetDataset("ItemByItemID", "@ItemID", lngItemID)
+        ItemGetDatasetByItemID = ProcedureGetDataset("ItemByItemID", "@ItemID", lngItemID)
     End Function
 
     Function ItemGetDatasetByItemCode(ByVal strItemCode As String) As DataSet
-        ItemGetDatasetByItemCode = QuotesGetDataset("ItemByItemCode", "@ItemCode", strItemCode)
+        ItemGetDatasetByItemCode = ProcedureGetDataset("ItemByItemCode", "@ItemCode", strItemCode)
     End Function
 
     Public Sub ItemInsert(ByVal strItemCode As String, ByVal decItemPrice As Decimal, ByVal strItemDescription As String, ByVal intLeadTimeID As Integer, ByVal strItemNote As String,
                           ByVal intWarrantyID As Integer, ByVal intCompanyID As Integer, ByVal blnItemIsTaxable As Boolean, ByVal blnItemIsActive As Boolean)
-        QuotesInsertUpdateDelete("INSERT", "Item", "@ItemCode", strItemCode, "@ItemPrice", decItemPrice, "@ItemDescription", strItemDescription, "@LeadTimeID", intLeadTimeID,
+        ProcedureInsertUpdateDelete("INSERT", "Item", "@ItemCode", strItemCode, "@ItemPrice", decItemPrice, "@ItemDescription", strItemDescription, "@LeadTimeID", intLeadTimeID,
                                  "@ItemNote", strItemNote, "@WarrantyID", intWarrantyID, "@CompanyID", intCompanyID, "@ItemIsTaxable", blnItemIsTaxable, "@ItemIsActive", blnItemIsActive)
     End Sub
 
     Public Sub ItemUpdate(ByVal lngItemID As Long, ByVal strItemCode As String, ByVal decItemPrice As Decimal, ByVal strItemDescription As String, ByVal intLeadTimeID As Integer, ByVal strItemNote As String,
                           ByVal intWarrantyID As Integer, ByVal intCompanyID As Integer, ByVal blnItemIsTaxable As Boolean, ByVal blnItemIsActive As Boolean)
-        QuotesInsertUpdateDelete("UPDATE", "Item", "@ItemID", lngItemID, "@ItemCode", strItemCode, "@ItemPrice", decItemPrice, "@ItemDescription", strItemDescription, "@LeadTimeID", intLeadTimeID,
+        ProcedureInsertUpdateDelete("UPDATE", "Item", "@ItemID", lngItemID, "@ItemCode", strItemCode, "@ItemPrice", decItemPrice, "@ItemDescription", strItemDescription, "@LeadTimeID", intLeadTimeID,
                                  "@ItemNote", strItemNote, "@WarrantyID", intWarrantyID, "@CompanyID", intCompanyID, "@ItemIsTaxable", blnItemIsTaxable, "@ItemIsActive", blnItemIsActive)
     End Sub
 #End Region
@@ -2302,7 +2302,7 @@ Module clsDatabaseFunctions
                            ByVal strQuoteCurrencyVariation As String, ByVal intTradingNameID As Integer, ByVal intPaymentID As Integer, ByVal intReferralID As Integer,
                            ByVal strQuoteLostTo As String, ByVal intCustomerCompanyID As Integer, ByVal intCustomerContactID As Integer,
                            ByVal intEmployeeContactID As Integer, ByVal blnQuoteIsActive As Boolean)
-        QuotesInsertUpdateDelete("INSERT", "Quote", "@QuoteNo", strQuoteNo, "@QuoteDescription", strQuoteDescription, "@QuoteDateTime", dtQuoteDateTime,
+        ProcedureInsertUpdateDelete("INSERT", "Quote", "@QuoteNo", strQuoteNo, "@QuoteDescription", strQuoteDescription, "@QuoteDateTime", dtQuoteDateTime,
                                  "@QuoteMessage", strQuoteMessage, "@QuoteColourLetterHead", blnQuoteColourLetterHead, "@QuotePrintTermsConditions", blnQuotePrintTermsConditions,
                                  "@QuoteIsVerbal", blnQuoteIsVerbal, "@QuoteGST", Val(objQuoteGST), "@QuoteFreight", Val(objQuoteFreight), "@StageID", intStageID,
                                  "@QuoteProfIndemnity", strQuoteProfIndemnity, "@QuoteCurrencyVariation", strQuoteCurrencyVariation, "@TradingNameID", intTradingNameID,
@@ -2315,7 +2315,7 @@ Module clsDatabaseFunctions
                                 ByVal decQuoteFreight As Decimal, ByVal strQuoteProfIndemnity As String, ByVal strQuoteDescription As String,
                                 ByVal strQuoteCurrencyVariation As String, ByVal intPaymentID As Integer, ByVal intStageID As Integer, ByVal decQuoteGST As Decimal,
                                 ByVal intReferralID As Integer, ByVal strQuoteLostTo As String, ByVal blnQuoteIsVerbal As Boolean) As Boolean
-        QuoteUpdate = QuotesInsertUpdateDelete("UPDATE", "Quote", "@QuoteID", lngQuoteID, "@QuoteNo", strQuoteNo, "@QuoteDateTime", dtQuoteDateTime,
+        QuoteUpdate = ProcedureInsertUpdateDelete("UPDATE", "Quote", "@QuoteID", lngQuoteID, "@QuoteNo", strQuoteNo, "@QuoteDateTime", dtQuoteDateTime,
                                                "@CustomerCompanyID", intCustomerCompanyID, "@CustomerContactID", intCustomerContactID, "@TradingNameID", intTradingNameID,
                                                "@EmployeeContactID", intEmployeeContactID, "@QuoteMessage", strQuoteMessage, "@QuoteFreight", decQuoteFreight,
                                                "@QuoteProfIndemnity", strQuoteProfIndemnity, "@QuoteDescription", strQuoteDescription,
@@ -2325,131 +2325,131 @@ Module clsDatabaseFunctions
 
     'A quote is kept and marked inactive
     Public Sub QuoteDelete(ByVal lngQuoteID As Long, ByVal blnQuoteIsActive As Boolean)
-        QuotesInsertUpdateDelete("DELETE", "Quote", "@QuoteID", lngQuoteID, "@QuoteIsActive", blnQuoteIsActive)
+        ProcedureInsertUpdateDelete("DELETE", "Quote", "@QuoteID", lngQuoteID, "@QuoteIsActive", blnQuoteIsActive)
     End Sub
 
     Function QuoteGetDatasetByQuoteID(ByVal lngQuoteID As Long) As DataSet
-        QuoteGetDatasetByQuoteID = QuotesGetDataset("QuoteByQuoteID", "@QuoteID", lngQuoteID)
+        QuoteGetDatasetByQuoteID = ProcedureGetDataset("QuoteByQuoteID", "@QuoteID", lngQuoteID)
     End Function
 
     Function QuoteActiveGetDataset(ByVal strQuoteNo As String, ByVal strCompanyName As String, ByVal strContactFirstName As String, ByVal strContactLastName As String,
                                    ByVal strStageDescription As String, ByVal dtDateFrom As Date, ByVal dtDateTo As Date) As DataSet
-        QuoteActiveGetDataset = QuotesGetDataset("QuoteActive", "@QuoteNo", strQuoteNo, "@CompanyName", strCompanyName, "@ContactFirstName", strContactFirstName,
+        QuoteActiveGetDataset = ProcedureGetDataset("QuoteActive", "@QuoteNo", strQuoteNo, "@CompanyName", strCompanyName, "@ContactFirstName", strContactFirstName,
                                                  "@ContactLastName", strContactLastName, "@StageDescription", strStageDescription, "@DateFrom", dtDateFrom, "@DateTo", dtDateTo)
     End Function
 
     Function QuoteGetDataset(ByVal strQuoteNo As String, ByVal strCompanyName As String, ByVal strContactFirstName As String, ByVal strContactLastName As String,
                              ByVal strStageDescription As String, ByVal dtDateFrom As Date, ByVal dtDateTo As Date, ByVal strItemCode As String, ByVal strItemDescription As String) As DataSet
-        QuoteGetDataset = QuotesGetDataset("Quote", "@QuoteNo", strQuoteNo, "@CompanyName", strCompanyName, "@ContactFirstName", strContactFirstName,
+        QuoteGetDataset = ProcedureGetDataset("Quote", "@QuoteNo", strQuoteNo, "@CompanyName", strCompanyName, "@ContactFirstName", strContactFirstName,
                                            "@ContactLastName", strContactLastName, "@StageDescription", strStageDescription, "@DateFrom", dtDateFrom, "@DateTo", dtDateTo,
                                            "@ItemCode", strItemCode, "@ItemDescription", strItemDescription)
     End Function
 
     Function QuoteGetAllQuoteID(ByVal dtDateFrom As Date, ByVal dtDateTo As Date) As DataSet
-        QuoteGetAllQuoteID = QuotesGetDataset("QuoteAllQuoteID", "@DateFrom", dtDateFrom, "@DateTo", dtDateTo)
+        QuoteGetAllQuoteID = ProcedureGetDataset("QuoteAllQuoteID", "@DateFrom", dtDateFrom, "@DateTo", dtDateTo)
     End Function
 
     'Quotes whose items have no section yet, with their SubTotal
     Function QuoteGetDatasetFromQuoteItem() As DataSet
-        QuoteGetDatasetFromQuoteItem = QuotesGetDataset("QuoteFromQuoteItem")
+        QuoteGetDatasetFromQuoteItem = ProcedureGetDataset("QuoteFromQuoteItem")
     End Function
 #End Region
 
 #Region "QuoteSection"
     Public Sub QuoteSectionInsert(ByVal strQuoteSectionCode As String, ByVal strQuoteSectionDesc As String, ByVal dblQuoteSectionSubTotal As Double)
-        QuotesInsertUpdateDelete("INSERT", "QuoteSection", "@QuoteSectionCode", strQuoteSectionCode, "@QuoteSectionDesc", strQuoteSectionDesc, "@QuoteSectionSubTotal", dblQuoteSectionSubTotal)
+        ProcedureInsertUpdateDelete("INSERT", "QuoteSection", "@QuoteSectionCode", strQuoteSectionCode, "@QuoteSectionDesc", strQuoteSectionDesc, "@QuoteSectionSubTotal", dblQuoteSectionSubTotal)
     End Sub
 
     Public Function QuoteSectionUpdate(ByVal lngQuoteSectionID As Long, ByVal strQuoteSectionDesc As String, ByVal decQuoteSectionSubTotal As Decimal) As Boolean
-        QuoteSectionUpdate = QuotesInsertUpdateDelete("UPDATE", "QuoteSection", "@QuoteSectionID", lngQuoteSectionID, "@QuoteSectionDesc", strQuoteSectionDesc, "@QuoteSectionSubTotal", decQuoteSectionSubTotal)
+        QuoteSectionUpdate = ProcedureInsertUpdateDelete("UPDATE", "QuoteSection", "@QuoteSectionID", lngQuoteSectionID, "@QuoteSectionDesc", strQuoteSectionDesc, "@QuoteSectionSubTotal", decQuoteSectionSubTotal)
     End Function
 
     Public Function QuoteSectionDelete(ByVal lngQuoteSectionID As Long) As Boolean
-        QuoteSectionDelete = QuotesInsertUpdateDelete("DELETE", "QuoteSection", "@QuoteSectionID", lngQuoteSectionID)
+        QuoteSectionDelete = ProcedureInsertUpdateDelete("DELETE", "QuoteSection", "@QuoteSectionID", lngQuoteSectionID)
     End Function
 
     'Sections of a quote's items: SectionID, SectionCode, SectionDesc, SectionSubTotal
     Function QuoteSectionGetDatasetByQuoteID(ByVal lngQuoteID As Long) As DataSet
-        QuoteSectionGetDatasetByQuoteID = QuotesGetDataset("QuoteSectionByQuoteID", "@QuoteID", lngQuoteID)
+        QuoteSectionGetDatasetByQuoteID = ProcedureGetDataset("QuoteSectionByQuoteID", "@QuoteID", lngQuoteID)
     End Function
 
     Function QuoteSectionGetDatasetBySectionID(ByVal lngQuoteSectionID As Long) As DataSet
-        QuoteSectionGetDatasetBySectionID = QuotesGetDataset("QuoteSectionBySectionID", "@QuoteSectionID", lngQuoteSectionID)
+        QuoteSectionGetDatasetBySectionID = ProcedureGetDataset("QuoteSectionBySectionID", "@QuoteSectionID", lngQuoteSectionID)
     End Function
 
     Function QuoteSectionGetID(ByVal strQuoteSectionCode As String) As Long
-        QuoteSectionGetID = QuotesGetID("QuoteSectionID", "@QuoteSectionCode", strQuoteSectionCode)
+        QuoteSectionGetID = ProcedureGetID("QuoteSectionID", "@QuoteSectionCode", strQuoteSectionCode)
     End Function
 
     'Sections without items
     Function GetEmptyQuoteSection() As DataSet
-        GetEmptyQuoteSection = QuotesGetDataset("EmptyQuoteSection")
+        GetEmptyQuoteSection = ProcedureGetDataset("EmptyQuoteSection")
     End Function
 #End Region
 
 #Region "QuoteItem"
     Public Sub QuoteItemInsert(ByVal strQuoteItemDescription As String, ByVal decQuoteItemPrice As Decimal, ByVal intQuoteItemQty As Integer, ByVal lngItemID As Long,
                                ByVal lngQuoteID As Long, ByVal lngQuoteSectionID As Long, ByVal lngLeadTimeID As Long)
-        QuotesInsertUpdateDelete("INSERT", "QuoteItem", "@QuoteItemDescription", strQuoteItemDescription, "@QuoteItemPrice", decQuoteItemPrice, "@QuoteItemQty", intQuoteItemQty,
+        ProcedureInsertUpdateDelete("INSERT", "QuoteItem", "@QuoteItemDescription", strQuoteItemDescription, "@QuoteItemPrice", decQuoteItemPrice, "@QuoteItemQty", intQuoteItemQty,
                                  "@ItemID", lngItemID, "@QuoteID", lngQuoteID, "@QuoteSectionID", lngQuoteSectionID, "@LeadTimeID", lngLeadTimeID)
     End Sub
 
     Public Sub QuoteItemUpdate(ByVal lngQuoteItemID As Long, ByVal strQuoteItemDescription As String, ByVal decQuoteItemPrice As Decimal, ByVal intQuoteItemQty As Integer, ByVal lngLeadTimeID As Long)
-        QuotesInsertUpdateDelete("UPDATE", "QuoteItem", "@QuoteItemID", lngQuoteItemID, "@QuoteItemDescription", strQuoteItemDescription, "@QuoteItemPrice", decQuoteItemPrice,
+        ProcedureInsertUpdateDelete("UPDATE", "QuoteItem", "@QuoteItemID", lngQuoteItemID, "@QuoteItemDescription", strQuoteItemDescription, "@QuoteItemPrice", decQuoteItemPrice,
                                  "@QuoteItemQty", intQuoteItemQty, "@LeadTimeID", lngLeadTimeID)
     End Sub
 
     Public Sub QuoteItemDelete(ByVal lngQuoteItemID As Long)
-        QuotesInsertUpdateDelete("DELETE", "QuoteItem", "@QuoteItemID", lngQuoteItemID)
+        ProcedureInsertUpdateDelete("DELETE", "QuoteItem", "@QuoteItemID", lngQuoteItemID)
     End Sub
 
     Function QuoteItemGetByQuoteIDDataset(ByVal lngQuoteID As Long) As DataSet
-        QuoteItemGetByQuoteIDDataset = QuotesGetDataset("QuoteItemByQuoteID", "@QuoteID", lngQuoteID)
+        QuoteItemGetByQuoteIDDataset = ProcedureGetDataset("QuoteItemByQuoteID", "@QuoteID", lngQuoteID)
     End Function
 
     Function QuoteItemGetByQuoteItemIDDataset(ByVal lngQuoteItemID As Long) As DataSet
-        QuoteItemGetByQuoteItemIDDataset = QuotesGetDataset("QuoteItemByQuoteItemID", "@QuoteItemID", lngQuoteItemID)
+        QuoteItemGetByQuoteItemIDDataset = ProcedureGetDataset("QuoteItemByQuoteItemID", "@QuoteItemID", lngQuoteItemID)
     End Function
 
     Function QuoteItemGetDatasetBySectionID(ByVal lngQuoteSectionID As Long) As DataSet
-        QuoteItemGetDatasetBySectionID = QuotesGetDataset("QuoteItemBySectionID", "@QuoteSectionID", lngQuoteSectionID)
+        QuoteItemGetDatasetBySectionID = ProcedureGetDataset("QuoteItemBySectionID", "@QuoteSectionID", lngQuoteSectionID)
     End Function
 
     'Quote items without a lead time, with their catalogue item's LeadTimeID
     Function QuoteItemGetDatasetForUpdateLeadID() As DataSet
-        QuoteItemGetDatasetForUpdateLeadID = QuotesGetDataset("QuoteItemForUpdateLeadID")
+        QuoteItemGetDatasetForUpdateLeadID = ProcedureGetDataset("QuoteItemForUpdateLeadID")
     End Function
 
     Public Sub QuoteItemUpdateQuoteSectionID(ByVal lngQuoteItemID As Long, ByVal lngQuoteSectionID As Long)
-        QuotesInsertUpdateDelete("UPDATE", "QuoteItemQuoteSectionID", "@QuoteItemID", lngQuoteItemID, "@QuoteSectionID", lngQuoteSectionID)
+        ProcedureInsertUpdateDelete("UPDATE", "QuoteItemQuoteSectionID", "@QuoteItemID", lngQuoteItemID, "@QuoteSectionID", lngQuoteSectionID)
     End Sub
 
     Public Sub QuoteItemLeadTimeIDUpdate(ByVal lngQuoteItemID As Long, ByVal lngLeadTimeID As Long)
-        QuotesInsertUpdateDelete("UPDATE", "QuoteItemLeadTimeID", "@QuoteItemID", lngQuoteItemID, "@LeadTimeID", lngLeadTimeID)
+        ProcedureInsertUpdateDelete("UPDATE", "QuoteItemLeadTimeID", "@QuoteItemID", lngQuoteItemID, "@LeadTimeID", lngLeadTimeID)
     End Sub
 #End Region
 
 #Region "QuoteFollowup"
     Public Sub QuoteFollowupInsert(ByVal strQuoteFollowupDate As String, ByVal strQuoteFollowupTime As String, ByVal strQuoteFollowupNote As String,
                                    ByVal strQuoteFollowupPerson As String, ByVal lngQuoteID As Long)
-        QuotesInsertUpdateDelete("INSERT", "QuoteFollowup", "@QuoteFollowupDate", strQuoteFollowupDate, "@QuoteFollowupTime", strQuoteFollowupTime,
+        ProcedureInsertUpdateDelete("INSERT", "QuoteFollowup", "@QuoteFollowupDate", strQuoteFollowupDate, "@QuoteFollowupTime", strQuoteFollowupTime,
                                  "@QuoteFollowupNote", strQuoteFollowupNote, "@QuoteFollowupPerson", strQuoteFollowupPerson, "@QuoteID", lngQuoteID)
     End Sub
 
     Public Sub QuoteFollowupUpdate(ByVal lngQuoteFollowupID As Long, ByVal strQuoteFollowupNote As String)
-        QuotesInsertUpdateDelete("UPDATE", "QuoteFollowup", "@QuoteFollowupID", lngQuoteFollowupID, "@QuoteFollowupNote", strQuoteFollowupNote)
+        ProcedureInsertUpdateDelete("UPDATE", "QuoteFollowup", "@QuoteFollowupID", lngQuoteFollowupID, "@QuoteFollowupNote", strQuoteFollowupNote)
     End Sub
 
     Public Sub QuoteFollowupDelete(ByVal lngQuoteFollowupID As Long)
-        QuotesInsertUpdateDelete("DELETE", "QuoteFollowup", "@QuoteFollowupID", lngQuoteFollowupID)
+        ProcedureInsertUpdateDelete("DELETE", "QuoteFollowup", "@QuoteFollowupID", lngQuoteFollowupID)
     End Sub
 
     Function QuoteFollowupGetDataset(ByVal lngQuoteFollowupID As Long) As DataSet
-        QuoteFollowupGetDataset = QuotesGetDataset("QuoteFollowup", "@QuoteFollowupID", lngQuoteFollowupID)
+        QuoteFollowupGetDataset = ProcedureGetDataset("QuoteFollowup", "@QuoteFollowupID", lngQuoteFollowupID)
     End Function
 
     Function QuoteFollowupGetDatasetByQuoteID(ByVal lngQuoteID As Long) As DataSet
-        QuoteFollowupGetDatasetByQuoteID = QuotesGetDataset("QuoteFollowupByQuoteID", "@QuoteID", lngQuoteID)
+        QuoteFollowupGetDatasetByQuoteID = ProcedureGetDataset("QuoteFollowupByQuoteID", "@QuoteID", lngQuoteID)
     End Function
 #End Region
 
