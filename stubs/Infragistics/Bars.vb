@@ -16,7 +16,7 @@ Namespace Infragistics.Win
         End Function
 
         ''' <summary>
-        ''' Removes the bar's buttons. A removed button that had the focus would hand it to the form's
+        ''' Removes the bar's buttons and headers. A removed button that had the focus would hand it to the form's
         ''' next field and run that field's Enter, so the bar's own empty keeper takes it instead.
         ''' </summary>
         Sub ClearBar(bar As Control)
@@ -26,8 +26,8 @@ Namespace Infragistics.Win
                 bar.Controls.Add(keeper)
             End If
             If bar.ContainsFocus Then keeper.Focus()
-            For Each b In bar.Controls.OfType(Of Button)().Where(Function(x) x IsNot keeper).ToList()
-                bar.Controls.Remove(b)
+            For Each c In bar.Controls.Cast(Of Control)().Where(Function(x) x IsNot keeper).ToList()
+                bar.Controls.Remove(c)
             Next
         End Sub
 
