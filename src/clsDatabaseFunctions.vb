@@ -224,545 +224,107 @@ Module clsDatabaseFunctions
 
 #Region "CompanyType"
     Public Sub CompanyTypeUpdate(ByVal intCompanyTypeID As Integer, ByVal strName As String, ByVal blnShow As Boolean)
-        Try
-            CompanyTypeInsertUpdateDelete("UPDATE", intCompanyTypeID, strName, blnShow)
-        Catch myException As Exception
-            LogError("CompanyTypeUpdate:" + myException.Message)
-        End Try
-
+        ProcedureInsertUpdateDelete("UPDATE", "CompanyType", "@CompanyTypeID", intCompanyTypeID, "@CompanyTypeName", strName, "@CompanyTypeShow", blnShow)
     End Sub
 
+    ' A new row gets its ID from the database.
     Public Sub CompanyTypeInsert(ByVal strName As String, ByVal blnShow As Boolean)
-        Try
-            CompanyTypeInsertUpdateDelete("INSERT", 0, strName, blnShow)
-        Catch myException As Exception
-            LogError("CompanyTypeInsert:" + myException.Message)
-        End Try
-
-    End Sub
-
-    Public Sub CompanyTypeInsertUpdateDelete(ByVal strOperation As String, ByVal intCompanyTypeID As Integer, ByVal strName As String, ByVal blnShow As Boolean)
-        Dim cmdCompanyType As SqlClient.SqlCommand
-
-        Try
-
-            cmdCompanyType = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdCompanyType.Connection = sqlConn
-            cmdCompanyType.CommandTimeout = giTIMEOUT
-            cmdCompanyType.CommandType = Data.CommandType.StoredProcedure
-
-            cmdCompanyType.CommandText = "sproc" + strOperation + "CompanyType"
-
-            ' A new row gets its ID from the database.
-            If strOperation <> "INSERT" Then cmdCompanyType.Parameters.Add("@CompanyTypeID", SqlDbType.Int).Value = intCompanyTypeID
-            cmdCompanyType.Parameters.Add("@CompanyTypeName", SqlDbType.VarChar).Value = strName
-            cmdCompanyType.Parameters.Add("@CompanyTypeShow", SqlDbType.Bit).Value = blnShow
-
-            cmdCompanyType.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("CompanyTypeInsertUpdateDelete:" + myException.Message)
-        Finally
-            cmdCompanyType.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("INSERT", "CompanyType", "@CompanyTypeName", strName, "@CompanyTypeShow", blnShow)
     End Sub
 
     Function CompanyTypeGetDataset(ByVal strName As String, ByVal blnShow As Boolean) As DataSet
-        Dim dsCompanyTypeList As New DataSet
-        Dim sdaCompanyTypeList As SqlClient.SqlDataAdapter
-
-        Try
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call ConnectToDatabase()
-            End If
-
-            sdaCompanyTypeList = New SqlClient.SqlDataAdapter("sprocSELECTCompanyType", clsDatabaseFunctions.sqlConn)
-            sdaCompanyTypeList.SelectCommand.CommandTimeout = giTIMEOUT
-            sdaCompanyTypeList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
-
-            sdaCompanyTypeList.SelectCommand.Parameters.Add("@CompanyTypeName", SqlDbType.VarChar).Value = strName
-            sdaCompanyTypeList.SelectCommand.Parameters.Add("@CompanyTypeShow", SqlDbType.Bit).Value = blnShow
-
-            sdaCompanyTypeList.Fill(dsCompanyTypeList)
-
-        Catch myException As Exception
-            LogError("CompanyTypeGetDataset:" + myException.Message)
-        End Try
-
-        CompanyTypeGetDataset = dsCompanyTypeList
-
+        CompanyTypeGetDataset = ProcedureGetDataset("CompanyType", "@CompanyTypeName", strName, "@CompanyTypeShow", blnShow)
     End Function
 
 #End Region
 
 #Region "Salutation"
     Public Sub SalutationUpdate(ByVal intSalutationID As Integer, ByVal strName As String)
-        Try
-            SalutationInsertUpdateDelete("UPDATE", intSalutationID, strName)
-        Catch myException As Exception
-            LogError("SalutationUpdate:" + myException.Message)
-        End Try
-
+        ProcedureInsertUpdateDelete("UPDATE", "Salutation", "@SalutationID", intSalutationID, "@SalutationName", strName)
     End Sub
 
+    ' A new row gets its ID from the database.
     Public Sub SalutationInsert(ByVal strName As String)
-        Try
-            SalutationInsertUpdateDelete("INSERT", 0, strName)
-        Catch myException As Exception
-            LogError("SalutationInsert:" + myException.Message)
-        End Try
-
-    End Sub
-
-    Public Sub SalutationInsertUpdateDelete(ByVal strOperation As String, ByVal intSalutationID As Integer, ByVal strName As String)
-        Dim cmdSalutation As SqlClient.SqlCommand
-
-        Try
-
-            cmdSalutation = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdSalutation.Connection = sqlConn
-            cmdSalutation.CommandTimeout = giTIMEOUT
-            cmdSalutation.CommandType = Data.CommandType.StoredProcedure
-
-            cmdSalutation.CommandText = "sproc" + strOperation + "Salutation"
-
-            ' A new row gets its ID from the database.
-            If strOperation <> "INSERT" Then cmdSalutation.Parameters.Add("@SalutationID", SqlDbType.Int).Value = intSalutationID
-            cmdSalutation.Parameters.Add("@SalutationName", SqlDbType.VarChar).Value = strName
-
-            cmdSalutation.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("SalutationInsertUpdateDelete:" + myException.Message)
-        Finally
-            cmdSalutation.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("INSERT", "Salutation", "@SalutationName", strName)
     End Sub
 
     Function SalutationGetDataset(ByVal strName As String) As DataSet
-        Dim dsSalutationList As New DataSet
-        Dim sdaSalutationList As SqlClient.SqlDataAdapter
-
-        Try
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call ConnectToDatabase()
-            End If
-
-            sdaSalutationList = New SqlClient.SqlDataAdapter("sprocSELECTSalutation", clsDatabaseFunctions.sqlConn)
-            sdaSalutationList.SelectCommand.CommandTimeout = giTIMEOUT
-            sdaSalutationList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
-
-            sdaSalutationList.SelectCommand.Parameters.Add("@SalutationName", SqlDbType.VarChar).Value = strName
-
-            sdaSalutationList.Fill(dsSalutationList)
-
-        Catch myException As Exception
-            LogError("SalutationGetDataset:" + myException.Message)
-        End Try
-
-        SalutationGetDataset = dsSalutationList
-
+        SalutationGetDataset = ProcedureGetDataset("Salutation", "@SalutationName", strName)
     End Function
 
 #End Region
 
 #Region "Department"
     Public Sub DepartmentUpdate(ByVal intDepartmentID As Integer, ByVal strCode As String, ByVal strName As String)
-        Try
-            DepartmentInsertUpdateDelete("UPDATE", intDepartmentID, strCode, strName)
-        Catch myException As Exception
-            LogError("DepartmentUpdate:" + myException.Message)
-        End Try
-
+        ProcedureInsertUpdateDelete("UPDATE", "Department", "@DepartmentID", intDepartmentID, "@DepartmentCode", strCode, "@DepartmentName", strName)
     End Sub
 
+    ' A new row gets its ID from the database.
     Public Sub DepartmentInsert(ByVal strCode As String, ByVal strName As String)
-        Try
-            DepartmentInsertUpdateDelete("INSERT", 0, strCode, strName)
-        Catch myException As Exception
-            LogError("DepartmentInsert:" + myException.Message)
-        End Try
-
-    End Sub
-
-    Public Sub DepartmentInsertUpdateDelete(ByVal strOperation As String, ByVal intDepartmentID As Integer, ByVal strCode As String, ByVal strName As String)
-        Dim cmdDepartment As SqlClient.SqlCommand
-
-        Try
-
-            cmdDepartment = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdDepartment.Connection = sqlConn
-            cmdDepartment.CommandTimeout = giTIMEOUT
-            cmdDepartment.CommandType = Data.CommandType.StoredProcedure
-
-            cmdDepartment.CommandText = "sproc" + strOperation + "Department"
-
-            ' A new row gets its ID from the database.
-            If strOperation <> "INSERT" Then cmdDepartment.Parameters.Add("@DepartmentID", SqlDbType.Int).Value = intDepartmentID
-            cmdDepartment.Parameters.Add("@DepartmentCode", SqlDbType.VarChar).Value = strCode
-            cmdDepartment.Parameters.Add("@DepartmentName", SqlDbType.VarChar).Value = strName
-
-            cmdDepartment.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("DepartmentInsertUpdateDelete:" + myException.Message)
-        Finally
-            cmdDepartment.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("INSERT", "Department", "@DepartmentCode", strCode, "@DepartmentName", strName)
     End Sub
 
     Function DepartmentGetDataset(ByVal strCode As String, ByVal strName As String) As DataSet
-        Dim dsDepartmentList As New DataSet
-        Dim sdaDepartmentList As SqlClient.SqlDataAdapter
-
-        Try
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call ConnectToDatabase()
-            End If
-
-            sdaDepartmentList = New SqlClient.SqlDataAdapter("sprocSELECTDepartment", clsDatabaseFunctions.sqlConn)
-            sdaDepartmentList.SelectCommand.CommandTimeout = giTIMEOUT
-            sdaDepartmentList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
-
-            sdaDepartmentList.SelectCommand.Parameters.Add("@DepartmentCode", SqlDbType.VarChar).Value = strCode
-            sdaDepartmentList.SelectCommand.Parameters.Add("@DepartmentName", SqlDbType.VarChar).Value = strName
-
-            sdaDepartmentList.Fill(dsDepartmentList)
-
-        Catch myException As Exception
-            LogError("DepartmentGetDataset:" + myException.Message)
-        End Try
-
-        DepartmentGetDataset = dsDepartmentList
-
+        DepartmentGetDataset = ProcedureGetDataset("Department", "@DepartmentCode", strCode, "@DepartmentName", strName)
     End Function
 
 #End Region
 
 #Region "Privilege"
     Public Sub PrivilegeInsert(ByVal intLevel As Integer, ByVal strDescription As String)
-        Try
-            PrivilegeInsertUpdateDelete("INSERT", intLevel, strDescription)
-        Catch myException As Exception
-            LogError("PrivilegeInsert:" + myException.Message)
-        End Try
-
-    End Sub
-
-    Public Sub PrivilegeInsertUpdateDelete(ByVal strOperation As String, ByVal intLevel As Integer, ByVal strDescription As String)
-        Dim cmdPrivilege As SqlClient.SqlCommand
-
-        Try
-
-            cmdPrivilege = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdPrivilege.Connection = sqlConn
-            cmdPrivilege.CommandTimeout = giTIMEOUT
-            cmdPrivilege.CommandType = Data.CommandType.StoredProcedure
-
-            cmdPrivilege.CommandText = "sproc" + strOperation + "Privilege"
-
-            cmdPrivilege.Parameters.Add("@PrivilegeLevel", SqlDbType.Int).Value = intLevel
-            cmdPrivilege.Parameters.Add("@PrivilegeDescription", SqlDbType.VarChar).Value = strDescription
-
-            cmdPrivilege.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("PrivilegeInsertUpdateDelete:" + myException.Message)
-        Finally
-            cmdPrivilege.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("INSERT", "Privilege", "@PrivilegeLevel", intLevel, "@PrivilegeDescription", strDescription)
     End Sub
 
     Function PrivilegeGetDatasetByLevelByDesc(ByVal intLevel As Integer, ByVal strDescription As String) As DataSet
-        Dim dsPrivilegeList As New DataSet
-        Dim sdaPrivilegeList As SqlClient.SqlDataAdapter
-
-        Try
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call ConnectToDatabase()
-            End If
-
-            sdaPrivilegeList = New SqlClient.SqlDataAdapter("sprocSELECTPrivilegeByLevelByDesc", clsDatabaseFunctions.sqlConn)
-            sdaPrivilegeList.SelectCommand.CommandTimeout = giTIMEOUT
-            sdaPrivilegeList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
-
-            sdaPrivilegeList.SelectCommand.Parameters.Add("@PrivilegeLevel", SqlDbType.Int).Value = intLevel
-            sdaPrivilegeList.SelectCommand.Parameters.Add("@PrivilegeDescription", SqlDbType.VarChar).Value = strDescription
-
-            sdaPrivilegeList.Fill(dsPrivilegeList)
-
-        Catch myException As Exception
-            LogError("PrivilegeGetDatasetByLevelByDesc:" + myException.Message)
-        End Try
-
-        PrivilegeGetDatasetByLevelByDesc = dsPrivilegeList
-
+        PrivilegeGetDatasetByLevelByDesc = ProcedureGetDataset("PrivilegeByLevelByDesc", "@PrivilegeLevel", intLevel, "@PrivilegeDescription", strDescription)
     End Function
 
 #End Region
 
 #Region "Users"
     Public Sub UsersUpdate(ByVal intUserID As Integer, ByVal strUsername As String, ByVal strPassword As String, ByVal intPrivilegeID As Integer, ByVal blnIsActive As Boolean)
-        Try
-            UsersInsertUpdateDelete("UPDATE", intUserID, strUsername, strPassword, intPrivilegeID, blnIsActive)
-        Catch myException As Exception
-            LogError("UsersUpdate:" + myException.Message)
-        End Try
-
+        ProcedureInsertUpdateDelete("UPDATE", "Users", "@UserID", intUserID, "@Username", strUsername, "@UserPassword", strPassword, "@PrivilegeID", intPrivilegeID, "@UserIsActive", blnIsActive)
     End Sub
 
+    ' A new row gets its ID from the database.
     Public Sub UsersInsert(ByVal strUsername As String, ByVal strPassword As String, ByVal intPrivilegeID As Integer, ByVal blnIsActive As Boolean)
-        Try
-            UsersInsertUpdateDelete("INSERT", 0, strUsername, strPassword, intPrivilegeID, blnIsActive)
-        Catch myException As Exception
-            LogError("UsersInsert:" + myException.Message)
-        End Try
-
-    End Sub
-
-    Public Sub UsersInsertUpdateDelete(ByVal strOperation As String, ByVal intUserID As Integer, ByVal strUsername As String, ByVal strPassword As String, ByVal intPrivilegeID As Integer, ByVal blnIsActive As Boolean)
-        Dim cmdUsers As SqlClient.SqlCommand
-
-        Try
-
-            cmdUsers = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdUsers.Connection = sqlConn
-            cmdUsers.CommandTimeout = giTIMEOUT
-            cmdUsers.CommandType = Data.CommandType.StoredProcedure
-
-            cmdUsers.CommandText = "sproc" + strOperation + "Users"
-
-            ' A new row gets its ID from the database.
-            If strOperation <> "INSERT" Then cmdUsers.Parameters.Add("@UserID", SqlDbType.Int).Value = intUserID
-            cmdUsers.Parameters.Add("@Username", SqlDbType.VarChar).Value = strUsername
-            cmdUsers.Parameters.Add("@UserPassword", SqlDbType.VarChar).Value = strPassword
-            cmdUsers.Parameters.Add("@PrivilegeID", SqlDbType.Int).Value = intPrivilegeID
-            cmdUsers.Parameters.Add("@UserIsActive", SqlDbType.Bit).Value = blnIsActive
-
-            cmdUsers.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("UsersInsertUpdateDelete:" + myException.Message)
-        Finally
-            cmdUsers.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("INSERT", "Users", "@Username", strUsername, "@UserPassword", strPassword, "@PrivilegeID", intPrivilegeID, "@UserIsActive", blnIsActive)
     End Sub
 
     Function UsersGetDataset(ByVal strUsername As String, ByVal strPrivilege As String, ByVal blnIsActive As Boolean) As DataSet
-        Dim dsUsersList As New DataSet
-        Dim sdaUsersList As SqlClient.SqlDataAdapter
-
-        Try
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call ConnectToDatabase()
-            End If
-
-            sdaUsersList = New SqlClient.SqlDataAdapter("sprocSELECTUsers", clsDatabaseFunctions.sqlConn)
-            sdaUsersList.SelectCommand.CommandTimeout = giTIMEOUT
-            sdaUsersList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
-
-            sdaUsersList.SelectCommand.Parameters.Add("@Username", SqlDbType.VarChar).Value = strUsername
-            sdaUsersList.SelectCommand.Parameters.Add("@PrivilegeDescription", SqlDbType.VarChar).Value = strPrivilege
-            sdaUsersList.SelectCommand.Parameters.Add("@IsActive", SqlDbType.Bit).Value = blnIsActive
-
-            sdaUsersList.Fill(dsUsersList)
-
-        Catch myException As Exception
-            LogError("UsersGetDataset:" + myException.Message)
-        End Try
-
-        UsersGetDataset = dsUsersList
-
+        UsersGetDataset = ProcedureGetDataset("Users", "@Username", strUsername, "@PrivilegeDescription", strPrivilege, "@IsActive", blnIsActive)
     End Function
 
 #End Region
 
 #Region "AttachmentType"
     Public Sub AttachmentTypeUpdate(ByVal intAttachmentTypeID As Integer, ByVal strDescription As String)
-        Try
-            AttachmentTypeInsertUpdateDelete("UPDATE", intAttachmentTypeID, strDescription)
-        Catch myException As Exception
-            LogError("AttachmentTypeUpdate:" + myException.Message)
-        End Try
-
+        ProcedureInsertUpdateDelete("UPDATE", "AttachmentType", "@AttachmentTypeID", intAttachmentTypeID, "@AttachmentTypeDescription", strDescription)
     End Sub
 
+    ' A new row gets its ID from the database.
     Public Sub AttachmentTypeInsert(ByVal strDescription As String)
-        Try
-            AttachmentTypeInsertUpdateDelete("INSERT", 0, strDescription)
-        Catch myException As Exception
-            LogError("AttachmentTypeInsert:" + myException.Message)
-        End Try
-
-    End Sub
-
-    Public Sub AttachmentTypeInsertUpdateDelete(ByVal strOperation As String, ByVal intAttachmentTypeID As Integer, ByVal strDescription As String)
-        Dim cmdAttachmentType As SqlClient.SqlCommand
-
-        Try
-
-            cmdAttachmentType = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdAttachmentType.Connection = sqlConn
-            cmdAttachmentType.CommandTimeout = giTIMEOUT
-            cmdAttachmentType.CommandType = Data.CommandType.StoredProcedure
-
-            cmdAttachmentType.CommandText = "sproc" + strOperation + "AttachmentType"
-
-            ' A new row gets its ID from the database.
-            If strOperation <> "INSERT" Then cmdAttachmentType.Parameters.Add("@AttachmentTypeID", SqlDbType.Int).Value = intAttachmentTypeID
-            cmdAttachmentType.Parameters.Add("@AttachmentTypeDescription", SqlDbType.VarChar).Value = strDescription
-
-            cmdAttachmentType.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("AttachmentTypeInsertUpdateDelete:" + myException.Message)
-        Finally
-            cmdAttachmentType.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("INSERT", "AttachmentType", "@AttachmentTypeDescription", strDescription)
     End Sub
 
     Function AttachmentTypeGetDataset(ByVal strDescription As String) As DataSet
-        Dim dsAttachmentTypeList As New DataSet
-        Dim sdaAttachmentTypeList As SqlClient.SqlDataAdapter
-
-        Try
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call ConnectToDatabase()
-            End If
-
-            sdaAttachmentTypeList = New SqlClient.SqlDataAdapter("sprocSELECTAttachmentType", clsDatabaseFunctions.sqlConn)
-            sdaAttachmentTypeList.SelectCommand.CommandTimeout = giTIMEOUT
-            sdaAttachmentTypeList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
-
-            sdaAttachmentTypeList.SelectCommand.Parameters.Add("@AttachmentTypeDescription", SqlDbType.VarChar).Value = strDescription
-
-            sdaAttachmentTypeList.Fill(dsAttachmentTypeList)
-
-        Catch myException As Exception
-            LogError("AttachmentTypeGetDataset:" + myException.Message)
-        End Try
-
-        AttachmentTypeGetDataset = dsAttachmentTypeList
-
+        AttachmentTypeGetDataset = ProcedureGetDataset("AttachmentType", "@AttachmentTypeDescription", strDescription)
     End Function
 
 #End Region
 
 #Region "Default"
     Public Sub DefaultUpdate(ByVal intDefaultID As Integer, ByVal strName As String, ByVal strValue As String)
-        Try
-            DefaultInsertUpdateDelete("UPDATE", intDefaultID, strName, strValue)
-        Catch myException As Exception
-            LogError("DefaultUpdate:" + myException.Message)
-        End Try
-
+        ProcedureInsertUpdateDelete("UPDATE", "Default", "@DefaultID", intDefaultID, "@DefaultName", strName, "@DefaultValue", strValue)
     End Sub
 
+    ' A new row gets its ID from the database.
     Public Sub DefaultInsert(ByVal strName As String, ByVal strValue As String)
-        Try
-            DefaultInsertUpdateDelete("INSERT", 0, strName, strValue)
-        Catch myException As Exception
-            LogError("DefaultInsert:" + myException.Message)
-        End Try
-
-    End Sub
-
-    Public Sub DefaultInsertUpdateDelete(ByVal strOperation As String, ByVal intDefaultID As Integer, ByVal strName As String, ByVal strValue As String)
-        Dim cmdDefault As SqlClient.SqlCommand
-
-        Try
-
-            cmdDefault = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdDefault.Connection = sqlConn
-            cmdDefault.CommandTimeout = giTIMEOUT
-            cmdDefault.CommandType = Data.CommandType.StoredProcedure
-
-            cmdDefault.CommandText = "sproc" + strOperation + "Default"
-
-            ' A new row gets its ID from the database.
-            If strOperation <> "INSERT" Then cmdDefault.Parameters.Add("@DefaultID", SqlDbType.Int).Value = intDefaultID
-            cmdDefault.Parameters.Add("@DefaultName", SqlDbType.VarChar).Value = strName
-            cmdDefault.Parameters.Add("@DefaultValue", SqlDbType.VarChar).Value = strValue
-
-            cmdDefault.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("DefaultInsertUpdateDelete:" + myException.Message)
-        Finally
-            cmdDefault.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("INSERT", "Default", "@DefaultName", strName, "@DefaultValue", strValue)
     End Sub
 
     Function DefaultGetDataset() As DataSet
-        Dim dsDefaultList As New DataSet
-        Dim sdaDefaultList As SqlClient.SqlDataAdapter
-
-        Try
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call ConnectToDatabase()
-            End If
-
-            sdaDefaultList = New SqlClient.SqlDataAdapter("sprocSELECTDefault", clsDatabaseFunctions.sqlConn)
-            sdaDefaultList.SelectCommand.CommandTimeout = giTIMEOUT
-            sdaDefaultList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
-
-            sdaDefaultList.Fill(dsDefaultList)
-
-        Catch myException As Exception
-            LogError("DefaultGetDataset:" + myException.Message)
-        End Try
-
-        DefaultGetDataset = dsDefaultList
-
+        DefaultGetDataset = ProcedureGetDataset("Default")
     End Function
 
 #End Region
