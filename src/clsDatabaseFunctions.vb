@@ -1158,819 +1158,134 @@ Module clsDatabaseFunctions
 
 #Region "Contact"
     Public Sub ContactUpdate(ByVal intContactID As Integer, ByVal intCompanyID As Integer, ByVal intSalutationID As Integer, ByVal strFirstName As String, ByVal strLastName As String, ByVal strCode As String, ByVal strPosition As String, ByVal strPhone1 As String, ByVal strPhone2 As String, ByVal strMobile As String, ByVal strFax As String, ByVal strEmail As String, ByVal strNote As String, ByVal intDepartmentID As Integer)
-        Try
-            ContactInsertUpdate("UPDATE", intContactID, intCompanyID, intSalutationID, strFirstName, strLastName, strCode, strPosition, strPhone1, strPhone2, strMobile, strFax, strEmail, strNote, intDepartmentID)
-        Catch myException As Exception
-            LogError("ContactUpdate:" + myException.Message)
-        End Try
-
+        ProcedureInsertUpdateDelete("UPDATE", "Contact", "@ContactID", intContactID, "@CompanyID", intCompanyID, "@SalutationID", intSalutationID, "@ContactFirstName", strFirstName, "@ContactLastName", strLastName, "@ContactCode", strCode, "@ContactPosition", strPosition, "@ContactPhone1", strPhone1, "@ContactPhone2", strPhone2, "@ContactMobile", strMobile, "@ContactFax", strFax, "@ContactEmail", strEmail, "@ContactNote", strNote, "@DepartmentID", intDepartmentID)
     End Sub
 
+    'A contact being inserted has no ID yet
     Public Sub ContactInsert(ByVal intCompanyID As Integer, ByVal intSalutationID As Integer, ByVal strFirstName As String, ByVal strLastName As String, ByVal strCode As String, ByVal strPosition As String, ByVal strPhone1 As String, ByVal strPhone2 As String, ByVal strMobile As String, ByVal strFax As String, ByVal strEmail As String, ByVal strNote As String, ByVal intDepartmentID As Integer)
-        Try
-            ContactInsertUpdate("INSERT", 0, intCompanyID, intSalutationID, strFirstName, strLastName, strCode, strPosition, strPhone1, strPhone2, strMobile, strFax, strEmail, strNote, intDepartmentID)
-        Catch myException As Exception
-            LogError("ContactInsert:" + myException.Message)
-        End Try
-
-    End Sub
-
-    Public Sub ContactInsertUpdate(ByVal strOperation As String, ByVal intContactID As Integer, ByVal intCompanyID As Integer, ByVal intSalutationID As Integer, ByVal strFirstName As String, ByVal strLastName As String, ByVal strCode As String, ByVal strPosition As String, ByVal strPhone1 As String, ByVal strPhone2 As String, ByVal strMobile As String, ByVal strFax As String, ByVal strEmail As String, ByVal strNote As String, ByVal intDepartmentID As Integer)
-        Dim cmdContact As SqlClient.SqlCommand
-
-        Try
-
-            cmdContact = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdContact.Connection = sqlConn
-            cmdContact.CommandTimeout = giTIMEOUT
-            cmdContact.CommandType = Data.CommandType.StoredProcedure
-
-            cmdContact.CommandText = "sproc" + strOperation + "Contact"
-
-            'A contact being inserted has no ID yet
-            If strOperation = "UPDATE" Then cmdContact.Parameters.Add("@ContactID", SqlDbType.Int).Value = intContactID
-            cmdContact.Parameters.Add("@CompanyID", SqlDbType.Int).Value = intCompanyID
-            cmdContact.Parameters.Add("@SalutationID", SqlDbType.Int).Value = intSalutationID
-            cmdContact.Parameters.Add("@ContactFirstName", SqlDbType.VarChar).Value = strFirstName
-            cmdContact.Parameters.Add("@ContactLastName", SqlDbType.VarChar).Value = strLastName
-            cmdContact.Parameters.Add("@ContactCode", SqlDbType.VarChar).Value = strCode
-            cmdContact.Parameters.Add("@ContactPosition", SqlDbType.VarChar).Value = strPosition
-            cmdContact.Parameters.Add("@ContactPhone1", SqlDbType.VarChar).Value = strPhone1
-            cmdContact.Parameters.Add("@ContactPhone2", SqlDbType.VarChar).Value = strPhone2
-            cmdContact.Parameters.Add("@ContactMobile", SqlDbType.VarChar).Value = strMobile
-            cmdContact.Parameters.Add("@ContactFax", SqlDbType.VarChar).Value = strFax
-            cmdContact.Parameters.Add("@ContactEmail", SqlDbType.VarChar).Value = strEmail
-            cmdContact.Parameters.Add("@ContactNote", SqlDbType.VarChar).Value = strNote
-            cmdContact.Parameters.Add("@DepartmentID", SqlDbType.Int).Value = intDepartmentID
-
-            cmdContact.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("ContactInsertUpdate:" + myException.Message)
-        Finally
-            cmdContact.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("INSERT", "Contact", "@CompanyID", intCompanyID, "@SalutationID", intSalutationID, "@ContactFirstName", strFirstName, "@ContactLastName", strLastName, "@ContactCode", strCode, "@ContactPosition", strPosition, "@ContactPhone1", strPhone1, "@ContactPhone2", strPhone2, "@ContactMobile", strMobile, "@ContactFax", strFax, "@ContactEmail", strEmail, "@ContactNote", strNote, "@DepartmentID", intDepartmentID)
     End Sub
 
     Function ContactGetDatasetByCompanyID(ByVal intCompanyID As Integer) As DataSet
-        Dim dsContactList As New DataSet
-        Dim sdaContactList As SqlClient.SqlDataAdapter
-
-        Try
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call ConnectToDatabase()
-            End If
-
-            sdaContactList = New SqlClient.SqlDataAdapter("sprocSELECTContactByCompanyID", clsDatabaseFunctions.sqlConn)
-            sdaContactList.SelectCommand.CommandTimeout = giTIMEOUT
-            sdaContactList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
-
-            sdaContactList.SelectCommand.Parameters.Add("@CompanyID", SqlDbType.Int).Value = intCompanyID
-
-            sdaContactList.Fill(dsContactList)
-
-        Catch myException As Exception
-            LogError("ContactGetDatasetByCompanyID:" + myException.Message)
-        End Try
-
-        ContactGetDatasetByCompanyID = dsContactList
-
+        ContactGetDatasetByCompanyID = ProcedureGetDataset("ContactByCompanyID", "@CompanyID", intCompanyID)
     End Function
 
     Function ContactGetDatasetByContactID(ByVal intContactID As Integer) As DataSet
-        Dim dsContactList As New DataSet
-        Dim sdaContactList As SqlClient.SqlDataAdapter
-
-        Try
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call ConnectToDatabase()
-            End If
-
-            sdaContactList = New SqlClient.SqlDataAdapter("sprocSELECTContactByContactID", clsDatabaseFunctions.sqlConn)
-            sdaContactList.SelectCommand.CommandTimeout = giTIMEOUT
-            sdaContactList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
-
-            sdaContactList.SelectCommand.Parameters.Add("@ContactID", SqlDbType.Int).Value = intContactID
-
-            sdaContactList.Fill(dsContactList)
-
-        Catch myException As Exception
-            LogError("ContactGetDatasetByContactID:" + myException.Message)
-        End Try
-
-        ContactGetDatasetByContactID = dsContactList
-
+        ContactGetDatasetByContactID = ProcedureGetDataset("ContactByContactID", "@ContactID", intContactID)
     End Function
-
 #End Region
 
 #Region "Address"
     Public Sub AddressDelete(ByVal intAddressID As Integer)
-        Dim cmdAddress As SqlClient.SqlCommand
-
-        Try
-
-            cmdAddress = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdAddress.Connection = sqlConn
-            cmdAddress.CommandTimeout = giTIMEOUT
-            cmdAddress.CommandType = Data.CommandType.StoredProcedure
-
-            cmdAddress.CommandText = "sprocDELETEAddress"
-
-            cmdAddress.Parameters.Add("@AddressID", SqlDbType.Int).Value = intAddressID
-
-            cmdAddress.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("AddressDelete:" + myException.Message)
-        Finally
-            cmdAddress.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("DELETE", "Address", "@AddressID", intAddressID)
     End Sub
 
     Public Sub AddressUpdate(ByVal intAddressID As Integer, ByVal strLine1 As String, ByVal strLine2 As String, ByVal intAddressTypeID As Integer, ByVal intSuburbID As Integer, ByVal intStateID As Integer, ByVal intPostcodeID As Integer, ByVal intCountryID As Integer, ByVal intCompanyID As Integer)
-        Try
-            AddressInsertUpdate("UPDATE", intAddressID, strLine1, strLine2, intAddressTypeID, intSuburbID, intStateID, intPostcodeID, intCountryID, intCompanyID)
-        Catch myException As Exception
-            LogError("AddressUpdate:" + myException.Message)
-        End Try
-
+        ProcedureInsertUpdateDelete("UPDATE", "Address", "@AddressID", intAddressID, "@AddressLine1", strLine1, "@AddressLine2", strLine2, "@AddressTypeID", intAddressTypeID, "@SuburbID", intSuburbID, "@StateID", intStateID, "@PostcodeID", intPostcodeID, "@CountryID", intCountryID, "@CompanyID", intCompanyID)
     End Sub
 
+    'An address being inserted has no ID yet
     Public Sub AddressInsert(ByVal strLine1 As String, ByVal strLine2 As String, ByVal intAddressTypeID As Integer, ByVal intSuburbID As Integer, ByVal intStateID As Integer, ByVal intPostcodeID As Integer, ByVal intCountryID As Integer, ByVal intCompanyID As Integer)
-        Try
-            AddressInsertUpdate("INSERT", 0, strLine1, strLine2, intAddressTypeID, intSuburbID, intStateID, intPostcodeID, intCountryID, intCompanyID)
-        Catch myException As Exception
-            LogError("AddressInsert:" + myException.Message)
-        End Try
-
-    End Sub
-
-    Public Sub AddressInsertUpdate(ByVal strOperation As String, ByVal intAddressID As Integer, ByVal strLine1 As String, ByVal strLine2 As String, ByVal intAddressTypeID As Integer, ByVal intSuburbID As Integer, ByVal intStateID As Integer, ByVal intPostcodeID As Integer, ByVal intCountryID As Integer, ByVal intCompanyID As Integer)
-        Dim cmdAddress As SqlClient.SqlCommand
-
-        Try
-
-            cmdAddress = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdAddress.Connection = sqlConn
-            cmdAddress.CommandTimeout = giTIMEOUT
-            cmdAddress.CommandType = Data.CommandType.StoredProcedure
-
-            cmdAddress.CommandText = "sproc" + strOperation + "Address"
-
-            'An address being inserted has no ID yet
-            If strOperation = "UPDATE" Then cmdAddress.Parameters.Add("@AddressID", SqlDbType.Int).Value = intAddressID
-            cmdAddress.Parameters.Add("@AddressLine1", SqlDbType.VarChar).Value = strLine1
-            cmdAddress.Parameters.Add("@AddressLine2", SqlDbType.VarChar).Value = strLine2
-            cmdAddress.Parameters.Add("@AddressTypeID", SqlDbType.Int).Value = intAddressTypeID
-            cmdAddress.Parameters.Add("@SuburbID", SqlDbType.Int).Value = intSuburbID
-            cmdAddress.Parameters.Add("@StateID", SqlDbType.Int).Value = intStateID
-            cmdAddress.Parameters.Add("@PostcodeID", SqlDbType.Int).Value = intPostcodeID
-            cmdAddress.Parameters.Add("@CountryID", SqlDbType.Int).Value = intCountryID
-            cmdAddress.Parameters.Add("@CompanyID", SqlDbType.Int).Value = intCompanyID
-
-            cmdAddress.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("AddressInsertUpdate:" + myException.Message)
-        Finally
-            cmdAddress.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("INSERT", "Address", "@AddressLine1", strLine1, "@AddressLine2", strLine2, "@AddressTypeID", intAddressTypeID, "@SuburbID", intSuburbID, "@StateID", intStateID, "@PostcodeID", intPostcodeID, "@CountryID", intCountryID, "@CompanyID", intCompanyID)
     End Sub
 
     Function AddressGetDataset(ByVal intCompanyID As Integer) As DataSet
-        Dim dsAddressList As New DataSet
-        Dim sdaAddressList As SqlClient.SqlDataAdapter
-
-        Try
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call ConnectToDatabase()
-            End If
-
-            sdaAddressList = New SqlClient.SqlDataAdapter("sprocSELECTAddress", clsDatabaseFunctions.sqlConn)
-            sdaAddressList.SelectCommand.CommandTimeout = giTIMEOUT
-            sdaAddressList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
-
-            sdaAddressList.SelectCommand.Parameters.Add("@CompanyID", SqlDbType.Int).Value = intCompanyID
-
-            sdaAddressList.Fill(dsAddressList)
-
-        Catch myException As Exception
-            LogError("AddressGetDataset:" + myException.Message)
-        End Try
-
-        AddressGetDataset = dsAddressList
-
+        AddressGetDataset = ProcedureGetDataset("Address", "@CompanyID", intCompanyID)
     End Function
-
 #End Region
 
 #Region "AddressType"
     Function AddressTypeGetDataset(ByVal strAddressTypeName As String) As DataSet
-        Dim dsAddressTypeList As New DataSet
-        Dim sdaAddressTypeList As SqlClient.SqlDataAdapter
-
-        Try
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call ConnectToDatabase()
-            End If
-
-            sdaAddressTypeList = New SqlClient.SqlDataAdapter("sprocSELECTAddressType", clsDatabaseFunctions.sqlConn)
-            sdaAddressTypeList.SelectCommand.CommandTimeout = giTIMEOUT
-            sdaAddressTypeList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
-
-            sdaAddressTypeList.SelectCommand.Parameters.Add("@AddressTypeName", SqlDbType.VarChar).Value = strAddressTypeName
-
-            sdaAddressTypeList.Fill(dsAddressTypeList)
-
-        Catch myException As Exception
-            LogError("AddressTypeGetDataset:" + myException.Message)
-        End Try
-
-        AddressTypeGetDataset = dsAddressTypeList
-
+        AddressTypeGetDataset = ProcedureGetDataset("AddressType", "@AddressTypeName", strAddressTypeName)
     End Function
 
     Public Sub AddressTypeInsert(ByVal strAddressTypeName As String, ByVal blnIsActive As Boolean)
-        Dim cmdAddressType As SqlClient.SqlCommand
-
-        Try
-
-            cmdAddressType = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdAddressType.Connection = sqlConn
-            cmdAddressType.CommandTimeout = giTIMEOUT
-            cmdAddressType.CommandType = Data.CommandType.StoredProcedure
-
-            cmdAddressType.CommandText = "sprocINSERTAddressType"
-
-            cmdAddressType.Parameters.Add("@AddressTypeName", SqlDbType.VarChar).Value = strAddressTypeName
-            cmdAddressType.Parameters.Add("@AddressTypeIsActive", SqlDbType.Bit).Value = blnIsActive
-
-            cmdAddressType.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("AddressTypeInsert:" + myException.Message)
-        Finally
-            cmdAddressType.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("INSERT", "AddressType", "@AddressTypeName", strAddressTypeName, "@AddressTypeIsActive", blnIsActive)
     End Sub
-
 #End Region
 
 #Region "Suburb"
     Function SuburbGetDataset(ByVal strSuburbName As String) As DataSet
-        Dim dsSuburbList As New DataSet
-        Dim sdaSuburbList As SqlClient.SqlDataAdapter
-
-        Try
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call ConnectToDatabase()
-            End If
-
-            sdaSuburbList = New SqlClient.SqlDataAdapter("sprocSELECTSuburb", clsDatabaseFunctions.sqlConn)
-            sdaSuburbList.SelectCommand.CommandTimeout = giTIMEOUT
-            sdaSuburbList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
-
-            sdaSuburbList.SelectCommand.Parameters.Add("@SuburbName", SqlDbType.VarChar).Value = strSuburbName
-
-            sdaSuburbList.Fill(dsSuburbList)
-
-        Catch myException As Exception
-            LogError("SuburbGetDataset:" + myException.Message)
-        End Try
-
-        SuburbGetDataset = dsSuburbList
-
+        SuburbGetDataset = ProcedureGetDataset("Suburb", "@SuburbName", strSuburbName)
     End Function
 
     Public Sub SuburbInsert(ByVal strSuburbName As String)
-        Dim cmdSuburb As SqlClient.SqlCommand
-
-        Try
-
-            cmdSuburb = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdSuburb.Connection = sqlConn
-            cmdSuburb.CommandTimeout = giTIMEOUT
-            cmdSuburb.CommandType = Data.CommandType.StoredProcedure
-
-            cmdSuburb.CommandText = "sprocINSERTSuburb"
-
-            cmdSuburb.Parameters.Add("@SuburbName", SqlDbType.VarChar).Value = strSuburbName
-
-            cmdSuburb.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("SuburbInsert:" + myException.Message)
-        Finally
-            cmdSuburb.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("INSERT", "Suburb", "@SuburbName", strSuburbName)
     End Sub
-
 #End Region
 
 #Region "Postcode"
     Function PostcodeGetDataset(ByVal strPostcodeNumber As String) As DataSet
-        Dim dsPostcodeList As New DataSet
-        Dim sdaPostcodeList As SqlClient.SqlDataAdapter
-
-        Try
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call ConnectToDatabase()
-            End If
-
-            sdaPostcodeList = New SqlClient.SqlDataAdapter("sprocSELECTPostcode", clsDatabaseFunctions.sqlConn)
-            sdaPostcodeList.SelectCommand.CommandTimeout = giTIMEOUT
-            sdaPostcodeList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
-
-            sdaPostcodeList.SelectCommand.Parameters.Add("@PostcodeNumber", SqlDbType.VarChar).Value = strPostcodeNumber
-
-            sdaPostcodeList.Fill(dsPostcodeList)
-
-        Catch myException As Exception
-            LogError("PostcodeGetDataset:" + myException.Message)
-        End Try
-
-        PostcodeGetDataset = dsPostcodeList
-
+        PostcodeGetDataset = ProcedureGetDataset("Postcode", "@PostcodeNumber", strPostcodeNumber)
     End Function
 
     Function PostcodeGetDatasetByPostCodeID(ByVal intPostcodeID As Integer) As DataSet
-        Dim dsPostcodeList As New DataSet
-        Dim sdaPostcodeList As SqlClient.SqlDataAdapter
-
-        Try
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call ConnectToDatabase()
-            End If
-
-            sdaPostcodeList = New SqlClient.SqlDataAdapter("sprocSELECTPostcodeByPostCodeID", clsDatabaseFunctions.sqlConn)
-            sdaPostcodeList.SelectCommand.CommandTimeout = giTIMEOUT
-            sdaPostcodeList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
-
-            sdaPostcodeList.SelectCommand.Parameters.Add("@PostcodeID", SqlDbType.Int).Value = intPostcodeID
-
-            sdaPostcodeList.Fill(dsPostcodeList)
-
-        Catch myException As Exception
-            LogError("PostcodeGetDatasetByPostCodeID:" + myException.Message)
-        End Try
-
-        PostcodeGetDatasetByPostCodeID = dsPostcodeList
-
+        PostcodeGetDatasetByPostCodeID = ProcedureGetDataset("PostcodeByPostCodeID", "@PostcodeID", intPostcodeID)
     End Function
 
     Public Sub PostcodeInsert(ByVal strPostcodeNumber As String)
-        Dim cmdPostcode As SqlClient.SqlCommand
-
-        Try
-
-            cmdPostcode = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdPostcode.Connection = sqlConn
-            cmdPostcode.CommandTimeout = giTIMEOUT
-            cmdPostcode.CommandType = Data.CommandType.StoredProcedure
-
-            cmdPostcode.CommandText = "sprocINSERTPostcode"
-
-            cmdPostcode.Parameters.Add("@PostcodeNumber", SqlDbType.VarChar).Value = strPostcodeNumber
-
-            cmdPostcode.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("PostcodeInsert:" + myException.Message)
-        Finally
-            cmdPostcode.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("INSERT", "Postcode", "@PostcodeNumber", strPostcodeNumber)
     End Sub
 
     Public Sub PostcodeUpdate(ByVal intPostcodeID As Integer, ByVal strPostcodeNumber As String)
-        Dim cmdPostcode As SqlClient.SqlCommand
-
-        Try
-
-            cmdPostcode = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdPostcode.Connection = sqlConn
-            cmdPostcode.CommandTimeout = giTIMEOUT
-            cmdPostcode.CommandType = Data.CommandType.StoredProcedure
-
-            cmdPostcode.CommandText = "sprocUPDATEPostcode"
-
-            cmdPostcode.Parameters.Add("@PostcodeID", SqlDbType.Int).Value = intPostcodeID
-            cmdPostcode.Parameters.Add("@PostcodeNumber", SqlDbType.VarChar).Value = strPostcodeNumber
-
-            cmdPostcode.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("PostcodeUpdate:" + myException.Message)
-        Finally
-            cmdPostcode.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("UPDATE", "Postcode", "@PostcodeID", intPostcodeID, "@PostcodeNumber", strPostcodeNumber)
     End Sub
-
 #End Region
 
 #Region "State"
     Function StateGetDataset(ByVal strStateName As String) As DataSet
-        Dim dsStateList As New DataSet
-        Dim sdaStateList As SqlClient.SqlDataAdapter
-
-        Try
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call ConnectToDatabase()
-            End If
-
-            sdaStateList = New SqlClient.SqlDataAdapter("sprocSELECTState", clsDatabaseFunctions.sqlConn)
-            sdaStateList.SelectCommand.CommandTimeout = giTIMEOUT
-            sdaStateList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
-
-            sdaStateList.SelectCommand.Parameters.Add("@StateName", SqlDbType.VarChar).Value = strStateName
-
-            sdaStateList.Fill(dsStateList)
-
-        Catch myException As Exception
-            LogError("StateGetDataset:" + myException.Message)
-        End Try
-
-        StateGetDataset = dsStateList
-
+        StateGetDataset = ProcedureGetDataset("State", "@StateName", strStateName)
     End Function
 
     Public Sub StateInsert(ByVal strStateName As String)
-        Dim cmdState As SqlClient.SqlCommand
-
-        Try
-
-            cmdState = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdState.Connection = sqlConn
-            cmdState.CommandTimeout = giTIMEOUT
-            cmdState.CommandType = Data.CommandType.StoredProcedure
-
-            cmdState.CommandText = "sprocINSERTState"
-
-            cmdState.Parameters.Add("@StateName", SqlDbType.VarChar).Value = strStateName
-
-            cmdState.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("StateInsert:" + myException.Message)
-        Finally
-            cmdState.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("INSERT", "State", "@StateName", strStateName)
     End Sub
-
 #End Region
 
 #Region "TradingNames"
     Function TradingNamesGetDataset(ByVal intCompanyID As Integer) As DataSet
-        Dim dsTradingNamesList As New DataSet
-        Dim sdaTradingNamesList As SqlClient.SqlDataAdapter
-
-        Try
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call ConnectToDatabase()
-            End If
-
-            sdaTradingNamesList = New SqlClient.SqlDataAdapter("sprocSELECTTradingNames", clsDatabaseFunctions.sqlConn)
-            sdaTradingNamesList.SelectCommand.CommandTimeout = giTIMEOUT
-            sdaTradingNamesList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
-
-            sdaTradingNamesList.SelectCommand.Parameters.Add("@CompanyID", SqlDbType.Int).Value = intCompanyID
-
-            sdaTradingNamesList.Fill(dsTradingNamesList)
-
-        Catch myException As Exception
-            LogError("TradingNamesGetDataset:" + myException.Message)
-        End Try
-
-        TradingNamesGetDataset = dsTradingNamesList
-
+        TradingNamesGetDataset = ProcedureGetDataset("TradingNames", "@CompanyID", intCompanyID)
     End Function
 
     Function TradingNamesGetDatasetByTradingNameID(ByVal intTradingNameID As Integer) As DataSet
-        Dim dsTradingNamesList As New DataSet
-        Dim sdaTradingNamesList As SqlClient.SqlDataAdapter
-
-        Try
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call ConnectToDatabase()
-            End If
-
-            sdaTradingNamesList = New SqlClient.SqlDataAdapter("sprocSELECTTradingNamesByTradingNameID", clsDatabaseFunctions.sqlConn)
-            sdaTradingNamesList.SelectCommand.CommandTimeout = giTIMEOUT
-            sdaTradingNamesList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
-
-            sdaTradingNamesList.SelectCommand.Parameters.Add("@TradingNameID", SqlDbType.Int).Value = intTradingNameID
-
-            sdaTradingNamesList.Fill(dsTradingNamesList)
-
-        Catch myException As Exception
-            LogError("TradingNamesGetDatasetByTradingNameID:" + myException.Message)
-        End Try
-
-        TradingNamesGetDatasetByTradingNameID = dsTradingNamesList
-
+        TradingNamesGetDatasetByTradingNameID = ProcedureGetDataset("TradingNamesByTradingNameID", "@TradingNameID", intTradingNameID)
     End Function
 
     Public Sub TradingNamesInsert(ByVal strDescription As String, ByVal strCode As String, ByVal intCompanyID As Integer)
-        Dim cmdTradingNames As SqlClient.SqlCommand
-
-        Try
-
-            cmdTradingNames = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdTradingNames.Connection = sqlConn
-            cmdTradingNames.CommandTimeout = giTIMEOUT
-            cmdTradingNames.CommandType = Data.CommandType.StoredProcedure
-
-            cmdTradingNames.CommandText = "sprocINSERTTradingNames"
-
-            cmdTradingNames.Parameters.Add("@TradingNameDescription", SqlDbType.VarChar).Value = strDescription
-            cmdTradingNames.Parameters.Add("@TradingNameCode", SqlDbType.VarChar).Value = strCode
-            cmdTradingNames.Parameters.Add("@CompanyID", SqlDbType.Int).Value = intCompanyID
-
-            cmdTradingNames.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("TradingNamesInsert:" + myException.Message)
-        Finally
-            cmdTradingNames.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("INSERT", "TradingNames", "@TradingNameDescription", strDescription, "@TradingNameCode", strCode, "@CompanyID", intCompanyID)
     End Sub
 
     Public Sub TradingNamesUpdate(ByVal intTradingNameID As Integer, ByVal strCode As String, ByVal strDescription As String)
-        Dim cmdTradingNames As SqlClient.SqlCommand
-
-        Try
-
-            cmdTradingNames = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdTradingNames.Connection = sqlConn
-            cmdTradingNames.CommandTimeout = giTIMEOUT
-            cmdTradingNames.CommandType = Data.CommandType.StoredProcedure
-
-            cmdTradingNames.CommandText = "sprocUPDATETradingNames"
-
-            cmdTradingNames.Parameters.Add("@TradingNameID", SqlDbType.Int).Value = intTradingNameID
-            cmdTradingNames.Parameters.Add("@TradingNameCode", SqlDbType.VarChar).Value = strCode
-            cmdTradingNames.Parameters.Add("@TradingNameDescription", SqlDbType.VarChar).Value = strDescription
-
-            cmdTradingNames.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("TradingNamesUpdate:" + myException.Message)
-        Finally
-            cmdTradingNames.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("UPDATE", "TradingNames", "@TradingNameID", intTradingNameID, "@TradingNameCode", strCode, "@TradingNameDescription", strDescription)
     End Sub
 
     Public Sub TradingNamesDelete(ByVal intTradingNameID As Integer)
-        Dim cmdTradingNames As SqlClient.SqlCommand
-
-        Try
-
-            cmdTradingNames = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdTradingNames.Connection = sqlConn
-            cmdTradingNames.CommandTimeout = giTIMEOUT
-            cmdTradingNames.CommandType = Data.CommandType.StoredProcedure
-
-            cmdTradingNames.CommandText = "sprocDELETETradingNames"
-
-            cmdTradingNames.Parameters.Add("@TradingNameID", SqlDbType.Int).Value = intTradingNameID
-
-            cmdTradingNames.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("TradingNamesDelete:" + myException.Message)
-        Finally
-            cmdTradingNames.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("DELETE", "TradingNames", "@TradingNameID", intTradingNameID)
     End Sub
-
 #End Region
 
 #Region "Attachment"
     Function AttachmentGetDataset(ByVal intAttachmentID As Integer) As DataSet
-        Dim dsAttachmentList As New DataSet
-        Dim sdaAttachmentList As SqlClient.SqlDataAdapter
-
-        Try
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call ConnectToDatabase()
-            End If
-
-            sdaAttachmentList = New SqlClient.SqlDataAdapter("sprocSELECTAttachment", clsDatabaseFunctions.sqlConn)
-            sdaAttachmentList.SelectCommand.CommandTimeout = giTIMEOUT
-            sdaAttachmentList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
-
-            sdaAttachmentList.SelectCommand.Parameters.Add("@AttachmentID", SqlDbType.Int).Value = intAttachmentID
-
-            sdaAttachmentList.Fill(dsAttachmentList)
-
-        Catch myException As Exception
-            LogError("AttachmentGetDataset:" + myException.Message)
-        End Try
-
-        AttachmentGetDataset = dsAttachmentList
-
+        AttachmentGetDataset = ProcedureGetDataset("Attachment", "@AttachmentID", intAttachmentID)
     End Function
 
     Public Sub AttachmentInsert(ByVal strFileName As String, ByVal intAttachmentTypeID As Integer, ByVal intForeignID As Integer)
-        Dim cmdAttachment As SqlClient.SqlCommand
-
-        Try
-
-            cmdAttachment = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdAttachment.Connection = sqlConn
-            cmdAttachment.CommandTimeout = giTIMEOUT
-            cmdAttachment.CommandType = Data.CommandType.StoredProcedure
-
-            cmdAttachment.CommandText = "sprocINSERTAttachment"
-
-            cmdAttachment.Parameters.Add("@AttachmentFileName", SqlDbType.VarChar).Value = strFileName
-            cmdAttachment.Parameters.Add("@AttachmentTypeID", SqlDbType.Int).Value = intAttachmentTypeID
-            cmdAttachment.Parameters.Add("@AttachmentForeignID", SqlDbType.Int).Value = intForeignID
-
-            cmdAttachment.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("AttachmentInsert:" + myException.Message)
-        Finally
-            cmdAttachment.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("INSERT", "Attachment", "@AttachmentFileName", strFileName, "@AttachmentTypeID", intAttachmentTypeID, "@AttachmentForeignID", intForeignID)
     End Sub
 
     Public Sub AttachmentUpdate(ByVal intAttachmentID As Integer, ByVal strFileName As String, ByVal intAttachmentTypeID As Integer, ByVal intForeignID As Integer)
-        Dim cmdAttachment As SqlClient.SqlCommand
-
-        Try
-
-            cmdAttachment = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdAttachment.Connection = sqlConn
-            cmdAttachment.CommandTimeout = giTIMEOUT
-            cmdAttachment.CommandType = Data.CommandType.StoredProcedure
-
-            cmdAttachment.CommandText = "sprocUPDATEAttachment"
-
-            cmdAttachment.Parameters.Add("@AttachmentID", SqlDbType.Int).Value = intAttachmentID
-            cmdAttachment.Parameters.Add("@AttachmentFileName", SqlDbType.VarChar).Value = strFileName
-            cmdAttachment.Parameters.Add("@AttachmentTypeID", SqlDbType.Int).Value = intAttachmentTypeID
-            cmdAttachment.Parameters.Add("@AttachmentForeignID", SqlDbType.Int).Value = intForeignID
-
-            cmdAttachment.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("AttachmentUpdate:" + myException.Message)
-        Finally
-            cmdAttachment.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("UPDATE", "Attachment", "@AttachmentID", intAttachmentID, "@AttachmentFileName", strFileName, "@AttachmentTypeID", intAttachmentTypeID, "@AttachmentForeignID", intForeignID)
     End Sub
-
 #End Region
 
 #Region "License"
     Function LicenseGetDataset(ByVal strFieldName As String, ByVal strFieldValue As String) As DataSet
-        Dim dsLicenseList As New DataSet
-        Dim sdaLicenseList As SqlClient.SqlDataAdapter
-
-        Try
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call ConnectToDatabase()
-            End If
-
-            sdaLicenseList = New SqlClient.SqlDataAdapter("sprocSELECTLicense", clsDatabaseFunctions.sqlConn)
-            sdaLicenseList.SelectCommand.CommandTimeout = giTIMEOUT
-            sdaLicenseList.SelectCommand.CommandType = Data.CommandType.StoredProcedure
-
-            sdaLicenseList.SelectCommand.Parameters.Add("@LicenseFieldName", SqlDbType.VarChar).Value = strFieldName
-            sdaLicenseList.SelectCommand.Parameters.Add("@LicenseFieldValue", SqlDbType.VarChar).Value = strFieldValue
-
-            sdaLicenseList.Fill(dsLicenseList)
-
-        Catch myException As Exception
-            LogError("LicenseGetDataset:" + myException.Message)
-        End Try
-
-        LicenseGetDataset = dsLicenseList
-
+        LicenseGetDataset = ProcedureGetDataset("License", "@LicenseFieldName", strFieldName, "@LicenseFieldValue", strFieldValue)
     End Function
 
     Public Sub LicenseInsert(ByVal strFieldName As String, ByVal strFieldValue As String)
-        Dim cmdLicense As SqlClient.SqlCommand
-
-        Try
-
-            cmdLicense = New SqlClient.SqlCommand
-
-            'OPen Connection
-            If Not clsDatabaseFunctions.sqlConn.State = Data.ConnectionState.Open Then
-                Call clsDatabaseFunctions.ConnectToDatabase()
-            End If
-
-            cmdLicense.Connection = sqlConn
-            cmdLicense.CommandTimeout = giTIMEOUT
-            cmdLicense.CommandType = Data.CommandType.StoredProcedure
-
-            cmdLicense.CommandText = "sprocINSERTLicense"
-
-            cmdLicense.Parameters.Add("@LicenseFieldName", SqlDbType.VarChar).Value = strFieldName
-            cmdLicense.Parameters.Add("@LicenseFieldValue", SqlDbType.VarChar).Value = strFieldValue
-
-            cmdLicense.ExecuteNonQuery()
-
-        Catch myException As Exception
-            LogError("LicenseInsert:" + myException.Message)
-        Finally
-            cmdLicense.Dispose()
-        End Try
+        ProcedureInsertUpdateDelete("INSERT", "License", "@LicenseFieldName", strFieldName, "@LicenseFieldValue", strFieldValue)
     End Sub
-
 #End Region
 
 
