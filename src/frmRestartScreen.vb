@@ -10,12 +10,14 @@ Public Class frmRestartScreen
             Application.Restart()
         Else
             Process.Start("mono", """" & Application.ExecutablePath & """")
-            Application.Exit()
+            End
         End If
     End Sub
 
+    ' The program ends with End, not Application.Exit: this screen may run inside the message loop of
+    ' the window that opened it (Server Settings), a loop that Application.Exit leaves spinning under Mono.
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        Application.Exit()
+        End
     End Sub
 
 End Class

@@ -58,7 +58,7 @@ Module mdlStartUp
 
     Private Sub KillProces()
 
-        Dim p() As Process = Process.GetProcesses 'gets all processes
+        Dim p() As Process = Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName) 'gets the processes of this program's name
 
         For Each x As Process In p
             If x.ProcessName = Process.GetCurrentProcess.ProcessName Then 'if a process of the same name as your application

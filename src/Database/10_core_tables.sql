@@ -26,9 +26,11 @@ CREATE TABLE IF NOT EXISTS Login (
     UserID integer NOT NULL DEFAULT 0
 );
 
--- Settings the quote, report and e-mail jobs read (GST in percent; PDFs go to a folder of this machine).
+-- Settings the quote, report and e-mail jobs read (GST in percent; PDFs go to a folder of this machine;
+-- the e-mails' HTML template ships beside the program, which runs in its own folder).
 INSERT INTO Configuration (ConfigurationName, ConfigurationValue) VALUES
-    ('GST', '10'), ('Freight', '0'), ('Report PDF Path', '/tmp/ValtatiaQuote/Reports')
+    ('GST', '10'), ('Freight', '0'), ('Report PDF Path', '/tmp/ValtatiaQuote/Reports'),
+    ('Email Signature', 'EmailSignature.htm')
 ON CONFLICT DO NOTHING;
 
 -- The login a new database is entered with (README): Administrator / admin, user 1.

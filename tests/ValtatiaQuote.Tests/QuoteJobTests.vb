@@ -347,6 +347,7 @@ Public Class QuoteJobTests
     <Fact>
     Public Sub QuoteFormPreviewsAndEmailsTheQuoteAndAFollowupAsTheListEmailsAFollowup()
         Dim strSignature As String = Path.Combine(Path.GetTempPath(), "quote-signature.html")
+        Dim strShipped As String = ConfigurationGetDataset("Email Signature", "", "").Tables(0).Rows(0)(1)
         File.WriteAllText(strSignature, "<p>!MessageBody!</p><p>!EmployeeName!, employee@company.example</p>")
         Config("Email Signature", strSignature)
         Dim strNo As String = Unique()
@@ -367,6 +368,7 @@ Public Class QuoteJobTests
             End Sub))
             Run(Sub() Click(view.uebQuote, "Quote", "Email Followup"))
         End Using
+        Config("Email Signature", strShipped)
         Assert.True(blnPdfAtPreview)
         Assert.Equal("Quote Email was sent,Email Followup was sent", strNotes)
 

@@ -81,6 +81,12 @@ Public Class ReportEmailTests
         Assert.Contains("Subject: " & strName & vbCrLf, strEml)
         Assert.Contains("filename=""" & strName & ".pdf""", strEml)
         Assert.Contains(Convert.ToBase64String(File.ReadAllBytes(Path.Combine(strPdfFolder, strName & ".pdf"))), strEml.Replace(vbCrLf, ""))
+        ' The message and the employee's name reach the body through the template that the schema's
+        ' "Email Signature" row names and that ships beside the program.
+        Dim strBody As String = Encoding.UTF8.GetString(Convert.FromBase64String(strEml.Split({"base64" & vbCrLf & vbCrLf}, StringSplitOptions.None)(1).Split("-"c)(0)))
+        Assert.Contains("Dear Anna Buyer</font>", strBody)
+        Assert.Contains("Thank you for the opportunity to quote on your requirements.", strBody)
+        Assert.Contains(">Eric Seller</font>", strBody)
         Assert.Equal("Quote Email was sent", clsDatabaseFunctions.QuoteFollowupGetDatasetByQuoteID(lngQuoteID).Tables(0).Rows(0)("QuoteFollowupNote"))
     End Sub
 

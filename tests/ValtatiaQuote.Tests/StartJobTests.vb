@@ -112,6 +112,21 @@ Public Class StartJobTests
     End Sub
 
     <Fact>
+    Public Sub TheStartEndsItsOtherCopiesWhileOtherProcessesEnd()
+        ' Processes that end while KillProces looks for the program's other copies don't stop the start.
+        Dim kill = GetType(mdlStartUp).GetMethod("KillProces", BindingFlags.NonPublic Or BindingFlags.Static)
+        Using churn = Diagnostics.Process.Start("sh", "-c ""while :; do sleep 0.02 & sleep 0.05; done""")
+            Try
+                For i As Integer = 1 To 100
+                    kill.Invoke(Nothing, Nothing)
+                Next
+            Finally
+                churn.Kill()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EachMainWindowEntryOpensItsPage()
         Dim entries = {"Quotes", "Quotes", "frmQuoteView", "Companies", "Companies", "frmCompanyView",
                        "Companies", "Company Information", "frmCompanyInfoView", "Companies", "Company Types", "frmCompanyTypeView",
