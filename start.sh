@@ -8,5 +8,8 @@ stubs/services.sh
 dotnet build src/ValtatiaQuote.vbproj -nologo -v q
 export MONO_IOMAP=all
 cd src/bin/Debug/net48
-if [ -z "${DISPLAY:-}" ]; then exec xvfb-run -a mono ValtatiaQuote.exe "$@"; fi
+# Under xvfb-run the virtual display lasts while a copy of the program runs, the one "Restart Now" starts too.
+if [ -z "${DISPLAY:-}" ]; then
+  exec xvfb-run -a sh -c 'mono ValtatiaQuote.exe "$@"; while pgrep -f "^[^ ]*mono [^ ]*ValtatiaQuote[.]exe" >/dev/null; do sleep 1; done' sh "$@"
+fi
 exec mono ValtatiaQuote.exe "$@"
