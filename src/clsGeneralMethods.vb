@@ -19,7 +19,7 @@ Public Class clsGeneralMethods
 
         Try
             ' Open file for reading
-            FS = New FileStream(strFileName, FileMode.Open)
+            FS = New FileStream(strFileName, FileMode.Open, FileAccess.Read)
             'Open the file for reading to Filestream object
 
             FI = New FileInfo(strFileName)
@@ -64,7 +64,9 @@ Public Class clsGeneralMethods
             mstream = New MemoryStream(bytePicture)
 
             'Read the stream  into an image object
-            bitPicture = Bitmap.FromStream(mstream)
+            Using imgFromStream As Image = Bitmap.FromStream(mstream)
+                bitPicture = New Bitmap(imgFromStream)
+            End Using
 
         Catch Exception As Exception
             'Error reading stream
@@ -102,7 +104,7 @@ Public Class clsGeneralMethods
         FS = Nothing
         Try
             ' Open file for reading
-            FS = New FileStream(strImageFileName, FileMode.Open) 'Open the file for reading to Filestream object
+            FS = New FileStream(strImageFileName, FileMode.Open, FileAccess.Read) 'Open the file for reading to Filestream object
 
             FI = New FileInfo(strImageFileName)
 
@@ -228,6 +230,11 @@ Public Class clsGeneralMethods
                     End Try
                 End If
 
+                If String.IsNullOrEmpty(strQuotePDFFilePath) Then
+                    LogError("Report PDF Path is not configured")
+                    Return False
+                End If
+
                 ds.Tables(0).TableName = "quote"
                 ds.DataSetName = "quote"
                 rdQuote.SetDataSource(ds.Tables(0))
@@ -240,6 +247,9 @@ Public Class clsGeneralMethods
         Catch err As Exception
             LogError("Error loading report" + err.Message)
             ExportQuoteReportToDisk = False
+        Finally
+            rdQuote.Close()
+            rdQuote.Dispose()
         End Try
 
     End Function

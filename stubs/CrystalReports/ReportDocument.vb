@@ -23,6 +23,13 @@ Namespace CrystalDecisions.CrystalReports.Engine
             Data = dataTable.Copy()
         End Sub
 
+        ' The engine ends the report's job and frees its temporary files here; the stand-in holds neither.
+        Public Sub Close()
+        End Sub
+
+        Public Sub Dispose()
+        End Sub
+
         ' "name: text" for each text object, in the order the program set them.
         Friend Function TextLines() As List(Of String)
             Dim lines As New List(Of String)
