@@ -5,8 +5,8 @@ Public Class frmAddressTypeEdit
     End Sub
 
     ''' <summary>
-    ''' True only when the lookup returns at least one row for this type; any exception also yields
-    ''' False.
+    ''' True only when the lookup returns at least one row for this type; any exception is passed
+    ''' on to the caller.
     ''' </summary>
     Private Function ValidateData(ByVal strData As String) As Boolean
         Try
@@ -18,19 +18,26 @@ Public Class frmAddressTypeEdit
                 Return False
             End If
         Catch ex As Exception
-            Return False
+            Throw
         End Try
     End Function
 
     Private Sub btnSaveExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveExit.Click
-        ' Whitespace-only text passes this check.
-        If String.IsNullOrEmpty(Me.txtAddressType.Text) Then
+        ' Whitespace-only text is treated as empty.
+        If String.IsNullOrEmpty(Trim(Me.txtAddressType.Text)) Then
             MsgBox("Address type is empty.", MsgBoxStyle.OkOnly, "Data Error")
             Exit Sub
         End If
 
-        ' An existing type skips the insert, but a failed lookup still inserts.
-        If Not (ValidateData(Me.txtAddressType.Text)) Then
+        ' An existing type skips the insert; a failed lookup shows the error and inserts nothing.
+        Dim blnExists As Boolean
+        Try
+            blnExists = ValidateData(Me.txtAddressType.Text)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Data Error")
+            Exit Sub
+        End Try
+        If Not blnExists Then
             clsDatabaseFunctions.AddressTypeInsert(Me.txtAddressType.Text, True)
         End If
         Me.Close()
