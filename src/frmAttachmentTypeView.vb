@@ -68,7 +68,7 @@ Public Class frmAttachmentTypeView
                             ds.xAttachmentType(0).Delete()
                             ta.Update(ds)
                         Catch ex As Exception
-
+                            MsgBox("Could not delete Attachment Type: " & ex.Message, MsgBoxStyle.Exclamation, "Deleting Attachment Type")
                         End Try
                 End Select
         End Select
