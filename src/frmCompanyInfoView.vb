@@ -139,6 +139,10 @@ Public Class frmCompanyInfoView
                 Select Case strButtonText
                     Case "Save"
                         Dim ds As DataSet
+                        If gCompanyID = 0 Then
+                            MsgBox("Default Company doesnot exists", MsgBoxStyle.OkOnly, "Default Company")
+                            Exit Sub
+                        End If
                         ' The "Default" company type's ID (column 0) is passed to the update.
                         ' Without exactly one such row nothing is saved.
                         ds = clsDatabaseFunctions.CompanyTypeGetDataset("Default", False)
@@ -161,6 +165,7 @@ Public Class frmCompanyInfoView
                         frmFormToOpen = New frmAddressEdit
                         ' ShowDialog is modal, so the grid reloads only after the editor closes.
                         frmFormToOpen.ShowDialog()
+                        frmFormToOpen.Dispose()
                         PopulateAddressGrid(gCompanyID)
                     Case "Update"
                         ' With no active row, nothing opens.
@@ -180,6 +185,7 @@ Public Class frmCompanyInfoView
                         End Try
                         frmFormToOpen = New frmAddressEdit
                         frmFormToOpen.ShowDialog()
+                        frmFormToOpen.Dispose()
                         PopulateAddressGrid(gCompanyID)
                     Case "Delete"
                         result = MsgBox("Are you sure you want to delete company address?", MsgBoxStyle.YesNo, "Delete Data")
@@ -192,6 +198,7 @@ Public Class frmCompanyInfoView
                         gContactID = 0
                         frmFormToOpen = New frmContactEdit
                         frmFormToOpen.ShowDialog()
+                        frmFormToOpen.Dispose()
                         PopulateContactGrid(gCompanyID)
                     Case "Update"
                         If Me.dgContacts.ActiveRow Is Nothing Then Exit Sub
@@ -207,6 +214,7 @@ Public Class frmCompanyInfoView
                         End Try
                         frmFormToOpen = New frmContactEdit
                         frmFormToOpen.ShowDialog()
+                        frmFormToOpen.Dispose()
                         PopulateContactGrid(gCompanyID)
                     Case "Delete"
 
