@@ -110,6 +110,7 @@ Partial Public Class frmCompanyTypeView
                 gCompanyTypeID = 0
                 Dim frm As New frmCompanyTypeEdit()
                 frm.ShowDialog()
+                frm.Dispose()
 
             Case "Update"
 
@@ -126,6 +127,7 @@ Partial Public Class frmCompanyTypeView
 
                 Dim frm As New frmCompanyTypeEdit()
                 frm.ShowDialog()
+                frm.Dispose()
 
             Case "Delete"
 
@@ -151,7 +153,7 @@ Partial Public Class frmCompanyTypeView
                             da.Update(ds)
 
                         Catch ex As Exception
-
+                            MsgBox("Company Type could not be deleted." & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "Deleting Company Type")
                         End Try
 
                 End Select
