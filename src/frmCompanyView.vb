@@ -178,13 +178,13 @@ Public Class frmCompanyView
                             xCompaniesAdapter.Fill(xCompaniesDS, objCompanyID)
 
                             ' Delete only marks the company inactive and never removes the row.
-                            ' Any failure, including no row for the ID, ends in the empty Catch
-                            ' with no message.
+                            ' Any failure, including no row for the ID, is shown in a message
+                            ' box.
                             xCompaniesDS.xCompanies(0).CompanyIsActive = False
 
                             xCompaniesAdapter.Update(xCompaniesDS)
                         Catch ex As Exception
-
+                            MsgBox("The company could not be deleted: " & ex.Message, MsgBoxStyle.Exclamation, "Deleting")
                         End Try
                     End If
                 End If
