@@ -17,7 +17,7 @@ Public Class frmCountryEdit
 
             Return False
         Catch myException As Exception
-            Return False
+            Throw
         End Try
 
     End Function
@@ -30,7 +30,15 @@ Public Class frmCountryEdit
         End If
 
         'Check if Country record already exists
-        If Not ValidateData(txtCountry.Text) Then
+        Dim blnExists As Boolean
+        Try
+            blnExists = ValidateData(txtCountry.Text)
+        Catch myException As Exception
+            MsgBox(myException.Message, MsgBoxStyle.OkOnly, "Data Error")
+            Exit Sub
+        End Try
+
+        If Not blnExists Then
             'Record doesnt exist
             clsDatabaseFunctions.CountryInsert(txtCode.Text, txtCountry.Text)
         End If
