@@ -77,6 +77,7 @@ Public Class frmCrystalReportViewer
                                 End If
                             Catch myException As Exception
                                 MsgBox("Error: creating directory " & myException.Message)
+                                strDirectory = String.Empty
                             End Try
 
                         End If
@@ -86,7 +87,9 @@ Public Class frmCrystalReportViewer
                         dsReportData.Tables(0).TableName = "quote"
                         dsReportData.DataSetName = "quote"
                         rpt.SetDataSource(dsReportData.Tables(0))
-                        rpt.ExportToDisk(ExportFormatType.PortableDocFormat, strDirectory + "\" + gQuoteFileName + ".pdf")
+                        If Not String.IsNullOrEmpty(strDirectory) Then
+                            rpt.ExportToDisk(ExportFormatType.PortableDocFormat, strDirectory + "\" + gQuoteFileName + ".pdf")
+                        End If
 
                         CrystalReportViewer1.ReportSource = rpt
                         CrystalReportViewer1.Refresh()
@@ -155,6 +158,7 @@ Public Class frmCrystalReportViewer
 
             Catch myException As Exception
                 LogError("Error viewing report" + myException.Message)
+                MessageBox.Show("Report Error: " + myException.Message)
             End Try
 
         Catch myException As Exception
