@@ -16,6 +16,7 @@ Public Class frmDatabaseConnectionLost
     ''' Shared by all instances. Each non-view-only Load replaces this reference with a new timer.
     ''' </summary>
     Private Shared timerDatabaseLostAlert As Timers.Timer
+    Private m_timerAlert As Timers.Timer
     Private Shared windowDatabaseLostAlertInfo As UltraDesktopAlertWindowInfo
     Private Shared dateTimeSnoozedUntil As Date = Date.Now.AddSeconds(30)
 
@@ -63,6 +64,7 @@ Public Class frmDatabaseConnectionLost
             notifyIcon.Visible = False
         Else
             timerDatabaseLostAlert = New System.Timers.Timer(30 * 1000)
+            m_timerAlert = timerDatabaseLostAlert
             AddHandler timerDatabaseLostAlert.Elapsed, AddressOf OnTimedDesktopAlert
             timerDatabaseLostAlert.Start()
             WindowState = FormWindowState.Minimized
@@ -259,7 +261,7 @@ Public Class frmDatabaseConnectionLost
             ' Elapsed runs on a thread-pool thread, and Invoke blocks until ShowAlert finishes on
             ' the UI thread. Stopping first keeps ticks from piling up while the alert is being
             ' shown; the timer restarts after the check.
-            timerDatabaseLostAlert.Stop()
+            m_timerAlert.Stop()
             ' Alerts are held back until this shared time passes. It is set once, 30 seconds after
             ' the class is first used, so the first tick of any instance may be skipped.
             If dateTimeSnoozedUntil < Date.Now Then
@@ -268,7 +270,7 @@ Public Class frmDatabaseConnectionLost
                 Me.Invoke(md)
 
             End If
-            timerDatabaseLostAlert.Start()
+            m_timerAlert.Start()
         Catch ex As Exception
             clsGeneralMethods.WriteToLogFile("OnTimeDesktopAlert", ex.Message)
 
@@ -282,6 +284,15 @@ Public Class frmDatabaseConnectionLost
 
     Private Sub btnMinimize_Click(sender As Object, e As EventArgs) Handles btnMinimize.Click
         Me.WindowState = FormWindowState.Minimized
+    End Sub
+
+    Private Sub frmDatabaseConnectionLost_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        If m_timerAlert IsNot Nothing Then
+            m_timerAlert.Stop()
+            RemoveHandler m_timerAlert.Elapsed, AddressOf OnTimedDesktopAlert
+            m_timerAlert.Dispose()
+            m_timerAlert = Nothing
+        End If
     End Sub
 
 End Class
