@@ -49,7 +49,7 @@ Public Class frmDefaultView
                             ds.xDefaults(0).Delete()
                             da.Update(ds)
                         Catch ex As Exception
-
+                            MsgBox("The entry could not be deleted: " & ex.Message, vbExclamation, "Deleting Defaults")
                         End Try
                 End Select
             Case Else
