@@ -16,7 +16,7 @@ Public Class frmDepartmentSelect
         Catch ex As Exception
             MessageBox.Show("PopulateDG:" + ex.Message)
         Finally
-            myDataSet.Dispose()
+            If myDataSet IsNot Nothing Then myDataSet.Dispose()
         End Try
     End Sub
 
