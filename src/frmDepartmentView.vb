@@ -136,13 +136,13 @@ Public Class frmDepartmentView
 
                         Try
                             ' Loads the row for the ID, marks it deleted, then writes the change
-                            ' back. Any exception is caught without a message; the refresh below
+                            ' back. Any exception is reported to the user; the refresh below
                             ' shows whether the row remains.
                             da.Fill(ds, iInvoiceID)
                             ds.xDepartment(0).Delete()
                             da.Update(ds)
                         Catch ex As Exception
-
+                            MsgBox("The department could not be deleted." & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "Deleting Department")
                         End Try
                 End Select
 
