@@ -9,8 +9,8 @@ Imports ValtatiaQuoteBusinessFramework.clsBusinessFrameWork
 Public Class frmItemAddEdit
 
     Private Sub frmItemAddEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        PopulateForm(gItemID)
         PopulateComboBoxes()
+        PopulateForm(gItemID)
     End Sub
 
     Private Sub PopulateComboBoxes()
@@ -176,13 +176,13 @@ Public Class frmItemAddEdit
         selectedCompanyID = cmbItemSupplier.Value
         Dim frm As New frmCompanyCustomerSelect(selectedCompanyID)
         frm.ShowDialog()
+        ' Reloads the list so suppliers added in the select form appear.
+        PopulateItemSupplier()
         ' The select form returns its choice in gCompanyID. A value of 0 means nothing was chosen,
         ' so the current supplier is kept.
         If Not gCompanyID = 0 Then
             cmbItemSupplier.Value = gCompanyID
         End If
-        ' Reloads the list so suppliers added in the select form appear.
-        PopulateItemSupplier()
     End Sub
 
     ''' <summary>
