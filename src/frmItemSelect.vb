@@ -153,6 +153,7 @@ Public Class frmItemSelect
                         gItemID = 0
                         Dim objfrmItemAddEdit As New frmItemAddEdit
                         objfrmItemAddEdit.ShowDialog()
+                        objfrmItemAddEdit.Dispose()
                         ' The grid reloads with whatever the filter boxes hold now, so a new or
                         ' changed item shows only if it matches them.
                         Call PopulateDG(txtItemCode.Text, txtItemDescription.Text, cmbItemSupplier.Text)
@@ -162,6 +163,8 @@ Public Class frmItemSelect
                             gItemID = CLng(dg.ActiveRow.Cells(0).Value)
                             Dim objfrmItemAddEdit As New frmItemAddEdit
                             objfrmItemAddEdit.ShowDialog()
+                            objfrmItemAddEdit.Dispose()
+                            gItemID = 0
                             Call PopulateDG(txtItemCode.Text, txtItemDescription.Text, cmbItemSupplier.Text)
                         End If
 
@@ -171,6 +174,8 @@ Public Class frmItemSelect
                             gItemID = CLng(dg.ActiveRow.Cells(0).Value)
                             Dim objfrmItemAddEdit As New frmItemAddEdit
                             objfrmItemAddEdit.ShowDialog()
+                            objfrmItemAddEdit.Dispose()
+                            gItemID = 0
                             Call PopulateDG(txtItemCode.Text, txtItemDescription.Text, cmbItemSupplier.Text)
                         End If
 
