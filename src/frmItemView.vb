@@ -163,6 +163,7 @@ Public Class frmItemView
                         gItemID = Nothing
                         Dim frmIA As New frmItemAddEdit
                         frmIA.ShowDialog()
+                        frmIA.Dispose()
                         ' ShowDialog blocks until the editor closes, so the grid reloads
                         ' afterwards with the current filters.
                         PopulateDG(txtItemCode.Text, txtItemDescription.Text, cmbItemSupplier.Text)
@@ -174,6 +175,7 @@ Public Class frmItemView
                             gItemID = CLng(dg.ActiveRow.Cells(0).Value)
                             Dim frmIA As New frmItemAddEdit
                             frmIA.ShowDialog()
+                            frmIA.Dispose()
                             PopulateDG(txtItemCode.Text, txtItemDescription.Text, cmbItemSupplier.Text)
                         End If
                     Case "Edit"
@@ -182,6 +184,7 @@ Public Class frmItemView
                             gItemID = CLng(dg.ActiveRow.Cells(0).Value)
                             Dim frmIA As New frmItemAddEdit
                             frmIA.ShowDialog()
+                            frmIA.Dispose()
                             PopulateDG(txtItemCode.Text, txtItemDescription.Text, cmbItemSupplier.Text)
                         End If
                     Case "Cancel"
