@@ -24,9 +24,10 @@ Public Class frmLeadTimeAddEdit
             End If
         Catch ex As Exception
             MessageBox.Show("Error performing action" & ex.Message)
+            Exit Sub
         End Try
 
-        ' Also runs after a failure, so the dialog closes once the error is dismissed.
+        ' Reached only when the save raised no error; after an error the dialog stays open.
         Me.Close()
     End Sub
 
