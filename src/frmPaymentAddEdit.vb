@@ -19,8 +19,9 @@ Public Class frmPaymentAddEdit
             End If
         Catch ex As Exception
             MessageBox.Show("Error performing action" & ex.Message)
+            Exit Sub
         End Try
-        ' The dialog closes whether or not the save succeeded; an error only shows a message.
+        ' The dialog closes only when the save raised no error; an error shows a message and keeps it open.
         Me.Close()
 
     End Sub
