@@ -162,8 +162,8 @@ Partial Public Class frmQuoteAddEdit
         strIntials1 = strFirstName.Substring(0, 1)
         strIntials2 = strLastName.Substring(0, 1)
         strIntials3 = strIntials1 + strIntials2
-        ' hh is the 12-hour clock, so 02:15:30 and 14:15:30 both give 021530.
-        Return strIntials3 & Convert.ToDateTime(Now).ToString("yyMMdd") & Convert.ToDateTime(Now).ToString("hhmmss")
+        ' HH is the 24-hour clock, so 02:15:30 gives 021530 and 14:15:30 gives 141530.
+        Return strIntials3 & Convert.ToDateTime(Now).ToString("yyMMdd") & Convert.ToDateTime(Now).ToString("HHmmss")
     End Function
 
     Private Function GenerateQuoteNo() As String
