@@ -81,6 +81,9 @@ Partial Public Class frmQuoteAddEdit
             ' Column 1 of the first setting row is taken as the template file path.
             strFullpath = dsSignatureConfig.Tables(0).Rows(0).Item(1)
             strContent = GetFileContents(strFullpath)
+            If strContent = "" Then
+                Return content
+            End If
             ' The quote or follow-up text reaches the mail only through the !MessageBody!
             ' placeholder, so a template without it drops the body text.
             Return ParseContents(strContent, content)
@@ -102,9 +105,8 @@ Partial Public Class frmQuoteAddEdit
             objReader.Close()
             Return strContents
         Catch ex As Exception
-            ' On any read failure the exception message is returned in place of the file text, so
-            ' it becomes the template and shows up in the mail body.
-            Return ex.Message
+            ' On any read failure an empty string is returned in place of the file text.
+            Return ""
         End Try
     End Function
 
@@ -264,7 +266,7 @@ Partial Public Class frmQuoteAddEdit
             ' increment current section number by 1
             m_intCurrentSectionIndex += 1
             ' update section number on form
-            Me.lblSectionStatus.Text = "Section " & m_intCurrentSectionIndex.ToString & " of " & _
+            Me.lblSectionStatus.Text = "Section " & m_SectionArrLst.Count.ToString & " of " & _
                                             m_SectionArrLst.Count.ToString()
             ' check number of sections created
             If m_intCurrentSectionIndex = m_SectionArrLst.Count Then
