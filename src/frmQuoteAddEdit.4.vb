@@ -71,16 +71,14 @@ Partial Public Class frmQuoteAddEdit
 
         ' get the dataset and bind it to the combos
         dsCustomerFirstname = clsDatabaseFunctions.ContactGetDatasetByCompanyID(intCompanyID)
-        ' When the company has no contacts the combo is not rebound, so it keeps the list it had
-        ' before.
-        If dsCustomerFirstname.Tables(0).Rows.Count > 0 Then
-            With cmbCustomerFirstName
-                .DataSource = dsCustomerFirstname
-                .ValueMember = "ContactID"
-                .DisplayMember = "ContactFirstName"
-                .DataBind()
-            End With
-        End If
+        ' The combo is rebound even when the company has no contacts, so the previous list is
+        ' cleared.
+        With cmbCustomerFirstName
+            .DataSource = dsCustomerFirstname
+            .ValueMember = "ContactID"
+            .DisplayMember = "ContactFirstName"
+            .DataBind()
+        End With
     End Sub
 
     Private Sub cmbCustomerFirstName_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles cmbCustomerFirstName.InitializeLayout
@@ -213,6 +211,7 @@ Partial Public Class frmQuoteAddEdit
         'open add/update form
         Dim frmPayment As New frmPaymentAddEdit
         frmPayment.ShowDialog()
+        frmPayment.Dispose()
 
         'reload combo
         Call PopulatePayment()
@@ -227,6 +226,7 @@ Partial Public Class frmQuoteAddEdit
         'open add/update form
         Dim frmStage As New frmStageAddEdit
         frmStage.ShowDialog()
+        frmStage.Dispose()
 
         'reload combo
         Call PopulateStage()
@@ -241,6 +241,7 @@ Partial Public Class frmQuoteAddEdit
         'open add/update form
         Dim frmReferral As New frmReferralAddEdit
         frmReferral.ShowDialog()
+        frmReferral.Dispose()
 
         'reload combo
         Call PopulateReferral()
@@ -255,12 +256,13 @@ Partial Public Class frmQuoteAddEdit
         'open add/update form
         Dim frmCustomer As New frmCompanyCustomerSelect(cmbCustomer.Value)
         frmCustomer.ShowDialog()
+        frmCustomer.Dispose()
 
         'reload combo
+        Call PopulateCustomer()
         If Not gCompanyID = 0 Then
             cmbCustomer.Value = gCompanyID
         End If
-        Call PopulateCustomer()
     End Sub
 
     ''' <summary>
@@ -273,7 +275,9 @@ Partial Public Class frmQuoteAddEdit
         Call HideStatus()
 
         'load the combo box with the appropriate contacts
-        Call PopulateCustomerFirstName(cmbCustomer.Value)
+        Dim intCompanyID As Integer
+        Integer.TryParse(Convert.ToString(cmbCustomer.Value), intCompanyID)
+        Call PopulateCustomerFirstName(intCompanyID)
 
         'set blank defaults
         cmbCustomerFirstName.Text = ""
@@ -312,10 +316,11 @@ Partial Public Class frmQuoteAddEdit
 
         Call HideStatus()
 
-        ' The employee combo must hold a value that converts to an integer, and the contact lookup
-        ' must return a row, since row 0 is read here with no row count check.
-        intContactID = Convert.ToInt32(cmbEmployeeFirstName.Value.ToString)
+        ' The employee combo value is parsed as an integer, and nothing is shown unless the
+        ' contact lookup returns a row.
+        If Not Integer.TryParse(Convert.ToString(cmbEmployeeFirstName.Value), intContactID) Then Exit Sub
         dsContact = clsDatabaseFunctions.ContactGetDatasetByContactID(intContactID)
+        If dsContact.Tables(0).Rows.Count = 0 Then Exit Sub
         strEmployeeLastName = dsContact.Tables(0).Rows(0).Item("ContactLastName")
         employeeEmail = dsContact.Tables(0).Rows(0).Item("ContactEmail")
         employeePosition = dsContact.Tables(0).Rows(0).Item("ContactPosition")
@@ -331,12 +336,14 @@ Partial Public Class frmQuoteAddEdit
     End Sub
 
     ''' <summary>
-    ''' Regenerates the number on every text change, with no gUpdateQuote check.
+    ''' Regenerates the number on every text change, for new quotes only.
     ''' </summary>
     Private Sub cmbTradingName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTradingName.TextChanged
         ' generates quote no for new companies
 
-        txtQuoteNo.Text = GenerateQuoteNo()
+        If gUpdateQuote = False Then
+            txtQuoteNo.Text = GenerateQuoteNo()
+        End If
     End Sub
 
     Private Sub dgItems_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgItems.MouseDoubleClick
