@@ -7,8 +7,8 @@ Partial Public Class frmQuoteAddEdit
 
     ''' <summary>
     ''' Fills the form from the quote's first row; the gUpdateQuote, gCopyQuote and
-    ''' gCopyQuoteWithItems flags decide what is kept. Any exception only shows a message, so the
-    ''' form may be left half filled.
+    ''' gCopyQuoteWithItems flags decide what is kept. Any exception shows a message and closes
+    ''' the form, so a half filled form is not left open.
     ''' </summary>
     Private Sub PopulateForm(ByVal intQuoteID As Integer)
         Try
@@ -142,6 +142,7 @@ Partial Public Class frmQuoteAddEdit
 
         Catch ex As Exception
             MessageBox.Show("Error PopulateForm" & ex.Message)
+            Me.Close()
         End Try
     End Sub
 
