@@ -216,7 +216,7 @@ Partial Public Class frmQuoteAddEdit
                             Exit Sub
                         End If
                         If dgItems.Rows.Count <> 0 Then
-                            If dgItems.ActiveRow.Cells(0).Value IsNot Nothing Then
+                            If dgItems.ActiveRow IsNot Nothing AndAlso dgItems.ActiveRow.Cells(0).Value IsNot Nothing Then
                                 ' Column 0 is read as the quote item ID, and the constructor reads
                                 ' the "QuoteItemID" column by name, so column 0 has to stay that
                                 ' column.
@@ -246,7 +246,7 @@ Partial Public Class frmQuoteAddEdit
                         End If
                         Dim tmpQuoteItemID As Long
                         If dgItems.Rows.Count <> 0 Then
-                            If dgItems.ActiveRow.Cells(0).Value IsNot Nothing Then
+                            If dgItems.ActiveRow IsNot Nothing AndAlso dgItems.ActiveRow.Cells(0).Value IsNot Nothing Then
                                 ' Only OK deletes, and the delete uses column 0 of the active row
                                 ' as the quote item ID.
                                 Dim tmpOK As Object = MsgBox("Are you sure you want to delete item?", MsgBoxStyle.OkCancel, "Delete Item")
@@ -297,7 +297,7 @@ Partial Public Class frmQuoteAddEdit
                             Exit Sub
                         End If
                         If dgFollowup.Rows.Count <> 0 Then
-                            If dgFollowup.ActiveRow.Cells(0).Value IsNot Nothing Then
+                            If dgFollowup.ActiveRow IsNot Nothing AndAlso dgFollowup.ActiveRow.Cells(0).Value IsNot Nothing Then
                                 gQuoteFollowupID = CLng((dgFollowup.ActiveRow.Cells(0)).Value)
                                 Dim frmQuoteFollowupEdit As New frmQuoteFollowupEdit()
                                 frmQuoteFollowupEdit.ShowDialog()
@@ -314,7 +314,7 @@ Partial Public Class frmQuoteAddEdit
                         End If
                         Dim tmpQuoteFollowupID As Long
                         If dgFollowup.Rows.Count <> 0 Then
-                            If dgFollowup.ActiveRow.Cells(0).Value IsNot Nothing Then
+                            If dgFollowup.ActiveRow IsNot Nothing AndAlso dgFollowup.ActiveRow.Cells(0).Value IsNot Nothing Then
                                 Dim tmpOK As Object = MsgBox("Are you sure you want to delete followup?", MsgBoxStyle.OkCancel, "Delete Followup")
                                 Select Case tmpOK
                                     Case MsgBoxResult.Ok
