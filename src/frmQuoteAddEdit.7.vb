@@ -95,8 +95,10 @@ Partial Public Class frmQuoteAddEdit
 
         Catch ex As Exception
             ' Failures are logged as Information entries in the Application event log. The user
-            ' gets no message, because HideStatus has already hidden the label.
+            ' is also shown the error in the status label.
             clsGeneralMethods.WriteToEventLog("DeleteSection", ex.Message, EventLogEntryType.Information, "Application")
+            lblQuoteMsg.Text = "Error deleting section: " & ex.Message
+            lblQuoteMsg.Visible = True
         End Try
     End Sub
 
