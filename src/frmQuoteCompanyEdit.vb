@@ -22,12 +22,12 @@ Public Class frmQuoteCompanyEdit
         Try
             adpCompany.Fill(dsCompany, intID)
             ' Fields are read by column position, not by name. Columns 4 and 5 are skipped. A
-            ' DBNull in any read column fails the String conversion, jumps to the Catch and leaves
-            ' the remaining fields unset.
+            ' DBNull in ABN or note reads as blank; in any other read column it fails the String
+            ' conversion, jumps to the Catch and leaves the remaining fields unset.
             txtCode.Text = dsCompany.Tables(0).Rows(0).Item(1)
             txtName.Text = dsCompany.Tables(0).Rows(0).Item(2)
-            txtABN.Text = dsCompany.Tables(0).Rows(0).Item(3)
-            txtNote.Text = dsCompany.Tables(0).Rows(0).Item(6)
+            txtABN.Text = dsCompany.Tables(0).Rows(0).Item(3).ToString()
+            txtNote.Text = dsCompany.Tables(0).Rows(0).Item(6).ToString()
 
             ' This needs the type list already bound (PopulateCompanyType runs first in Load), so
             ' Value can match a CompanyTypeID row.
@@ -65,6 +65,7 @@ Public Class frmQuoteCompanyEdit
 
 
         Catch ex As Exception
+            MessageBox.Show("Error PopulateTradingNamesGrid" & ex.Message)
         End Try
     End Sub
 
@@ -339,6 +340,7 @@ Public Class frmQuoteCompanyEdit
                                         Case MsgBoxResult.Yes
                                             Dim intID As Long = dgAddresses.ActiveRow.Cells(0).Value
                                             clsDatabaseFunctions.AddressDelete(intID)
+                                            PopulateAddressGrid(gCompanyID)
                                         Case Else
                                             ' Do Nothing
                                     End Select
