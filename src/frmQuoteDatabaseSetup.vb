@@ -17,7 +17,7 @@ Public Class frmQuoteDatabaseSetup
         Catch ex As Exception
             MsgBox("Connection Failure")
         Finally
-            ocon.Close()
+            If ocon IsNot Nothing Then ocon.Close()
         End Try
     End Sub
 
@@ -29,9 +29,10 @@ Public Class frmQuoteDatabaseSetup
         Call BackUpConfig(ApplicationVariables.gApplicationFolderName)
 
         MessageBox.Show("Database Settings has been changed. You must restart program to apply", "Database Settings", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        ' Application.Run starts a separate message loop for the restart screen, so this handler
-        ' does not return until that loop ends.
-        Application.Run(New frmRestartScreen)
+        ' ShowDialog shows the restart screen modally, so this handler
+        ' does not return until that screen closes.
+        Dim restartScreen As New frmRestartScreen
+        restartScreen.ShowDialog()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
