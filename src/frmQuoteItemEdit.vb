@@ -172,15 +172,19 @@ Public Class frmQuoteItemEdit
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
-        If m_intMode = 0 Then ' New Item
-            ' Price or quantity text that is not a number throws before anything is written, and
-            ' this handler has no catch.
-            clsDatabaseFunctions.QuoteItemInsert(txtQuoteItemDescription.Text, Convert.ToDecimal(txtQuoteItemPrice.Text), Convert.ToInt32(txtQuoteItemQty.Text), gItemID, gQuoteID, gSectionID, CLng(cmbQuoteItemLeadTime.Value.ToString))
-        Else
-            clsDatabaseFunctions.QuoteItemUpdate(gQuoteItemID, txtQuoteItemDescription.Text, CDec(txtQuoteItemPrice.Text), CInt(txtQuoteItemQty.Text), CLng(cmbQuoteItemLeadTime.Value.ToString))
-        End If
-        ' The form closes only after the insert or update returns.
-        Me.Close()
+        Try
+            If m_intMode = 0 Then ' New Item
+                ' Price or quantity text that is not a number throws before anything is written, and
+                ' the catch below reports it.
+                clsDatabaseFunctions.QuoteItemInsert(txtQuoteItemDescription.Text, Convert.ToDecimal(txtQuoteItemPrice.Text), Convert.ToInt32(txtQuoteItemQty.Text), gItemID, gQuoteID, gSectionID, CLng(cmbQuoteItemLeadTime.Value.ToString))
+            Else
+                clsDatabaseFunctions.QuoteItemUpdate(gQuoteItemID, txtQuoteItemDescription.Text, CDec(txtQuoteItemPrice.Text), CInt(txtQuoteItemQty.Text), CLng(cmbQuoteItemLeadTime.Value.ToString))
+            End If
+            ' The form closes only after the insert or update returns.
+            Me.Close()
+        Catch ex As Exception
+            MessageBox.Show("Error Updating Quote Item" & ex.Message)
+        End Try
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
