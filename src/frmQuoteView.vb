@@ -252,7 +252,7 @@ Public Class frmQuoteView
                         PopulateDG(Me.txtQuoteNo.Text, Me.txtCustomer.Text, Me.txtFirstName.Text, Me.txtLastName.Text, Me.cmbStage.Text, CDate(Me.cmbFrom.Value), CDate(Me.cmbTo.Value), Me.txtItemCode.Text, Me.txtItemDesc.Text)
                     Case "Edit"
                         If Me.dg.Rows.Count <> 0 Then
-                            If Me.dg.ActiveRow.Cells.Item(0).Value IsNot Nothing Then
+                            If Me.dg.ActiveRow IsNot Nothing AndAlso Me.dg.ActiveRow.Cells.Item(0).Value IsNot Nothing Then
                                 ' Cells.Item(0) is taken to be QuoteID throughout this form. That
                                 ' holds only while QuoteID stays the first column of the bound
                                 ' table.
@@ -274,7 +274,7 @@ Public Class frmQuoteView
                         End If
                     Case "Copy"
                         If Me.dg.Rows.Count <> 0 Then
-                            If Me.dg.ActiveRow.Cells.Item(0).Value IsNot Nothing Then
+                            If Me.dg.ActiveRow IsNot Nothing AndAlso Me.dg.ActiveRow.Cells.Item(0).Value IsNot Nothing Then
                                 ApplicationVariables.gQuoteID = Me.dg.ActiveRow.Cells.Item(0).Value
                                 ApplicationVariables.gUpdateQuote = False
                                 ApplicationVariables.gCopyQuote = True
@@ -291,7 +291,7 @@ Public Class frmQuoteView
                         End If
                     Case "Copy with Items"
                         If Me.dg.Rows.Count <> 0 Then
-                            If Me.dg.ActiveRow.Cells.Item(0).Value IsNot Nothing Then
+                            If Me.dg.ActiveRow IsNot Nothing AndAlso Me.dg.ActiveRow.Cells.Item(0).Value IsNot Nothing Then
                                 ApplicationVariables.gQuoteID = Me.dg.ActiveRow.Cells.Item(0).Value
                                 ApplicationVariables.gUpdateQuote = False
                                 ApplicationVariables.gCopyQuote = False
@@ -308,7 +308,7 @@ Public Class frmQuoteView
                         End If
                     Case "Preview"
                         If Me.dg.Rows.Count <> 0 Then
-                            If Me.dg.ActiveRow.Cells.Item(0).Value IsNot Nothing Then
+                            If Me.dg.ActiveRow IsNot Nothing AndAlso Me.dg.ActiveRow.Cells.Item(0).Value IsNot Nothing Then
                                 ApplicationVariables.gQuoteID = Me.dg.ActiveRow.Cells.Item(0).Value
                                 ApplicationVariables.gUpdateQuote = False
                                 ApplicationVariables.gCopyQuote = False
@@ -331,7 +331,7 @@ Public Class frmQuoteView
                         End If
                     Case "Delete"
                         If Me.dg.Rows.Count <> 0 Then
-                            If Me.dg.ActiveRow.Cells.Item(0).Value IsNot Nothing Then
+                            If Me.dg.ActiveRow IsNot Nothing AndAlso Me.dg.ActiveRow.Cells.Item(0).Value IsNot Nothing Then
                                 ' gQuoteID changes only when the user confirms. The grid is
                                 ' refreshed either way.
                                 Dim varusers = MsgBox("Are you sure you want to delete quote?", MsgBoxStyle.OkCancel, "Delete Quote")
@@ -534,6 +534,9 @@ Public Class frmQuoteView
             ' Example: for the "Email Signature" row this is the path to the HTML template file.
             Dim strPath As String = ds.Tables(0).Rows(0).Item(1)
             Dim strFileContents As String = GetFileContents(strPath)
+            If strFileContents = "" Then
+                Return content
+            End If
 
             Return ParseContents(strFileContents, content)
         Else
@@ -551,9 +554,10 @@ Public Class frmQuoteView
             objReader.Close()
             Return strContents
         Catch e As Exception
-            ' Any read failure returns the exception message rather than throwing. That message
-            ' then goes through ParseContents and ends up as the email's HTML body.
-            Return e.Message
+            ' Any read failure shows the exception message and returns empty contents rather
+            ' than throwing.
+            MsgBox(e.Message, MsgBoxStyle.Exclamation, "Error")
+            Return ""
         End Try
     End Function
 
