@@ -75,7 +75,7 @@ Public Class frmReorganizeData
                         End If
                     End If
 
-                    gDblCompletePercent = 50
+                    gDblCompletePercent = Math.Max(gDblCompletePercent, 50)
                     ProgressBar1.Value = CType(gDblCompletePercent, Integer)
                     Application.DoEvents()
 
@@ -105,7 +105,7 @@ Public Class frmReorganizeData
 
 
         Catch ex As Exception
-
+            MessageBox.Show("Reorganization failed: " & ex.Message, "Reorganize Data", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
