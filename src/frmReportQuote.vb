@@ -36,8 +36,9 @@ Public Class frmReportQuote
                     ' on the end day are included.
                     ApplicationVariables.gdtStartDate = CDate(Format(dtPkStartDate.Value, "yyyy-MM-dd 00:00:00"))
                     ApplicationVariables.gdtEndDate = CDate(Format(dtPkEndDate.Value, "yyyy-MM-dd 23:59:59"))
-                    Dim frmRptViewer As New frmCrystalReportViewer
-                    frmRptViewer.ShowDialog()
+                    Using frmRptViewer As New frmCrystalReportViewer
+                        frmRptViewer.ShowDialog()
+                    End Using
             End Select
         Catch ex As Exception
             MessageBox.Show("Error Running Quote Report " + ex.Message)
