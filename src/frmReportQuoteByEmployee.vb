@@ -73,8 +73,9 @@ Public Class frmReportQuoteByEmployee
                         gstrEmployeeFirstName = cmbEmployee.Text
                     End If
 
-                    Dim frmCryRep As New frmCrystalReportViewer
-                    frmCryRep.ShowDialog()
+                    Using frmCryRep As New frmCrystalReportViewer
+                        frmCryRep.ShowDialog()
+                    End Using
             End Select
         Catch ex As Exception
             MessageBox.Show("Error Running Quote By Employee Report " & ex.Message)
