@@ -70,7 +70,9 @@ Public Class frmSalutationView
                 gSalutationID = 0
                 Dim frm As New frmSalutationEdit
                 frm.ShowDialog()
+                frm.Dispose()
             Case "Update"
+                If Me.dg.ActiveRow Is Nothing Then Exit Select
                 Dim gid As Object = Me.dg.ActiveRow.Cells(0).Value
                 Try
                     gSalutationID = CInt(gid)
@@ -79,6 +81,7 @@ Public Class frmSalutationView
                 End Try
                 Dim frm As New frmSalutationEdit
                 frm.ShowDialog()
+                frm.Dispose()
             Case "Delete"
                 Dim response As Object
                 response = MsgBox("Are you sure you want to delete user?", MsgBoxStyle.OkCancel, "Deleting User")
@@ -86,6 +89,7 @@ Public Class frmSalutationView
                     Case MsgBoxResult.Ok
                         Dim ds As New xSalutationDataSet
                         Dim da As New xSalutationDataAdapter
+                        If Me.dg.ActiveRow Is Nothing Then Exit Select
                         Dim gid As Object = Me.dg.ActiveRow.Cells(0).Value
                         Try
                             da.Fill(ds, gid)
@@ -94,7 +98,7 @@ Public Class frmSalutationView
                             ds.xSalutation(0).Delete()
                             da.Update(ds)
                         Catch ex As Exception
-
+                            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Deleting User")
                         End Try
                 End Select
         End Select
