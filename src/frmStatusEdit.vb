@@ -4,8 +4,8 @@ Public Class frmStatusEdit
     Dim strCnn = System.Configuration.ConfigurationSettings.AppSettings("DBConnection")
 
     ''' <summary>
-    ''' Returns the first column of the match when exactly one row comes back, else zero; the caller
-    ''' treats zero as not found.
+    ''' Returns the first column of the match when exactly one row comes back and that column is not zero,
+    ''' else the number of matching rows; the caller treats zero as not found.
     ''' </summary>
     Private Function ValidateData(ByVal strStatus As String) As Integer
 
@@ -17,11 +17,11 @@ Public Class frmStatusEdit
 
         da.Fill(ds, strStatus)
 
-        ' Two or more matching rows also give zero.
-        If ds.Tables(0).Rows.Count = 1 Then
+        ' Two or more matching rows give their count.
+        If ds.Tables(0).Rows.Count = 1 AndAlso CType(ds.Tables(0).Rows(0).Item(0), Integer) <> 0 Then
             Return CType(ds.Tables(0).Rows(0).Item(0), Integer)
         Else
-            Return 0
+            Return ds.Tables(0).Rows.Count
         End If
 
     End Function
