@@ -5,7 +5,7 @@ Public Class frmSuburbEdit
     End Sub
 
     ''' <summary>
-    ''' True only when the suburb already exists; no rows or a failed lookup give False.
+    ''' True only when the suburb already exists; no rows give False and a failed lookup is rethrown.
     ''' </summary>
     Private Function ValidateData(ByVal strData As String) As Boolean
         Try
@@ -14,7 +14,7 @@ Public Class frmSuburbEdit
                 Return True
             End If
         Catch ex As Exception
-            Return False
+            Throw
         End Try
     End Function
 
@@ -24,7 +24,14 @@ Public Class frmSuburbEdit
             Exit Sub
         End If
         ' Insert only when no match was found, so existing suburbs aren't duplicated.
-        If ValidateData(txtSuburb.Text) = False Then
+        Dim blnExists As Boolean
+        Try
+            blnExists = ValidateData(txtSuburb.Text)
+        Catch ex As Exception
+            MsgBox("Suburb lookup failed: " & ex.Message, MsgBoxStyle.OkOnly, "Data Error")
+            Exit Sub
+        End Try
+        If blnExists = False Then
             clsDatabaseFunctions.SuburbInsert(txtSuburb.Text)
         End If
         Me.Close()
