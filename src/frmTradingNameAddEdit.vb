@@ -21,8 +21,9 @@ Public Class frmTradingNameAddEdit
             End If
         Catch ex As Exception
             MessageBox.Show("Error performing action" & ex.Message)
+            Exit Sub
         End Try
-        ' Closes even when the save failed.
+        ' Closes only when the save raised no error.
         Me.Close()
     End Sub
 
