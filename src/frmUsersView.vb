@@ -118,6 +118,7 @@ Public Class frmUsersView
                             dsUsers.xUsers(0).Delete()
                             daUsers.Update(dsUsers)
                         Catch ex As Exception
+                            MsgBox("The user could not be deleted." & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "Deleting User")
                         End Try
 
                 End Select
