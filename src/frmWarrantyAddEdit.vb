@@ -21,6 +21,8 @@ Public Class frmWarrantyAddEdit
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Exit Sub
         End Try
 
         Close()
