@@ -24,7 +24,7 @@ Public Class frmCountryEdit
 
     Private Sub btnSaveExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveExit.Click
         'Check if obligatory fields are entered
-        If String.IsNullOrEmpty(txtCountry.Text) Then
+        If String.IsNullOrEmpty(Trim(txtCountry.Text)) Then
             MsgBox("Country is empty.", MsgBoxStyle.OkOnly, "Data Error")
             Exit Sub
         End If

@@ -19,9 +19,9 @@ Public Class frmPostcodeEdit
 
     Private Sub btnSaveExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveExit.Click
         Dim ds As DataSet
-        ' Null or empty text is rejected and the dialog stays open for correction; whitespace
-        ' still passes.
-        If String.IsNullOrEmpty(Me.txtPostcode.Text) Then
+        ' Null, empty or whitespace-only text is rejected and the dialog stays open for
+        ' correction.
+        If String.IsNullOrEmpty(Trim(Me.txtPostcode.Text)) Then
             MsgBox("Postcode is empty.", MsgBoxStyle.OkOnly, "Data Error")
             Exit Sub
         End If

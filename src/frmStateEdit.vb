@@ -20,7 +20,7 @@ Public Class frmStateEdit
     End Function
 
     Private Sub btnSaveExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveExit.Click
-        If String.IsNullOrEmpty(Me.txtState.Text) Then
+        If String.IsNullOrEmpty(Trim(Me.txtState.Text)) Then
             MsgBox("State is empty.", MsgBoxStyle.OkOnly, "Data Error")
         Else
             ' An existing state is not inserted again, and the dialog still closes without a

@@ -19,7 +19,7 @@ Public Class frmSuburbEdit
     End Function
 
     Private Sub btnSaveExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveExit.Click
-        If String.IsNullOrEmpty(txtSuburb.Text) = True Then
+        If String.IsNullOrEmpty(Trim(txtSuburb.Text)) = True Then
             MsgBox("Suburb is empty.", MsgBoxStyle.OkOnly, "Data Error")
             Exit Sub
         End If
