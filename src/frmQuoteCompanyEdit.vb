@@ -207,8 +207,10 @@ Public Class frmQuoteCompanyEdit
                                 Dim ds As DataSet = clsDatabaseFunctions.CompanyGetDataset(txtCode.Text, txtName.Text, "", True, True)
                                 If ds.Tables(0).Rows.Count = 1 Then
                                     gCompanyID = ds.Tables(0).Rows(0).Item(0)
+                                    MsgBox("Company Saved", MsgBoxStyle.OkOnly, "Saved Data")
+                                Else
+                                    MsgBox("Error can not save company", MsgBoxStyle.OkOnly, "Error Saved Data")
                                 End If
-                                MsgBox("Company Saved", MsgBoxStyle.OkOnly, "Saved Data")
                             Else
                                 clsDatabaseFunctions.CompanyUpdate(gCompanyID, txtCode.Text, txtName.Text, txtABN.Text, True, txtNote.Text, cmbCoType.Value, txtWebsite.Text)
                                 MsgBox("Company Updated", MsgBoxStyle.OkOnly, "Updated Data")
