@@ -129,12 +129,14 @@ Public Class frmAddressEdit
         ' The list is reloaded after the modal editor closes so that any types added or changed
         ' there show up.
         frmAdressTypeEdit.ShowDialog()
+        frmAdressTypeEdit.Dispose()
         PoplulateAddressTypes()
     End Sub
 
     Private Sub btnSuburbs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSuburbs.Click
         Dim frmSuburbEdit As New frmSuburbEdit
         frmSuburbEdit.ShowDialog()
+        frmSuburbEdit.Dispose()
         PoplulateSuburbs()
     End Sub
 
@@ -144,6 +146,7 @@ Public Class frmAddressEdit
         gPostCodeID = cmbPostcode.Value
         Dim frmPostcodes As New frmPostcodeEdit
         frmPostcodes.ShowDialog()
+        frmPostcodes.Dispose()
         PoplulatePostcodes()
 
     End Sub
@@ -151,12 +154,14 @@ Public Class frmAddressEdit
     Private Sub btnStates_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStates.Click
         Dim frmStateEdit As New frmStateEdit
         frmStateEdit.ShowDialog()
+        frmStateEdit.Dispose()
         PoplulateStates()
     End Sub
 
     Private Sub btnCountries_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCountries.Click
         Dim frmCountryEdit As New frmCountryEdit
         frmCountryEdit.ShowDialog()
+        frmCountryEdit.Dispose()
         PoplulateCountries()
     End Sub
     ''' <summary>

@@ -120,6 +120,7 @@ Public Class frmCompanyCustomerSelect
                         gCompanyID = 0
                         Dim frmQuoteCompany As New frmQuoteCompanyEdit
                         frmQuoteCompany.ShowDialog()
+                        frmQuoteCompany.Dispose()
                         ' The grid reloads with empty criteria, so any typed search filter is
                         ' dropped.
                         PopulateDG("", "")
@@ -128,6 +129,7 @@ Public Class frmCompanyCustomerSelect
                             gCompanyID = dg.ActiveRow.Cells(0).Value
                             Dim frmQuoteCompany As New frmQuoteCompanyEdit
                             frmQuoteCompany.ShowDialog()
+                            frmQuoteCompany.Dispose()
                         End If
                     Case "Exit" 'close
                         Me.Close()

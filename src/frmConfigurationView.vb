@@ -60,6 +60,7 @@ Public Class frmConfigurationView
                 ApplicationVariables.gConfigurationKey = ""
                 Dim objfrmConfigurationEdit As New frmConfigurationEdit
                 objfrmConfigurationEdit.ShowDialog()
+                objfrmConfigurationEdit.Dispose()
 
             Case "Update"
                 'Update
@@ -76,6 +77,7 @@ Public Class frmConfigurationView
 
                 Dim objfrmConfigurationEdit As New frmConfigurationEdit
                 objfrmConfigurationEdit.ShowDialog()
+                objfrmConfigurationEdit.Dispose()
 
             Case "Delete"
                 'Delete

@@ -49,6 +49,7 @@ Public Class frmContactEdit
         gDepartmentID = 0
         Dim frm As New frmDepartmentSelect
         frm.ShowDialog()
+        frm.Dispose()
         If gDepartmentID > 0 Then
             ' Bound again so a department added in the picker is in the list.
             PopulateDepartments()

@@ -122,6 +122,7 @@ Public Class frmItemAddEdit
     Private Sub btnWarranty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWarranty.Click
         Dim frm As New frmWarrantyAddEdit
         frm.ShowDialog()
+        frm.Dispose()
         ' Reloads the list so warranties added or changed in the editor appear.
         PopulateWarranty()
     End Sub
@@ -157,6 +158,7 @@ Public Class frmItemAddEdit
         gLeadTimeID = cmbItemLeadTime.Value
         Dim frm As New frmLeadTimeAddEdit
         frm.ShowDialog()
+        frm.Dispose()
         PopulateLeadTime()
     End Sub
 #End Region
@@ -166,6 +168,7 @@ Public Class frmItemAddEdit
         gWarrantyID = cmbItemWarranty.Value
         Dim frm As New frmWarrantyAddEdit()
         frm.ShowDialog()
+        frm.Dispose()
         PopulateWarranty()
     End Sub
 
@@ -176,6 +179,7 @@ Public Class frmItemAddEdit
         selectedCompanyID = cmbItemSupplier.Value
         Dim frm As New frmCompanyCustomerSelect(selectedCompanyID)
         frm.ShowDialog()
+        frm.Dispose()
         ' Reloads the list so suppliers added in the select form appear.
         PopulateItemSupplier()
         ' The select form returns its choice in gCompanyID. A value of 0 means nothing was chosen,

@@ -45,8 +45,9 @@ Public Class frmMainQuote
                 gRptFileName = "rptReferral.rpt"
                 gdtStartDate = CDate(Format(dtPkStartDate.Value, "yyyy-MM-dd 00:00:00"))
                 gdtEndDate = CDate(Format(dtPkEndDate.Value, "yyyy-MM-dd 23:59:59"))
-                Dim frm As New frmCrystalReportViewer
-                frm.ShowDialog()
+                Using frm As New frmCrystalReportViewer
+                    frm.ShowDialog()
+                End Using
             Case "Users"
                 ShowPage(New frmUsersView)
             Case "Departments"

@@ -83,6 +83,7 @@ Public Class frmUsersView
                 ApplicationVariables.gUserID = 0
                 Dim frmUserEdit As New frmUserEdit
                 frmUserEdit.ShowDialog()
+                frmUserEdit.Dispose()
 
             Case "Update"
 
@@ -98,6 +99,7 @@ Public Class frmUsersView
 
                 Dim frmUserEdit As New frmUserEdit
                 frmUserEdit.ShowDialog()
+                frmUserEdit.Dispose()
 
             Case "Delete"
 
