@@ -183,7 +183,12 @@ Public Class QuoteJobTests
     <Fact>
     Public Sub NewQuoteWithTwoSectionsOfCatalogueItemsIsListedWithTheTotalsTheFormShowed()
         Dim strNo As String = "", strShown As String = ""
+        Dim intNoContactsID As Integer = CompanyID("N" & Unique(), "Customer", True), intContactsListed As Integer
         Dim quote = Answer(Of frmQuoteAddEdit)(Sub(f)
+            ' A customer without contacts lists none of the customer chosen before.
+            f.cmbCustomer.Value = s_intCustomerID
+            f.cmbCustomer.Value = intNoContactsID
+            intContactsListed = f.cmbCustomerFirstName.Items.Count
             f.cmbCustomer.Value = s_intCustomerID
             f.cmbCustomerFirstName.Value = s_intContactID
             f.txtQuoteDescription.Text = "Two options"
@@ -200,6 +205,7 @@ Public Class QuoteJobTests
         End Sub)
         Using view = QuoteView("")
             Run(Sub() Click(view.uebQuote, "Quote", "New"), {quote}.Concat(Pick("A" & strRun, 2)).Concat(Pick("B" & strRun, 4)).ToArray())
+            Assert.Equal(0, intContactsListed)
             Assert.Equal("New quote has been saved|302.00|30.2|102.00|Section 2 of 2|Quote has been updated", strShown)
             Assert.StartsWith(TradingNamesGetDataset(s_intOwnID).Tables(0).Rows(0)("TradingNameCode") & Today.ToString("yyMMdd") & "EQ", strNo)
             view.txtQuoteNo.Text = strNo
@@ -253,6 +259,10 @@ Public Class QuoteJobTests
             strLoaded &= "|" & f.txtSectionDesc.Text & "|" & f.lblSubTotal.Text
             Click(f.uebQuote, "Items", "Edit")
             f.txtQuoteDescription.Text = "Pumps and valves"
+            ' Picking the trading name again keeps the number of the quote being updated.
+            Dim objTradingName As Object = f.cmbTradingName.Value
+            f.cmbTradingName.Text = ""
+            f.cmbTradingName.Value = objTradingName
             Click(f.uebQuote, "Quote", "Save")
             strLoaded &= "|" & f.lblSubTotal.Text & "|" & f.txtEstimatedValue.Text & "|" & f.lblQuoteMsg.Text
         End Sub)
@@ -381,6 +391,18 @@ Public Class QuoteJobTests
         Assert.Contains(Convert.ToBase64String(File.ReadAllBytes(strPdf)), emls(0).Replace(vbCrLf, ""))
         Assert.Contains("Eve Quoter" & strRun & "</font>, eve@example.com</p>", body(emls(0)))
         Assert.All(emls.Skip(1), Sub(eml) Assert.Contains("Subject: Followup on Quote No. " & strName & vbCrLf, eml))
+
+        ' A template that can't be read leaves the follow-up text without the signature, from the form and the list.
+        Config("Email Signature", Path.Combine(Path.GetTempPath(), "missing-" & strRun & ".html"))
+        astrBefore = Directory.GetFiles(strDrafts)
+        Using view = QuoteView(strNo)
+            Run(Sub() Click(view.uebQuote, "Quote", "Edit"), Answer(Of frmQuoteAddEdit)(Sub(f) Click(f.uebQuote, "Followup", "Email")))
+            Run(Sub() Click(view.uebQuote, "Quote", "Email Followup"))
+        End Using
+        Config("Email Signature", strShipped)
+        emls = Directory.GetFiles(strDrafts).Except(astrBefore).Select(Function(x) File.ReadAllText(x)).ToList()
+        Assert.Equal(2, emls.Count)
+        Assert.All(emls, Sub(eml) Assert.Contains("Just a quick follow-up on the quote I have presented to you.", body(eml)))
     End Sub
 
     <Fact>
