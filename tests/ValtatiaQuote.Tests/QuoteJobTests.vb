@@ -268,13 +268,17 @@ Public Class QuoteJobTests
         End Sub)
         Dim line = Answer(Of frmQuoteItemEdit)(Sub(f)
             strLine = f.txtQuoteItemDescription.Text & "|" & f.txtQuoteItemQty.Text & "|" & f.txtQuoteItemPrice.Text & "|" & f.cmbQuoteItemLeadTime.Text
+            ' A quantity that is not a number is reported and the line stays open.
+            f.txtQuoteItemQty.Text = "ten"
+            f.btnSave.PerformClick()
+            strLine &= "|" & f.Visible
             f.txtQuoteItemQty.Text = "10"
             f.btnSave.PerformClick()
         End Sub)
         Using view = QuoteView(strNo)
             Run(Sub() Click(view.uebQuote, "Quote", "Edit"), quote, line)
             Assert.Equal(strNo & "|Company C" & strRun & "|carl@example.com|Current|302.00|Section 1 of 2|Option A|200.00|1|Option B|102.00|255.00|455.00|Quote has been updated", strLoaded)
-            Assert.Equal("Item Option B|4|25.50|Lead " & strRun, strLine)
+            Assert.Equal("Item Option B|4|25.50|Lead " & strRun & "|True", strLine)
             Assert.Equal({CObj("Pumps and valves"), 455D, 45.5D}, Cells(view.dg, "QuoteDescription", "QuoteTotalValue", "QuoteGST"))
 
             ' A double-click on the list edits the quote too.
