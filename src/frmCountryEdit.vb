@@ -17,20 +17,28 @@ Public Class frmCountryEdit
 
             Return False
         Catch myException As Exception
-            Return False
+            Throw
         End Try
 
     End Function
 
     Private Sub btnSaveExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveExit.Click
         'Check if obligatory fields are entered
-        If String.IsNullOrEmpty(txtCountry.Text) Then
+        If String.IsNullOrEmpty(Trim(txtCountry.Text)) Then
             MsgBox("Country is empty.", MsgBoxStyle.OkOnly, "Data Error")
             Exit Sub
         End If
 
         'Check if Country record already exists
-        If Not ValidateData(txtCountry.Text) Then
+        Dim blnExists As Boolean
+        Try
+            blnExists = ValidateData(txtCountry.Text)
+        Catch myException As Exception
+            MsgBox(myException.Message, MsgBoxStyle.OkOnly, "Data Error")
+            Exit Sub
+        End Try
+
+        If Not blnExists Then
             'Record doesnt exist
             clsDatabaseFunctions.CountryInsert(txtCode.Text, txtCountry.Text)
         End If

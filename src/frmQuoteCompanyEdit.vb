@@ -22,12 +22,12 @@ Public Class frmQuoteCompanyEdit
         Try
             adpCompany.Fill(dsCompany, intID)
             ' Fields are read by column position, not by name. Columns 4 and 5 are skipped. A
-            ' DBNull in any read column fails the String conversion, jumps to the Catch and leaves
-            ' the remaining fields unset.
+            ' DBNull in ABN or note reads as blank; in any other read column it fails the String
+            ' conversion, jumps to the Catch and leaves the remaining fields unset.
             txtCode.Text = dsCompany.Tables(0).Rows(0).Item(1)
             txtName.Text = dsCompany.Tables(0).Rows(0).Item(2)
-            txtABN.Text = dsCompany.Tables(0).Rows(0).Item(3)
-            txtNote.Text = dsCompany.Tables(0).Rows(0).Item(6)
+            txtABN.Text = dsCompany.Tables(0).Rows(0).Item(3).ToString()
+            txtNote.Text = dsCompany.Tables(0).Rows(0).Item(6).ToString()
 
             ' This needs the type list already bound (PopulateCompanyType runs first in Load), so
             ' Value can match a CompanyTypeID row.
@@ -65,6 +65,7 @@ Public Class frmQuoteCompanyEdit
 
 
         Catch ex As Exception
+            MessageBox.Show("Error PopulateTradingNamesGrid" & ex.Message)
         End Try
     End Sub
 
@@ -206,8 +207,10 @@ Public Class frmQuoteCompanyEdit
                                 Dim ds As DataSet = clsDatabaseFunctions.CompanyGetDataset(txtCode.Text, txtName.Text, "", True, True)
                                 If ds.Tables(0).Rows.Count = 1 Then
                                     gCompanyID = ds.Tables(0).Rows(0).Item(0)
+                                    MsgBox("Company Saved", MsgBoxStyle.OkOnly, "Saved Data")
+                                Else
+                                    MsgBox("Error can not save company", MsgBoxStyle.OkOnly, "Error Saved Data")
                                 End If
-                                MsgBox("Company Saved", MsgBoxStyle.OkOnly, "Saved Data")
                             Else
                                 clsDatabaseFunctions.CompanyUpdate(gCompanyID, txtCode.Text, txtName.Text, txtABN.Text, True, txtNote.Text, cmbCoType.Value, txtWebsite.Text)
                                 MsgBox("Company Updated", MsgBoxStyle.OkOnly, "Updated Data")
@@ -339,6 +342,7 @@ Public Class frmQuoteCompanyEdit
                                         Case MsgBoxResult.Yes
                                             Dim intID As Long = dgAddresses.ActiveRow.Cells(0).Value
                                             clsDatabaseFunctions.AddressDelete(intID)
+                                            PopulateAddressGrid(gCompanyID)
                                         Case Else
                                             ' Do Nothing
                                     End Select

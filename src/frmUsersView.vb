@@ -83,6 +83,7 @@ Public Class frmUsersView
                 ApplicationVariables.gUserID = 0
                 Dim frmUserEdit As New frmUserEdit
                 frmUserEdit.ShowDialog()
+                frmUserEdit.Dispose()
 
             Case "Update"
 
@@ -98,6 +99,7 @@ Public Class frmUsersView
 
                 Dim frmUserEdit As New frmUserEdit
                 frmUserEdit.ShowDialog()
+                frmUserEdit.Dispose()
 
             Case "Delete"
 
@@ -118,6 +120,7 @@ Public Class frmUsersView
                             dsUsers.xUsers(0).Delete()
                             daUsers.Update(dsUsers)
                         Catch ex As Exception
+                            MsgBox("The user could not be deleted." & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "Deleting User")
                         End Try
 
                 End Select
