@@ -5,7 +5,7 @@ Imports Infragistics.Win.UltraWinGrid
 ''' addresses and contacts.
 ''' </summary>
 Public Class frmQuoteCompanyEdit
-    Private Sub frmCompanyEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmQuoteCompanyEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The type list is bound before the form is filled so the stored type can be selected.
         PopulateCompanyType()
         PopulateForm(gCompanyID)

@@ -27,7 +27,7 @@ Public Class frmTradingNameAddEdit
         Me.Close()
     End Sub
 
-    Private Sub frmPaymentAddEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmTradingNameAddEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim datSet As DataSet
         ' Edit mode reads row 0, so the ID must match a record.
         If gTradingNameID <> 0 Then
