@@ -151,28 +151,28 @@ Partial Public Class frmQuoteAddEdit
         ' 11.1 R10
         Dim strFirstName As String
         Dim strLastName As String
-        Dim strIntials1 As String
-        Dim strIntials2 As String
-        Dim strIntials3 As String
+        Dim strFirstInitial As String
+        Dim strLastInitial As String
+        Dim strInitials As String
 
         strFirstName = cmbEmployeeFirstName.Text
         strLastName = txtEmployeeLastName.Text
         ' Both name boxes must hold at least one character, because Substring(0, 1) throws on an
         ' empty string.
-        strIntials1 = strFirstName.Substring(0, 1)
-        strIntials2 = strLastName.Substring(0, 1)
-        strIntials3 = strIntials1 + strIntials2
+        strFirstInitial = strFirstName.Substring(0, 1)
+        strLastInitial = strLastName.Substring(0, 1)
+        strInitials = strFirstInitial + strLastInitial
         ' HH is the 24-hour clock, so 02:15:30 gives 021530 and 14:15:30 gives 141530.
-        Return strIntials3 & Convert.ToDateTime(Now).ToString("yyMMdd") & Convert.ToDateTime(Now).ToString("HHmmss")
+        Return strInitials & Convert.ToDateTime(Now).ToString("yyMMdd") & Convert.ToDateTime(Now).ToString("HHmmss")
     End Function
 
     Private Function GenerateQuoteNo() As String
         ' 11.1 R10
         Dim strFirstName As String
         Dim strLastName As String
-        Dim strIntials1 As String
-        Dim strIntials2 As String
-        Dim strIntials3 As String
+        Dim strFirstInitial As String
+        Dim strLastInitial As String
+        Dim strInitials As String
         Dim lngTradingNameID As Long
         Dim TradingNameDs As DataSet
         Dim strTradingCode As String
@@ -187,12 +187,12 @@ Partial Public Class frmQuoteAddEdit
         Else
             strFirstName = cmbEmployeeFirstName.Text
             strLastName = txtEmployeeLastName.Text
-            strIntials1 = strFirstName.Substring(0, 1)
-            strIntials2 = strLastName.Substring(0, 1)
-            strIntials3 = strIntials1 + strIntials2
+            strFirstInitial = strFirstName.Substring(0, 1)
+            strLastInitial = strLastName.Substring(0, 1)
+            strInitials = strFirstInitial + strLastInitial
             ' The quote number is the trading code, then yyMMdd, then the initials, then the
             ' sequence. For example, code TR, initials AL and sequence 3 give TR + yyMMdd + AL3.
-            Return strTradingCode & Convert.ToDateTime(Now).ToString("yyMMdd") & strIntials3 & GetQuoteSequence(strTradingCode & Now.ToString("yyMMdd") & strIntials3)
+            Return strTradingCode & Convert.ToDateTime(Now).ToString("yyMMdd") & strInitials & GetQuoteSequence(strTradingCode & Now.ToString("yyMMdd") & strInitials)
         End If
     End Function
 
