@@ -118,7 +118,6 @@ Partial Public Class frmQuoteAddEdit
     End Function
 
     Private Sub CalculateQuoteValueField(ByVal intQuoteID As Long)
-        ' 11.0 R10
         Dim QuoteDs As DataSet
 
         QuoteDs = clsDatabaseFunctions.QuoteGetDatasetByQuoteID(intQuoteID)
@@ -148,7 +147,6 @@ Partial Public Class frmQuoteAddEdit
     End Sub
 
     Private Function GenerateSectionCode() As String
-        ' 11.1 R10
         Dim strFirstName As String
         Dim strLastName As String
         Dim strFirstInitial As String
@@ -167,7 +165,6 @@ Partial Public Class frmQuoteAddEdit
     End Function
 
     Private Function GenerateQuoteNo() As String
-        ' 11.1 R10
         Dim strFirstName As String
         Dim strLastName As String
         Dim strFirstInitial As String
