@@ -106,8 +106,8 @@ Public Class frmCrystalReportViewer
 
                         rpttxtFrom = CType(rpt.ReportDefinition.ReportObjects("txtPeriodFrom"), CrystalDecisions.CrystalReports.Engine.TextObject)
                         rpttxtTo = CType(rpt.ReportDefinition.ReportObjects("txtPeriodTo"), CrystalDecisions.CrystalReports.Engine.TextObject)
-                        rpttxtFrom.Text = Format(Convert.ToDateTime(gdtStartDate), "dd-MMM-yyyy")
-                        rpttxtTo.Text = Format(Convert.ToDateTime(gdtEndDate), "dd-MMM-yyyy")
+                        rpttxtFrom.Text = Format(gdtStartDate, "dd-MMM-yyyy")
+                        rpttxtTo.Text = Format(gdtEndDate, "dd-MMM-yyyy")
 
                         rpt.SetDataSource(dsReportData.Tables(0))
 
@@ -126,8 +126,8 @@ Public Class frmCrystalReportViewer
 
                         rpttxtFrom = CType(rpt.ReportDefinition.ReportObjects("txtPeriodFrom"), CrystalDecisions.CrystalReports.Engine.TextObject)
                         rpttxtTo = CType(rpt.ReportDefinition.ReportObjects("txtPeriodTo"), CrystalDecisions.CrystalReports.Engine.TextObject)
-                        rpttxtFrom.Text = Format(Convert.ToDateTime(gdtStartDate), "dd-MMM-yyyy")
-                        rpttxtTo.Text = Format(Convert.ToDateTime(gdtEndDate), "dd-MMM-yyyy")
+                        rpttxtFrom.Text = Format(gdtStartDate, "dd-MMM-yyyy")
+                        rpttxtTo.Text = Format(gdtEndDate, "dd-MMM-yyyy")
 
                         rpt.SetDataSource(dsReportData.Tables(0))
 
@@ -146,8 +146,8 @@ Public Class frmCrystalReportViewer
 
                         rpttxtFrom = CType(rpt.ReportDefinition.ReportObjects("txtPeriodFrom"), CrystalDecisions.CrystalReports.Engine.TextObject)
                         rpttxtTo = CType(rpt.ReportDefinition.ReportObjects("txtPeriodTo"), CrystalDecisions.CrystalReports.Engine.TextObject)
-                        rpttxtFrom.Text = Format(Convert.ToDateTime(gdtStartDate), "dd-MMM-yyyy")
-                        rpttxtTo.Text = Format(Convert.ToDateTime(gdtEndDate), "dd-MMM-yyyy")
+                        rpttxtFrom.Text = Format(gdtStartDate, "dd-MMM-yyyy")
+                        rpttxtTo.Text = Format(gdtEndDate, "dd-MMM-yyyy")
 
                         rpt.SetDataSource(dsReportData.Tables(0))
 

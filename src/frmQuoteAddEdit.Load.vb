@@ -161,7 +161,7 @@ Partial Public Class frmQuoteAddEdit
         strLastInitial = strLastName.Substring(0, 1)
         strInitials = strFirstInitial + strLastInitial
         ' HH is the 24-hour clock, so 02:15:30 gives 021530 and 14:15:30 gives 141530.
-        Return strInitials & Convert.ToDateTime(Now).ToString("yyMMdd") & Convert.ToDateTime(Now).ToString("HHmmss")
+        Return strInitials & Now.ToString("yyMMdd") & Now.ToString("HHmmss")
     End Function
 
     Private Function GenerateQuoteNo() As String
@@ -189,7 +189,7 @@ Partial Public Class frmQuoteAddEdit
             strInitials = strFirstInitial + strLastInitial
             ' The quote number is the trading code, then yyMMdd, then the initials, then the
             ' sequence. For example, code TR, initials AL and sequence 3 give TR + yyMMdd + AL3.
-            Return strTradingCode & Convert.ToDateTime(Now).ToString("yyMMdd") & strInitials & GetQuoteSequence(strTradingCode & Now.ToString("yyMMdd") & strInitials)
+            Return strTradingCode & Now.ToString("yyMMdd") & strInitials & GetQuoteSequence(strTradingCode & Now.ToString("yyMMdd") & strInitials)
         End If
     End Function
 
