@@ -28,7 +28,7 @@ Module ApplicationVariables
     Public gPrivilegeID As Integer
     Public gDefaultID As Integer
     Public gAttachmentTypeID As Integer
-    Public gAttachmentForiegnID As Integer
+    Public gAttachmentForeignID As Integer
     Public gAttachmentID As Integer
     Public gConfigurationKey As String
     Public gCompanyID As Integer

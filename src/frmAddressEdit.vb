@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 
 Public Class frmAddressEdit
 
-    Private Sub PoplulateAddressTypes()
+    Private Sub PopulateAddressTypes()
         Dim dsCombo As DataSet
         dsCombo = clsDatabaseFunctions.AddressTypeGetDataset("")
         cmbAddressTypes.DataSource = dsCombo
@@ -18,7 +18,7 @@ Public Class frmAddressEdit
         cmbAddressTypes.DisplayLayout.Bands(0).Columns(1).Header.Caption = "Address Type"
         cmbAddressTypes.DisplayLayout.Bands(0).Columns(1).Width = 250
     End Sub
-    Private Sub PoplulateSuburbs()
+    Private Sub PopulateSuburbs()
         Dim dsCombo As DataSet
         dsCombo = clsDatabaseFunctions.SuburbGetDataset("")
         cmbSuburbs.DataSource = dsCombo
@@ -31,7 +31,7 @@ Public Class frmAddressEdit
         cmbSuburbs.DisplayLayout.Bands(0).Columns(1).Header.Caption = "Suburbs"
         cmbSuburbs.DisplayLayout.Bands(0).Columns(1).Width = 250
     End Sub
-    Private Sub PoplulatePostcodes()
+    Private Sub PopulatePostcodes()
         Dim dsCombo As DataSet
         dsCombo = clsDatabaseFunctions.PostcodeGetDataset("")
         cmbPostcode.DataSource = dsCombo
@@ -48,7 +48,7 @@ Public Class frmAddressEdit
         cmbPostcode.DisplayLayout.Bands(0).Columns(1).Header.Caption = "Postcodes"
         cmbPostcode.DisplayLayout.Bands(0).Columns(1).Width = 250
     End Sub
-    Private Sub PoplulateStates()
+    Private Sub PopulateStates()
         Dim dsCombo As DataSet
         dsCombo = clsDatabaseFunctions.StateGetDataset("")
         cmbStates.DataSource = dsCombo
@@ -63,7 +63,7 @@ Public Class frmAddressEdit
         cmbStates.DisplayLayout.Bands(0).Columns(1).Width = 250
     End Sub
 
-    Private Sub PoplulateCountries()
+    Private Sub PopulateCountries()
         Dim dsCombo As DataSet
         dsCombo = clsDatabaseFunctions.CountryGetDataset("", "")
         cmbCountries.DataSource = dsCombo
@@ -112,11 +112,11 @@ Public Class frmAddressEdit
         ' All lists must be bound before PopulateForm. Otherwise the stored IDs assigned to each
         ' combo's Value would have no matching rows.
         UpdateDefaults()
-        PoplulateAddressTypes()
-        PoplulateSuburbs()
-        PoplulatePostcodes()
-        PoplulateStates()
-        PoplulateCountries()
+        PopulateAddressTypes()
+        PopulateSuburbs()
+        PopulatePostcodes()
+        PopulateStates()
+        PopulateCountries()
         PopulateForm(gCompanyID, gAddressID)
     End Sub
 
@@ -125,29 +125,29 @@ Public Class frmAddressEdit
     End Sub
 
     Private Sub btnAddressType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddressType.Click
-        Dim frmAdressTypeEdit As New frmAddressTypeEdit
+        Dim frmAddressTypeEdit As New frmAddressTypeEdit
         ' The list is reloaded after the modal editor closes so that any types added or changed
         ' there show up.
-        frmAdressTypeEdit.ShowDialog()
-        frmAdressTypeEdit.Dispose()
-        PoplulateAddressTypes()
+        frmAddressTypeEdit.ShowDialog()
+        frmAddressTypeEdit.Dispose()
+        PopulateAddressTypes()
     End Sub
 
     Private Sub btnSuburbs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSuburbs.Click
         Dim frmSuburbEdit As New frmSuburbEdit
         frmSuburbEdit.ShowDialog()
         frmSuburbEdit.Dispose()
-        PoplulateSuburbs()
+        PopulateSuburbs()
     End Sub
 
     Private Sub btnPostcodes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPostcodes.Click
-        ' Remembered before the postcode editor opens so that PoplulatePostcodes can reselect it
+        ' Remembered before the postcode editor opens so that PopulatePostcodes can reselect it
         ' after the list is rebound.
         gPostCodeID = cmbPostcode.Value
         Dim frmPostcodes As New frmPostcodeEdit
         frmPostcodes.ShowDialog()
         frmPostcodes.Dispose()
-        PoplulatePostcodes()
+        PopulatePostcodes()
 
     End Sub
 
@@ -155,14 +155,14 @@ Public Class frmAddressEdit
         Dim frmStateEdit As New frmStateEdit
         frmStateEdit.ShowDialog()
         frmStateEdit.Dispose()
-        PoplulateStates()
+        PopulateStates()
     End Sub
 
     Private Sub btnCountries_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCountries.Click
         Dim frmCountryEdit As New frmCountryEdit
         frmCountryEdit.ShowDialog()
         frmCountryEdit.Dispose()
-        PoplulateCountries()
+        PopulateCountries()
     End Sub
     ''' <summary>
     ''' Returns the ID of this company's existing address of the given type, or 0 when it has none.

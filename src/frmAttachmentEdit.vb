@@ -66,11 +66,11 @@ Public Class frmAttachmentEdit
             ' An ID of zero inserts a new attachment; any other ID updates that record. Both link
             ' it to the current contact.
             If gAttachmentID = 0 Then
-                gAttachmentForiegnID = gContactID
-                clsDatabaseFunctions.AttachmentInsert(txtFileName.Text, cmdType.Value, gAttachmentForiegnID)
+                gAttachmentForeignID = gContactID
+                clsDatabaseFunctions.AttachmentInsert(txtFileName.Text, cmdType.Value, gAttachmentForeignID)
             Else
-                gAttachmentForiegnID = gContactID
-                clsDatabaseFunctions.AttachmentUpdate(gAttachmentID, txtFileName.Text, cmdType.Value, gAttachmentForiegnID)
+                gAttachmentForeignID = gContactID
+                clsDatabaseFunctions.AttachmentUpdate(gAttachmentID, txtFileName.Text, cmdType.Value, gAttachmentForeignID)
             End If
 
             ' The form closes only when the save did not throw; on error the message shows and the

@@ -344,7 +344,7 @@ Public Class CompanyJobTests
             gAttachmentID = cmd.ExecuteScalar()
         End Using
         gContactID = 424242
-        gAttachmentForiegnID = gContactID
+        gAttachmentForeignID = gContactID
         Using f As New frmAttachmentEdit
             f.Show()
             Assert.Equal(strFile, f.txtFileName.Text)
