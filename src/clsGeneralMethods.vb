@@ -68,9 +68,9 @@ Public Class clsGeneralMethods
                 bitPicture = New Bitmap(imgFromStream)
             End Using
 
-        Catch Exception As Exception
+        Catch ex As Exception
             'Error reading stream
-            MessageBox.Show("GetImageFromByteArray :" + Exception.Message)
+            MessageBox.Show("GetImageFromByteArray :" + ex.Message)
         Finally
             'close the stream and dispose of the stream object
             'If we missed that we would have a serious memory leak
@@ -165,13 +165,13 @@ Public Class clsGeneralMethods
         Dim txtGST As TextObject
         Dim txtCurrencyVariation As TextObject
         Dim txtProfessionalIndemnity As TextObject
-        Dim drvQuoteReport As vwQuoteReportDataAdapter
+        Dim daQuoteReport As vwQuoteReportDataAdapter
 
         Try
             rdQuote.Load("rptQuotePreview.rpt")
             ds = New vwQuoteReportDataSet
-            drvQuoteReport = New vwQuoteReportDataAdapter
-            drvQuoteReport.Fill(DirectCast(ds, vwQuoteReportDataSet), ApplicationVariables.gQuoteID)
+            daQuoteReport = New vwQuoteReportDataAdapter
+            daQuoteReport.Fill(DirectCast(ds, vwQuoteReportDataSet), ApplicationVariables.gQuoteID)
 
             If ds.Tables(0).Rows.Count > 0 Then
                 ' Get attention and from

@@ -132,7 +132,7 @@ Partial Public Class frmCompanyTypeView
             Case "Delete"
 
                 If dg.ActiveRow Is Nothing Then Exit Sub
-                Dim dr As Object
+                Dim varCompanyTypeID As Object
                 Dim objResult As Object
                 objResult = MsgBox("Are you sure you want to delete Company Type?", MsgBoxStyle.OkCancel, "Deleting Company Type")
 
@@ -143,10 +143,10 @@ Partial Public Class frmCompanyTypeView
                         Dim ds As New ValtatiaQuote.xCompanyTypesDataSet
                         Dim da As New ValtatiaQuote.xCompanyTypesDataAdapter
 
-                        dr = dg.ActiveRow.Cells(0).Value
+                        varCompanyTypeID = dg.ActiveRow.Cells(0).Value
 
                         Try
-                            da.Fill(ds, dr)
+                            da.Fill(ds, varCompanyTypeID)
                             ' Delete hides the type by clearing CompanyTypeShow rather than
                             ' removing the row.
                             ds.xCompanyTypes(0).CompanyTypeShow = False

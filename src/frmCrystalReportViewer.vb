@@ -23,7 +23,7 @@ Public Class frmCrystalReportViewer
             Try
                 Select Case gRptFileName
                     Case "rptQuotePreview.rpt"
-                        Dim rptQuoteHTMLPreview As CrystalDecisions.CrystalReports.Engine.TextObject
+                        Dim rptTextObject As CrystalDecisions.CrystalReports.Engine.TextObject
 
                         dsReportData = New vwQuoteReportDataSet
 
@@ -31,44 +31,44 @@ Public Class frmCrystalReportViewer
 
                         daQuote.Fill(dsReportData, gQuoteID)
 
-                        rptQuoteHTMLPreview = CType(rpt.ReportDefinition.ReportObjects("txtAttention"), CrystalDecisions.CrystalReports.Engine.TextObject)
-                        rptQuoteHTMLPreview.Text = dsReportData.Tables(0).Rows(0)("qCustomerContactContactFirstName") & " " & dsReportData.Tables(0).Rows(0)("qCustomerContactContactLastName")
+                        rptTextObject = CType(rpt.ReportDefinition.ReportObjects("txtAttention"), CrystalDecisions.CrystalReports.Engine.TextObject)
+                        rptTextObject.Text = dsReportData.Tables(0).Rows(0)("qCustomerContactContactFirstName") & " " & dsReportData.Tables(0).Rows(0)("qCustomerContactContactLastName")
 
-                        rptQuoteHTMLPreview = CType(rpt.ReportDefinition.ReportObjects("txtFrom"), CrystalDecisions.CrystalReports.Engine.TextObject)
-                        rptQuoteHTMLPreview.Text = dsReportData.Tables(0).Rows(0)("qEmployeeContactContactFirstName") & " " & dsReportData.Tables(0).Rows(0)("qEmployeeContactContactLastName")
+                        rptTextObject = CType(rpt.ReportDefinition.ReportObjects("txtFrom"), CrystalDecisions.CrystalReports.Engine.TextObject)
+                        rptTextObject.Text = dsReportData.Tables(0).Rows(0)("qEmployeeContactContactFirstName") & " " & dsReportData.Tables(0).Rows(0)("qEmployeeContactContactLastName")
 
-                        rptQuoteHTMLPreview = CType(rpt.ReportDefinition.ReportObjects("txtDate"), CrystalDecisions.CrystalReports.Engine.TextObject)
-                        rptQuoteHTMLPreview.Text = CType(dsReportData.Tables(0).Rows(0)("QuoteDateTime"), String)
+                        rptTextObject = CType(rpt.ReportDefinition.ReportObjects("txtDate"), CrystalDecisions.CrystalReports.Engine.TextObject)
+                        rptTextObject.Text = CType(dsReportData.Tables(0).Rows(0)("QuoteDateTime"), String)
 
-                        rptQuoteHTMLPreview = CType(rpt.ReportDefinition.ReportObjects("txtFreight"), CrystalDecisions.CrystalReports.Engine.TextObject)
-                        rptQuoteHTMLPreview.Text = "$" & Math.Round(dsReportData.Tables(0).Rows(0)("QuoteFreight"), 0)
+                        rptTextObject = CType(rpt.ReportDefinition.ReportObjects("txtFreight"), CrystalDecisions.CrystalReports.Engine.TextObject)
+                        rptTextObject.Text = "$" & Math.Round(dsReportData.Tables(0).Rows(0)("QuoteFreight"), 0)
 
                         'GST
-                        Dim myGSTDataSet As DataSet
-                        myGSTDataSet = clsDatabaseFunctions.ConfigurationGetDataset("GST", "", "")
-                        If myGSTDataSet.Tables(0).Rows.Count > 0 Then
-                            rptQuoteHTMLPreview = CType(rpt.ReportDefinition.ReportObjects("txtGST"), CrystalDecisions.CrystalReports.Engine.TextObject)
-                            rptQuoteHTMLPreview.Text = myGSTDataSet.Tables(0).Rows(0)(1) & "%"
+                        Dim mySettingDataSet As DataSet
+                        mySettingDataSet = clsDatabaseFunctions.ConfigurationGetDataset("GST", "", "")
+                        If mySettingDataSet.Tables(0).Rows.Count > 0 Then
+                            rptTextObject = CType(rpt.ReportDefinition.ReportObjects("txtGST"), CrystalDecisions.CrystalReports.Engine.TextObject)
+                            rptTextObject.Text = mySettingDataSet.Tables(0).Rows(0)(1) & "%"
                         End If
 
                         'Prof Indemnity
-                        myGSTDataSet = clsDatabaseFunctions.ConfigurationGetDataset("Professional Indemnity", "", "")
-                        If myGSTDataSet.Tables(0).Rows.Count > 0 Then
-                            rptQuoteHTMLPreview = CType(rpt.ReportDefinition.ReportObjects("txtProfessionalIndemnity"), CrystalDecisions.CrystalReports.Engine.TextObject)
-                            rptQuoteHTMLPreview.Text = myGSTDataSet.Tables(0).Rows(0)(1)
+                        mySettingDataSet = clsDatabaseFunctions.ConfigurationGetDataset("Professional Indemnity", "", "")
+                        If mySettingDataSet.Tables(0).Rows.Count > 0 Then
+                            rptTextObject = CType(rpt.ReportDefinition.ReportObjects("txtProfessionalIndemnity"), CrystalDecisions.CrystalReports.Engine.TextObject)
+                            rptTextObject.Text = mySettingDataSet.Tables(0).Rows(0)(1)
                         End If
 
                         'Currency Variations
-                        myGSTDataSet = clsDatabaseFunctions.ConfigurationGetDataset("Currency Variation", "", "")
-                        If myGSTDataSet.Tables(0).Rows.Count > 0 Then
-                            rptQuoteHTMLPreview = CType(rpt.ReportDefinition.ReportObjects("txtCurrencyVariation"), CrystalDecisions.CrystalReports.Engine.TextObject)
-                            rptQuoteHTMLPreview.Text = myGSTDataSet.Tables(0).Rows(0)(1)
+                        mySettingDataSet = clsDatabaseFunctions.ConfigurationGetDataset("Currency Variation", "", "")
+                        If mySettingDataSet.Tables(0).Rows.Count > 0 Then
+                            rptTextObject = CType(rpt.ReportDefinition.ReportObjects("txtCurrencyVariation"), CrystalDecisions.CrystalReports.Engine.TextObject)
+                            rptTextObject.Text = mySettingDataSet.Tables(0).Rows(0)(1)
                         End If
 
                         'Configure Export settings
-                        myGSTDataSet = clsDatabaseFunctions.ConfigurationGetDataset("Report PDF Path", "", "")
-                        If myGSTDataSet.Tables(0).Rows.Count > 0 Then
-                            strDirectory = myGSTDataSet.Tables(0).Rows(0)(1)
+                        mySettingDataSet = clsDatabaseFunctions.ConfigurationGetDataset("Report PDF Path", "", "")
+                        If mySettingDataSet.Tables(0).Rows.Count > 0 Then
+                            strDirectory = mySettingDataSet.Tables(0).Rows(0)(1)
 
                             'Now check if this path exists, if not, create it.
                             Try

@@ -16,10 +16,10 @@ Public Class frmQuoteFollowupEdit
         If intQuoteFollowupID = 0 Then Exit Sub
 
         Try
-            Dim dsTechLookupdataset As DataSet = clsDatabaseFunctions.QuoteFollowupGetDataset(intQuoteFollowupID)
+            Dim dsQuoteFollowup As DataSet = clsDatabaseFunctions.QuoteFollowupGetDataset(intQuoteFollowupID)
             ' Only the first row of the first table is read; no rows or a null note raise an error
             ' shown below, leaving the box empty.
-            txtQuoteFollowupNote.Text = CStr(dsTechLookupdataset.Tables(0).Rows(0).Item("QuoteFollowupNote"))
+            txtQuoteFollowupNote.Text = CStr(dsQuoteFollowup.Tables(0).Rows(0).Item("QuoteFollowupNote"))
         Catch ex As Exception
             MessageBox.Show("Error PopulateForm" & ex.Message)
         End Try

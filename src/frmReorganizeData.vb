@@ -117,28 +117,28 @@ Public Class frmReorganizeData
     ''' </summary>
     Private Function GenerateSectionCode() As String
 
-        Dim strTempString As String
-        Dim strSectionID As String
+        Dim strPrefix As String
+        Dim strSectionCode As String
 
         If gUsername.Length > 1 Then
-            strTempString = gUsername.Substring(0, 2).ToUpper
+            strPrefix = gUsername.Substring(0, 2).ToUpper
         Else
             If gUsername.Length = 1 Then
-                strTempString = "A" & gUsername.ToUpper
+                strPrefix = "A" & gUsername.ToUpper
             Else
                 If gUsername.Length = 0 Then
-                    strTempString = "AA"
+                    strPrefix = "AA"
                 End If
             End If
         End If
 
-        strSectionID = strTempString & intCurrentSectionIndex.ToString("000000000000")
+        strSectionCode = strPrefix & intCurrentSectionIndex.ToString("000000000000")
 
 
         intCurrentSectionIndex += 1
 
 
-        Return strSectionID
+        Return strSectionCode
 
 
     End Function

@@ -28,8 +28,8 @@ Public Class frmReportQuote
     Private Sub UltraExplorerBar1_ItemClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinExplorerBar.ItemEventArgs) Handles UltraExplorerBar1.ItemClick
         Try
             ' This matches the caption, not the item's Key, so renaming "Open" stops the report.
-            Dim sItemKey As String = e.Item.Text
-            Select Case sItemKey
+            Dim sItemText As String = e.Item.Text
+            Select Case sItemText
                 Case "Open"
                     ApplicationVariables.gRptFileName = "rptQuoteDetails.rpt"
                     ' Start is cut to midnight and end pushed to 23:59:59, so quotes made any time

@@ -73,9 +73,9 @@ Public Class frmSalutationView
                 frm.Dispose()
             Case "Update"
                 If Me.dg.ActiveRow Is Nothing Then Exit Select
-                Dim gid As Object = Me.dg.ActiveRow.Cells(0).Value
+                Dim varSalutationID As Object = Me.dg.ActiveRow.Cells(0).Value
                 Try
-                    gSalutationID = CInt(gid)
+                    gSalutationID = CInt(varSalutationID)
                 Catch ex As Exception
                     gSalutationID = 0
                 End Try
@@ -90,9 +90,9 @@ Public Class frmSalutationView
                         Dim ds As New xSalutationDataSet
                         Dim da As New xSalutationDataAdapter
                         If Me.dg.ActiveRow Is Nothing Then Exit Select
-                        Dim gid As Object = Me.dg.ActiveRow.Cells(0).Value
+                        Dim varSalutationID As Object = Me.dg.ActiveRow.Cells(0).Value
                         Try
-                            da.Fill(ds, gid)
+                            da.Fill(ds, varSalutationID)
                             ' The grid disallows deletes, so the row is filled by ID, marked
                             ' deleted, then written back by Update.
                             ds.xSalutation(0).Delete()

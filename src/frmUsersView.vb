@@ -7,10 +7,10 @@ Public Class frmUsersView
 
     Private Sub PopulateDG(ByVal strUserName As String, ByVal strPrivilege As String, ByVal blnIsActive As Boolean)
 
-        Dim dsClients As DataSet
+        Dim dsUsersList As DataSet
 
-        dsClients = clsDatabaseFunctions.UsersGetDataset(strUserName, strPrivilege, blnIsActive)
-        dg.DataSource = dsClients
+        dsUsersList = clsDatabaseFunctions.UsersGetDataset(strUserName, strPrivilege, blnIsActive)
+        dg.DataSource = dsUsersList
         dg.DataBind()
         ' This is reassigned after every rebind so the navigation control works on the current
         ' data.
@@ -88,11 +88,11 @@ Public Class frmUsersView
             Case "Update"
 
                 If dg.ActiveRow Is Nothing Then Exit Sub
-                Dim varClientID As Object
-                varClientID = dg.ActiveRow.Cells(0).Value
+                Dim varUserID As Object
+                varUserID = dg.ActiveRow.Cells(0).Value
 
                 Try
-                    ApplicationVariables.gUserID = CInt(varClientID)
+                    ApplicationVariables.gUserID = CInt(varUserID)
                 Catch ex As Exception
                     ApplicationVariables.gUserID = 0
                 End Try
@@ -112,11 +112,11 @@ Public Class frmUsersView
                         Dim dsUsers As New ValtatiaQuote.xUsersDataSet
                         Dim daUsers As New ValtatiaQuote.xUsersDataAdapter
 
-                        Dim varClientID As Object
-                        varClientID = dg.ActiveRow.Cells(0).Value
+                        Dim varUserID As Object
+                        varUserID = dg.ActiveRow.Cells(0).Value
 
                         Try
-                            daUsers.Fill(dsUsers, varClientID)
+                            daUsers.Fill(dsUsers, varUserID)
                             dsUsers.xUsers(0).Delete()
                             daUsers.Update(dsUsers)
                         Catch ex As Exception
