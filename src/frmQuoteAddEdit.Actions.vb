@@ -194,10 +194,10 @@ Partial Public Class frmQuoteAddEdit
                         Dim frmItemSelect As New frmItemSelect
                         frmItemSelect.ShowDialog()
                         ' The item picked in frmItemSelect arrives through gItemID. Insert passes
-                        ' 0 for the quote item ID and mode 0, while Edit passes the row's IDs and
-                        ' mode 1.
+                        ' 0 for the quote item ID and mode Insert, while Edit passes the row's IDs and
+                        ' mode Edit.
                         Dim frmQuoteItemEdit As New frmQuoteItemEdit(gItemID, _
-                                                                     0, 0)
+                                                                     0, gMode.Insert)
                         frmQuoteItemEdit.ShowDialog()
                         If gQuoteID <> 0 Then
                             PopulateItemsGrid(gQuoteID)
@@ -221,7 +221,7 @@ Partial Public Class frmQuoteAddEdit
                                 ' the "QuoteItemID" column by name, so column 0 has to stay that
                                 ' column.
                                 gQuoteItemID = CLng(dgItems.ActiveRow.Cells(0).Value)
-                                Dim frmQuoteItemEdit As New frmQuoteItemEdit(CLng((dgItems.ActiveRow.Cells("ItemID").Value).ToString), CLng((dgItems.ActiveRow.Cells("QuoteItemID").Value).ToString), 1)
+                                Dim frmQuoteItemEdit As New frmQuoteItemEdit(CLng((dgItems.ActiveRow.Cells("ItemID").Value).ToString), CLng((dgItems.ActiveRow.Cells("QuoteItemID").Value).ToString), gMode.Edit)
                                 frmQuoteItemEdit.ShowDialog()
                             Else
                                 MsgBox("Need to select a record to update.", MsgBoxStyle.OkCancel, "No Record Selected")

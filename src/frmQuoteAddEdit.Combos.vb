@@ -356,7 +356,7 @@ Partial Public Class frmQuoteAddEdit
             ' form is created.
             If Not dgItems.ActiveRow.Cells(0).Value Is Nothing Then
                 gQuoteItemID = dgItems.ActiveRow.Cells(0).Value
-                frmItem = New frmQuoteItemEdit(dgItems.ActiveRow.Cells("ItemID").Value.ToString(), dgItems.ActiveRow.Cells("QuoteItemID").Value.ToString(), 1)
+                frmItem = New frmQuoteItemEdit(dgItems.ActiveRow.Cells("ItemID").Value.ToString(), dgItems.ActiveRow.Cells("QuoteItemID").Value.ToString(), gMode.Edit)
                 frmItem.ShowDialog()
 
                 ' if update successful, then refresh the grid

@@ -16,7 +16,7 @@ Public Class frmQuoteItemEdit
 
     Private m_longItemID As Long = 0
     Private m_longQuoteItemID As Long = 0
-    Private m_intMode As Integer = 0
+    Private m_intMode As Integer = gMode.Insert
 
 #End Region
 
@@ -63,9 +63,9 @@ Public Class frmQuoteItemEdit
             Exit Sub
         End If
         Try
-            ' Mode 0 starts a new line from the catalogue item with quantity 1; any other mode
+            ' Insert mode starts a new line from the catalogue item with quantity 1; any other mode
             ' reloads the saved quote line.
-            If m_intMode = 0 Then
+            If m_intMode = gMode.Insert Then
                 Dim dsQuoteItemData As DataSet
                 dsQuoteItemData = clsDatabaseFunctions.ItemGetDatasetByItemID(intItemID)
                 txtQuoteItemDescription.Text = dsQuoteItemData.Tables(0).Rows(0)("ItemDescription").ToString
@@ -101,7 +101,7 @@ Public Class frmQuoteItemEdit
         cmbQuoteItemLeadTime.ValueMember = "LeadTimeID"
         cmbQuoteItemLeadTime.DisplayMember = "LeadTimeDescription"
         cmbQuoteItemLeadTime.DataBind()
-        If m_intMode = 0 Then
+        If m_intMode = gMode.Insert Then
             'New item
             lngLeadTimeID = clsDatabaseFunctions.GetLeadTimeValue(m_longItemID)
         Else
@@ -131,7 +131,7 @@ Public Class frmQuoteItemEdit
             If e.Item.Group.Text = "Quote Item" Then
                 Select Case e.Item.Text
                     Case "Save"
-                        If m_intMode = 0 Then
+                        If m_intMode = gMode.Insert Then
                             clsDatabaseFunctions.QuoteItemInsert(txtQuoteItemDescription.Text, Convert.ToDecimal(txtQuoteItemPrice.Text), Convert.ToInt32(txtQuoteItemQty.Text), gItemID, gQuoteID, gSectionID, CLng(cmbQuoteItemLeadTime.Value.ToString))
                         Else
                             clsDatabaseFunctions.QuoteItemUpdate(m_longQuoteItemID, txtQuoteItemDescription.Text, CDec(txtQuoteItemPrice.Text), CInt(txtQuoteItemQty.Text), CLng(cmbQuoteItemLeadTime.Value.ToString))
@@ -157,7 +157,7 @@ Public Class frmQuoteItemEdit
         If e.Item.Group.Text = "Quote Item" Then
             Select Case e.Item.Text
                 Case "Save"
-                    If m_intMode = 1 Then
+                    If m_intMode = gMode.Edit Then
                         clsDatabaseFunctions.QuoteItemUpdate(m_longQuoteItemID, txtQuoteItemDescription.Text, CDec(txtQuoteItemPrice.Text), CInt(txtQuoteItemQty.Text), CLng(cmbQuoteItemLeadTime.Value.ToString))
                     Else
                         clsDatabaseFunctions.QuoteItemInsert(txtQuoteItemDescription.Text, Convert.ToDecimal(txtQuoteItemPrice.Text), Convert.ToInt32(txtQuoteItemQty.Text), gItemID, gQuoteID, gSectionID, CLng(cmbQuoteItemLeadTime.Value.ToString))
@@ -173,7 +173,7 @@ Public Class frmQuoteItemEdit
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
         Try
-            If m_intMode = 0 Then ' New Item
+            If m_intMode = gMode.Insert Then ' New Item
                 ' Price or quantity text that is not a number throws before anything is written, and
                 ' the catch below reports it.
                 clsDatabaseFunctions.QuoteItemInsert(txtQuoteItemDescription.Text, Convert.ToDecimal(txtQuoteItemPrice.Text), Convert.ToInt32(txtQuoteItemQty.Text), gItemID, gQuoteID, gSectionID, CLng(cmbQuoteItemLeadTime.Value.ToString))
