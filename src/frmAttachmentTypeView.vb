@@ -62,7 +62,7 @@ Public Class frmAttachmentTypeView
                         Dim ta As New xAttachmentTypeDataAdapter
                         Dim intAttachmentTypeId As Object = dg.ActiveRow.Cells(0).Value
                         Try
-                            CObj(ta).Fill(ds, intAttachmentTypeId)
+                            ta.Fill(ds, intAttachmentTypeId)
                             ' If the fill returns no row for that ID, this throws and nothing is
                             ' deleted.
                             ds.xAttachmentType(0).Delete()

@@ -24,7 +24,7 @@ Public Class frmReorganizeData
                 Case "Run"
 
                     ' Grown from the designed height so the progress bar at y 114 comes into view.
-                    Me.Size = New Point(650, 210)
+                    Me.Size = New Size(650, 210)
 
                     lblHeader.Text = ""
                     ProgressBar1.Value = 0
@@ -95,7 +95,7 @@ Public Class frmReorganizeData
                     ProgressBar1.Value = 100
                     lblHeader.Text = "Reorganization Complete 100%"
                     ' Taller again so the completion label below the bar shows.
-                    Me.Size = New Point(650, 250)
+                    Me.Size = New Size(650, 250)
                     Application.DoEvents()
 
                 Case Else
