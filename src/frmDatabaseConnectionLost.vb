@@ -134,18 +134,18 @@ Public Class frmDatabaseConnectionLost
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Populate Form Data")
         End Try
     End Sub
-    Private Function BrowseFile() As String
-        Dim strFileTemp As String = ""
+    Private Function BrowseFolder() As String
+        Dim strFolder As String = ""
         Dim objFolder As New FolderBrowserDialog
 
         objFolder.ShowNewFolderButton = True
         objFolder.RootFolder = Environment.SpecialFolder.MyComputer
 
         If objFolder.ShowDialog = DialogResult.OK Then
-            strFileTemp = objFolder.SelectedPath
+            strFolder = objFolder.SelectedPath
         End If
 
-        Return strFileTemp
+        Return strFolder
     End Function
     ''' <summary>
     ''' Applies only on first run. Each path must contain its extension and must no longer contain
@@ -191,12 +191,12 @@ Public Class frmDatabaseConnectionLost
         End If
     End Sub
     Private Sub btnDBFilePath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDBFilePath.Click
-        ' BrowseFile returns "" on cancel, which gives "\AddDBFileNameHere.mdf". FormValidate
+        ' BrowseFolder returns "" on cancel, which gives "\AddDBFileNameHere.mdf". FormValidate
         ' rejects that until the placeholder name is replaced.
-        txtDBFilePath.Text = BrowseFile() + "\AddDBFileNameHere.mdf"
+        txtDBFilePath.Text = BrowseFolder() + "\AddDBFileNameHere.mdf"
     End Sub
     Private Sub btnDBLogPath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDBLogPath.Click
-        txtDBLogPath.Text = BrowseFile() + "\AddDBLogFileNameHere.ldf"
+        txtDBLogPath.Text = BrowseFolder() + "\AddDBLogFileNameHere.ldf"
     End Sub
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
         Dim blnTemp As Boolean = True
