@@ -13,9 +13,8 @@ Public Class frmDatabaseConnectionLost
     Private m_blnFirstTimeRun As Boolean = False
     Private m_blnViewOnly As Boolean = False
     ''' <summary>
-    ''' Shared by all instances. Each non-view-only Load replaces this reference with a new timer.
+    ''' Each non-view-only form has its own alert timer, made at Load and released when it closes.
     ''' </summary>
-    Private Shared timerDatabaseLostAlert As Timers.Timer
     Private m_timerAlert As Timers.Timer
     Private Shared windowDatabaseLostAlertInfo As UltraDesktopAlertWindowInfo
     Private Shared dateTimeSnoozedUntil As Date = Date.Now.AddSeconds(30)
@@ -63,10 +62,9 @@ Public Class frmDatabaseConnectionLost
             Me.WindowState = FormWindowState.Normal
             notifyIcon.Visible = False
         Else
-            timerDatabaseLostAlert = New System.Timers.Timer(30 * 1000)
-            m_timerAlert = timerDatabaseLostAlert
-            AddHandler timerDatabaseLostAlert.Elapsed, AddressOf OnTimedDesktopAlert
-            timerDatabaseLostAlert.Start()
+            m_timerAlert = New System.Timers.Timer(30 * 1000)
+            AddHandler m_timerAlert.Elapsed, AddressOf OnTimedDesktopAlert
+            m_timerAlert.Start()
             WindowState = FormWindowState.Minimized
             notifyIcon.Visible = True
 
