@@ -15,11 +15,12 @@ Public Class frmCompanyInfoView
         da.Fill(ds, "", "", "Default", True, False)
         If ds.Tables(0).Rows.Count = 1 Then
             ' Fields are read by position, so the view's column order must stay fixed: 0 ID, 1
-            ' code, 2 name, 3 tax number, 6 note.
+            ' code, 2 name, 3 tax number, 6 note, 8 website.
             Me.txtCode.Text = ds.Tables(0).Rows(0).Item(1)
             Me.txtName.Text = ds.Tables(0).Rows(0).Item(2)
             Me.txtABN.Text = ds.Tables(0).Rows(0).Item(3)
             Me.txtNote.Text = ds.Tables(0).Rows(0).Item(6)
+            Me.txtWebsite.Text = ds.Tables(0).Rows(0).Item(8)
             Return ds.Tables(0).Rows(0).Item(0)
         Else
         End If
