@@ -40,6 +40,7 @@ Public Class frmLeadTimeAddEdit
 
             ' Reads the first row with no count check, so an ID with no row throws here.
             Me.txtLeadTimeDescription.Text = CStr(mData.Tables(0).Rows(0).Item("LeadTimeDescription"))
+            Me.chkLeadTimeInactive.Checked = CBool(mData.Tables(0).Rows(0).Item("LeadTimeIsActive"))
 
         End If
     End Sub

@@ -28,10 +28,11 @@ Public Class frmPaymentAddEdit
 
     Private Sub frmPaymentAddEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim ds As DataSet
-        ' Only an existing payment has a description to load.
+        ' Only an existing payment has a description and active state to load.
         If Not (gPaymentID = 0) Then
             ds = clsDatabaseFunctions.PaymentGetDatasetByPaymentID(gPaymentID)
             Me.txtPaymentDescription.Text = ds.Tables(0).Rows(0).Item("PaymentDescription")
+            Me.chkPaymentInactive.Checked = ds.Tables(0).Rows(0).Item("PaymentIsActive")
         End If
     End Sub
 End Class

@@ -34,8 +34,9 @@ Public Class frmReferralAddEdit
 
         If gReferralID <> 0 Then
             Dim DS As DataSet = clsDatabaseFunctions.ReferralGetDatasetByReferralID(gReferralID)
-            ' Only the description is loaded, and at least one row must come back for this ID.
+            ' The description and active state are loaded, and at least one row must come back for this ID.
             txtReferralDescription.Text = CStr(DS.Tables(0).Rows(0)("ReferralDescription"))
+            chkReferralInactive.Checked = CBool(DS.Tables(0).Rows(0)("ReferralIsActive"))
         End If
 
     End Sub

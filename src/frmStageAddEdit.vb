@@ -34,10 +34,11 @@ Public Class frmStageAddEdit
     End Sub
 
     Private Sub frmStageAddEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Any nonzero gStageID loads the description from the first row of the first table.
+        ' Any nonzero gStageID loads the description and active state from the first row of the first table.
         If gStageID Then
             Dim ds As DataSet = clsDatabaseFunctions.StageGetDatasetByStageID(gStageID)
             Me.txtStageDescription.Text = CStr(ds.Tables(0).Rows.Item(0).Item("StageDescription"))
+            Me.chkStageInactive.Checked = CBool(ds.Tables(0).Rows.Item(0).Item("StageIsActive"))
         End If
 
     End Sub
