@@ -26,15 +26,18 @@ Public Class frmPostcodeEdit
             Exit Sub
         End If
 
+        ' A postcode not yet stored renames the loaded one, or is added when none was loaded.
         If Not (Me.ValidateData(Me.txtPostcode.Text)) Then
-            clsDatabaseFunctions.PostcodeInsert(Me.txtPostcode.Text)
-            ' Reread after inserting so gPostCodeID holds the new row's ID, taken from the first
-            ' column.
-            ds = clsDatabaseFunctions.PostcodeGetDataset(Me.txtPostcode.Text)
-            gPostCodeID = ds.Tables(0).Rows(0).Item(0)
-        Else
-            clsDatabaseFunctions.PostcodeUpdate(gPostCodeID, Me.txtPostcode.Text)
+            If gPostCodeID > 0 Then
+                clsDatabaseFunctions.PostcodeUpdate(gPostCodeID, Me.txtPostcode.Text)
+            Else
+                clsDatabaseFunctions.PostcodeInsert(Me.txtPostcode.Text)
+            End If
         End If
+        ' Reread so gPostCodeID holds the ID of the row with this postcode, taken from the first
+        ' column.
+        ds = clsDatabaseFunctions.PostcodeGetDataset(Me.txtPostcode.Text)
+        gPostCodeID = ds.Tables(0).Rows(0).Item(0)
         Me.Close()
     End Sub
 
