@@ -223,10 +223,14 @@ Public Class CompanyJobTests
                                              d.txtSuburb.Text = "Suburb " & strNew
                                              d.btnSaveExit.PerformClick()
                                          End Sub)
-            m.OnDialog(Of frmPostcodeEdit)(Sub(d)
-                                               d.txtPostcode.Text = strNew
-                                               d.btnSaveExit.PerformClick()
-                                           End Sub)
+            ' Added new, chosen again by its text with none chosen, then edited.
+            For Each strPostcode In {strNew, strNew, strNew & "X"}
+                Dim strTyped As String = strPostcode
+                m.OnDialog(Of frmPostcodeEdit)(Sub(d)
+                                                   d.txtPostcode.Text = strTyped
+                                                   d.btnSaveExit.PerformClick()
+                                               End Sub)
+            Next
             m.OnDialog(Of frmStateEdit)(Sub(d)
                                             d.txtState.Text = "State " & strNew
                                             d.btnSaveExit.PerformClick()
@@ -240,6 +244,8 @@ Public Class CompanyJobTests
                                               d.btnAddressType.PerformClick()
                                               d.btnSuburbs.PerformClick()
                                               d.btnPostcodes.PerformClick()
+                                              d.cmbPostcode.Text = ""
+                                              d.btnPostcodes.PerformClick()
                                               d.btnStates.PerformClick()
                                               d.btnCountries.PerformClick()
                                               d.cmbAddressTypes.Text = "Type " & strNew
@@ -252,6 +258,7 @@ Public Class CompanyJobTests
             m.OnDialog(Of frmAddressEdit)(Sub(d)
                                               strLoaded = d.txtLine1.Text & "/" & d.cmbPostcode.Text & "/" & d.cmbCountries.Text
                                               d.txtLine1.Text = "2 Second St"
+                                              d.btnPostcodes.PerformClick()
                                               d.btnSaveExit.PerformClick()
                                           End Sub)
             f.dgAddresses.Focus()
@@ -262,6 +269,8 @@ Public Class CompanyJobTests
             Click(f.UltraExplorerBar1, "Addresses", "Update")
             Assert.Equal("1 First St/" & strNew & "/Country " & strNew, strLoaded)
             Assert.Equal({CObj("2 Second St")}, Column(f.dgAddresses, 2))
+            Assert.Equal({CObj(strNew & "X")}, Column(f.dgAddresses, 5))
+            Assert.Equal(0, PostcodeGetDataset(strNew).Tables(0).Rows.Count)
             Assert.Empty(m.Messages)
         End Using
     End Sub
@@ -308,6 +317,8 @@ Public Class CompanyJobTests
     Public Sub OwnCompanyDetailsAreSaved()
         If CompanyGetDataset("", "", "Default", True, False).Tables(0).Rows.Count = 0 Then NewCompany("OWN", "Own Company", "Default", False)
         Dim strName As String = Unique("Own ")
+        Dim own As DataRow = CompanyGetDataset("", "", "Default", True, False).Tables(0).Rows(0)
+        CompanyUpdate(own(0), own(1), own(2), own(3), True, own(6), own(7), "www." & strName)
         Using m As New Modals, f As New frmCompanyInfoView
             f.Show()
             Assert.Equal(CompanyGetDataset("", "", "Default", True, False).Tables(0).Rows(0).Item("CompanyCode"), f.txtCode.Text)
@@ -315,7 +326,9 @@ Public Class CompanyJobTests
             Click(f.lstbarAction, "Company Information", "Save")
             Assert.Equal({"Company Information Saved"}, m.Messages)
         End Using
-        Assert.Equal(strName, CompanyGetDataset("", "", "Default", True, False).Tables(0).Rows(0).Item("CompanyName"))
+        Dim saved As DataRow = CompanyGetDataset("", "", "Default", True, False).Tables(0).Rows(0)
+        Assert.Equal(strName, saved("CompanyName"))
+        Assert.Equal("www." & strName, saved("CompanyWebsite"))
     End Sub
 
     <Fact>

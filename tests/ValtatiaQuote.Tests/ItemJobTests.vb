@@ -134,7 +134,8 @@ Public Class ItemJobTests
     <Fact>
     Public Sub EditedItemKeepsItsChoicesAndShowsTheEditedLeadTime()
         Dim t = Tag()
-        clsDatabaseFunctions.LeadTimeInsert("L " & t, True)
+        ' Stored inactive, so the renaming edit must keep it inactive.
+        clsDatabaseFunctions.LeadTimeInsert("L " & t, False)
         clsDatabaseFunctions.WarrantyInsert("W " & t, True)
         Dim intLead As Integer = clsDatabaseFunctions.LeadTimeGetDataset().Tables(0).Select("LeadTimeDescription = 'L " & t & "'")(0)("LeadTimeID")
         Dim intWarranty As Integer = clsDatabaseFunctions.WarrantyGetDataset("W " & t).Tables(0).Rows(0)("WarrantyID")
@@ -158,6 +159,7 @@ Public Class ItemJobTests
             Dim r = Rows(f).Single()
             Assert.Equal(20D, CDec(r("ItemPrice")))
             Assert.Equal("L2 " & t, r("LeadTimeDescription"))
+            Assert.False(CBool(clsDatabaseFunctions.LeadTimeGetDatasetByLeadTimeID(intLead).Tables(0).Rows(0)("LeadTimeIsActive")))
             Assert.Equal("W " & t, r("WarrantyDescription"))
             Assert.Equal("Sup " & t, r("CompanyName"))
         End Using

@@ -415,7 +415,10 @@ Public Class QuoteJobTests
         Dim loaded As New List(Of String)
         Dim describe = Function(strNew As String) Answer(Of Form)(Sub(d)
             Dim txt = d.Controls.OfType(Of Infragistics.Win.UltraWinEditors.UltraTextEditor).Single()
-            loaded.Add(txt.Text)
+            Dim chk = d.Controls.OfType(Of Infragistics.Win.UltraWinEditors.UltraCheckEditor).Single()
+            loaded.Add(txt.Text & "/" & chk.Checked)
+            ' Added inactive, so the edit must load it and keep it inactive.
+            If txt.Text = "" Then chk.Checked = False
             txt.Text = strNew
             DirectCast(d.Controls("btnSaveExit"), Button).PerformClick()
         End Sub)
@@ -432,9 +435,10 @@ Public Class QuoteJobTests
             Dim seen = Run(Sub() Click(view.uebQuote, "Quote", "New"), {quote}.Concat(Enumerable.Range(0, 6).Select(Function(i) describe(strName & (1 + i Mod 2)))).ToArray())
             Assert.Equal({"frmQuoteAddEdit", "frmStageAddEdit", "frmStageAddEdit", "frmPaymentAddEdit", "frmPaymentAddEdit", "frmReferralAddEdit", "frmReferralAddEdit"}, seen)
         End Using
-        Assert.Equal({"", strName & "1", "", strName & "1", "", strName & "1"}, loaded)
+        Assert.Equal(Enumerable.Repeat({"/True", strName & "1/False"}, 3).SelectMany(Function(x) x), loaded)
         For Each get1 In New Func(Of String, DataSet)() {AddressOf StageGetDataset, AddressOf PaymentGetDataset, AddressOf ReferralGetDataset}
             Assert.Equal({0, 1}, {get1(strName & "1"), get1(strName & "2")}.Select(Function(ds) ds.Tables(0).Rows.Count))
+            Assert.False(CBool(get1(strName & "2").Tables(0).Rows(0)(2)))
         Next
     End Sub
 
