@@ -435,7 +435,7 @@ Public Class QuoteJobTests
             Dim seen = Run(Sub() Click(view.uebQuote, "Quote", "New"), {quote}.Concat(Enumerable.Range(0, 6).Select(Function(i) describe(strName & (1 + i Mod 2)))).ToArray())
             Assert.Equal({"frmQuoteAddEdit", "frmStageAddEdit", "frmStageAddEdit", "frmPaymentAddEdit", "frmPaymentAddEdit", "frmReferralAddEdit", "frmReferralAddEdit"}, seen)
         End Using
-        Assert.Equal(Enumerable.Repeat({"/True", strName & "1/False"}, 3).SelectMany(Function(x) x), loaded)
+        Assert.Equal({"/True", strName & "1/False", "/True", strName & "1/False", "/True", strName & "1/False"}, loaded)
         For Each get1 In New Func(Of String, DataSet)() {AddressOf StageGetDataset, AddressOf PaymentGetDataset, AddressOf ReferralGetDataset}
             Assert.Equal({0, 1}, {get1(strName & "1"), get1(strName & "2")}.Select(Function(ds) ds.Tables(0).Rows.Count))
             Assert.False(CBool(get1(strName & "2").Tables(0).Rows(0)(2)))
